@@ -1,0 +1,55 @@
+Partial Class frmStandardCurve
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtColumnWidth As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents fraCannedNanno As System.Windows.Forms.GroupBox
+    Friend WithEvents txtTypeID_10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTypeID_9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTypeID_8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTypeID_7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTypeID_6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTypeID_5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTypeID_4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTypeID_3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTypeID_2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTypeID_1 As System.Windows.Forms.TextBox
+    Friend WithEvents optTypeID As System.Windows.Forms.RadioButton
+    Friend WithEvents optShelfRestricted As System.Windows.Forms.RadioButton
+    Friend WithEvents optTotalBenthic As System.Windows.Forms.RadioButton
+    Friend WithEvents optTotalArenaceous As System.Windows.Forms.RadioButton
+    Friend WithEvents optTotalPlanktic As System.Windows.Forms.RadioButton
+    Friend WithEvents optTotalCalcBenthic As System.Windows.Forms.RadioButton
+    Friend WithEvents optNewTops As System.Windows.Forms.RadioButton
+    Friend WithEvents optRewK As System.Windows.Forms.RadioButton
+    Friend WithEvents optSimpleDiversity As System.Windows.Forms.RadioButton
+    Public WithEvents chkPercentToTotal As System.Windows.Forms.CheckBox
+    Friend WithEvents optTotalAbundance As System.Windows.Forms.RadioButton
+    Public WithEvents Label18 As System.Windows.Forms.Label
+    Public WithEvents Label19 As System.Windows.Forms.Label
+    Public WithEvents Label20 As System.Windows.Forms.Label
+    Public WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents cmdShowPreview As System.Windows.Forms.Button
+    Public WithEvents cmbViewData As System.Windows.Forms.ComboBox
+    Public WithEvents cmdViewDataFile As System.Windows.Forms.Button
+    Public WithEvents txtHeader As System.Windows.Forms.TextBox
+    Public WithEvents txtSourceFile As System.Windows.Forms.TextBox
+    Public WithEvents txtXCoord As System.Windows.Forms.TextBox
+    Public WithEvents cmdBrowse As System.Windows.Forms.Button
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents cmdLastX As System.Windows.Forms.Button
+    Public WithEvents cmdCaptureData As System.Windows.Forms.Button
+    Public WithEvents fraCurveStyle As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdPickLineColor As System.Windows.Forms.Button
+    Friend WithEvents cmdPickCurveFillColor As System.Windows.Forms.Button
+    Friend WithEvents txtCurveLineColor As System.Windows.Forms.TextBox
+    Friend WithEvents optHistogram As System.Windows.Forms.RadioButton
+    Friend WithEvents optSawTooth As System.Windows.Forms.RadioButton
+    Public WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents Label10 As System.Windows.Forms.Label
+    Public WithEvents Label11 As System.Windows.Forms.Label
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents Label13 As System.Windows.Forms.Label
+    Public WithEvents txtCurveFillColor As System.Windows.Forms.TextBox
+End Class
