@@ -39,13 +39,13 @@ Partial Class frmStandardCurve
     Public WithEvents txtHeaderFontSize As System.Windows.Forms.TextBox
     Public WithEvents Label22 As System.Windows.Forms.Label
     Public WithEvents fraPDIcurves As System.Windows.Forms.GroupBox
-    Friend WithEvents optPDI_Shelf As System.Windows.Forms.RadioButton
-    Friend WithEvents optPDI_MidLowBath As System.Windows.Forms.RadioButton
-    Friend WithEvents optPDI_TotBenth As System.Windows.Forms.RadioButton
-    Friend WithEvents optPDI_TotPlank As System.Windows.Forms.RadioButton
-    Friend WithEvents optPDI_NewTops As System.Windows.Forms.RadioButton
-    Friend WithEvents optPDI_RewK As System.Windows.Forms.RadioButton
-    Friend WithEvents optPDI_SimpDiversity As System.Windows.Forms.RadioButton
+    Friend WithEvents optPELBENEX_Shelf As System.Windows.Forms.RadioButton
+    Friend WithEvents optPELBENEX_MidLowBath As System.Windows.Forms.RadioButton
+    Friend WithEvents optPELBENEX_TotBenth As System.Windows.Forms.RadioButton
+    Friend WithEvents optPELBENEX_TotPlank As System.Windows.Forms.RadioButton
+    Friend WithEvents optPELBENEX_NewTops As System.Windows.Forms.RadioButton
+    Friend WithEvents optPELBENEX_RewK As System.Windows.Forms.RadioButton
+    Friend WithEvents optPELBENEX_SimpDiversity As System.Windows.Forms.RadioButton
     Friend WithEvents optPDI_TotAbund As System.Windows.Forms.RadioButton
     Public WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Public WithEvents Label23 As System.Windows.Forms.Label

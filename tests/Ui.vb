@@ -1,0 +1,64 @@
+Imports System.Threading
+
+''' <summary>
+''' Runs a test body as the program's UI thread: a new STA thread, so the forms' default instances
+''' are its own. Every message box it meets is closed, and its text is kept for the test; what
+''' the drawing stand-in prints is kept in Output.
+''' </summary>
+Module Ui
+    ''' <summary>The program's default instances, as its own code reaches them.</summary>
+    ReadOnly Property Forms As Global.BugCAD_2025.My.MyProject.MyForms
+        Get
+            Return Global.BugCAD_2025.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public Output As String
+
+    Function Run(body As Action) As List(Of String)
+        Dim shown As New List(Of String)
+        Dim drawn As New StringWriter, console = System.Console.Out
+        System.Console.SetOut(drawn)
+        Dim failure As Exception = Nothing
+        Dim t As New Thread(
+            Sub()
+                Dim closer As New Windows.Forms.Timer With {.Interval = 200}
+                AddHandler closer.Tick,
+                    Sub()
+                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                            shown.Add(CStr(box.GetType().GetField("msgbox_text", Hidden).GetValue(box)))
+                            box.Close()
+                        Next
+                    End Sub
+                closer.Start()
+                Try
+                    body()
+                Catch ex As Exception
+                    failure = ex
+                End Try
+                closer.Dispose()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    f.Dispose()
+                Next
+            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        System.Console.SetOut(console)
+        Output = drawn.ToString()
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        Return shown
+    End Function
+
+    Const Hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+
+    ''' <summary>Runs the action once the message loop runs, as a click of the user would.</summary>
+    Sub Later(action As Action)
+        Dim once As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler once.Tick, Sub()
+                                  once.Stop()
+                                  action()
+                              End Sub
+        once.Start()
+    End Sub
+End Module
