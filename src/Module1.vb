@@ -4,6 +4,15 @@
 ''' allocated the first time the module is touched.
 ''' </summary>
 Module Module1
+    ''' <summary>
+    ''' The folder that holds every file the program keeps: BUGCAD_FOLDER when it is set, else
+    ''' C:\BugCAD\. It and the folders under it end in the path separator.
+    ''' </summary>
+    Public BugCADFolder As String = If(Environment.GetEnvironmentVariable("BUGCAD_FOLDER"), "C:\BugCAD").TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
+    Public DefinitionsFolder As String = BugCADFolder & "Definitions" & IO.Path.DirectorySeparatorChar
+    Public TaxonDefinitionsFolder As String = BugCADFolder & "Taxon Definitions" & IO.Path.DirectorySeparatorChar
+    Public DataFolder As String = BugCADFolder & "Data" & IO.Path.DirectorySeparatorChar
+    Public ChronostratFolder As String = BugCADFolder & "Chronostrat" & IO.Path.DirectorySeparatorChar
     Public BugCAD_OpenPolyLine As Boolean
     Public BugCAD_Color As Color
     Public BugCAD_Color_Saved_To_Txt As String

@@ -17,7 +17,7 @@ Friend Class frmBiostrat
 		' previous one.
 		OpenFileDialog1.FileName = vbNullString
 
-		If DefaultDataFolder <> "" Then OpenFileDialog1.InitialDirectory = DefaultDataFolder Else OpenFileDialog1.InitialDirectory = "C:\BugCAD\Data\"
+		If DefaultDataFolder <> "" Then OpenFileDialog1.InitialDirectory = DefaultDataFolder Else OpenFileDialog1.InitialDirectory = DataFolder
 
 		'----- Show "Open" dialog box
 		OpenFileDialog1.ShowDialog()
@@ -202,9 +202,9 @@ ErrHandler:
 		' cmdOK_Click sets CurveHeader and CurrentHeader to the same header text before calling
 		' this.
 		If Trim(CurveHeader) = "" Then 'Initialize new component type
-			DefinitionFile = "C:\BugCAD\Definitions\Default Biostrat.CRV"
+			DefinitionFile = DefinitionsFolder & "Default Biostrat.CRV"
 		Else
-			DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " " & Trim(CurrentHeader) & ".CRV"
+			DefinitionFile = DefinitionsFolder & WellPrefix & " " & Trim(CurrentHeader) & ".CRV"
 		End If
 
 		' Any existing definition file of this name is overwritten.
@@ -249,7 +249,7 @@ ErrHandler:
 
 		On Error GoTo ErrHandler
 
-		DefinitionFile = "C:\BugCAD\Definitions\Default " & CurveHeader & " Biostrat.CRV"
+		DefinitionFile = DefinitionsFolder & "Default " & CurveHeader & " Biostrat.CRV"
 
 		Dim myDefaultFile As New System.IO.StreamWriter(DefinitionFile)
 
@@ -289,9 +289,9 @@ ErrHandler:
 		' The definition file name depends on WellPrefix, which must already be set.
 		If Trim(CurrentHeader) = "" Then Exit Sub 'Initialize new Biostrat column; return with no changes
 
-		DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " " & Trim(CurrentHeader) & ".CRV"
+		DefinitionFile = DefinitionsFolder & WellPrefix & " " & Trim(CurrentHeader) & ".CRV"
 		If Not System.IO.File.Exists(DefinitionFile) Then
-			DefinitionFile = "C:\BugCAD\Definitions\Default Biostrat.CRV"
+			DefinitionFile = DefinitionsFolder & "Default Biostrat.CRV"
 			If Not System.IO.File.Exists(DefinitionFile) Then
 				Exit Sub 'No definition file; keep defaults
 			End If

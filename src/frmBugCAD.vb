@@ -54,12 +54,12 @@ Public Class FrmBugCAD
         dgvMainTemplate.Rows.Item(0).Cells(2).Value = "Scale"
         Call LoadTemplateComboBox()
         ' Shows the last user selected template and the window width and height.
-        If File.Exists("C:\BugCAD\Definitions\UserDefaults.fil") Then
+        If File.Exists(DefinitionsFolder & "UserDefaults.fil") Then
             On Error Resume Next  ' In case one of the user defaults items is missing
             ' The file alternates a bracketed label line with a value line, and only the values
             ' are kept. The labels are not checked, so the line order must match what FormClosed
             ' writes.
-            Dim ut As New StreamReader("C:\BugCAD\Definitions\UserDefaults.fil")
+            Dim ut As New StreamReader(DefinitionsFolder & "UserDefaults.fil")
             dummy = ut.ReadLine() '[User]
             DefaultUser = ut.ReadLine()
             dummy = ut.ReadLine() '[Current Project]
@@ -95,7 +95,7 @@ L0:
         If File.Exists(CurrentBCT) Then
             ' Backs up the saved template file, not the unsaved grid, before the dialog can change
             ' anything. LoadTemplateComboBox hides this backup from the project list.
-            FileCopy(CurrentBCT, "C:\BugCAD\Definitions\Template_Backup.BCt")
+            FileCopy(CurrentBCT, DefinitionsFolder & "Template_Backup.BCt")
         End If
         GridChanged = True
         CurrentDrawingType = dgvMainTemplate.Rows.Item(CurrentRow).Cells(1).Value
@@ -139,7 +139,7 @@ L0:
                     ' With no dot in the name, the dialog is not opened at all.
                     If IInstr = 0 Then Exit Sub
                     WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-                    DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " Scale.CRV"
+                    DefinitionFile = DefinitionsFolder & WellPrefix & " Scale.CRV"
                 Else
                     DefinitionFile = ""
                 End If
@@ -166,7 +166,7 @@ L0:
                 IInstr = InStr(WellPrefix, ".")
                 If IInstr = 0 Then Exit Sub
                 WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-                DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " Sample Depths.CRV"
+                DefinitionFile = DefinitionsFolder & WellPrefix & " Sample Depths.CRV"
                 sd.ReadSamDepthsAttributes()
                 sd.ShowDialog()
 
@@ -235,11 +235,11 @@ L0:
                 If IInstr = 0 Then Exit Sub
                 WellPrefix = WellPrefix.Substring(0, IInstr - 1)
                 If CurrentHeader = "" Then
-                    DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " Biostrat.CRV"
+                    DefinitionFile = DefinitionsFolder & WellPrefix & " Biostrat.CRV"
                 Else
                     ' A non-blank header picks a per-header file. Prefix "Well A" with header
                     ' "Tops" gives "Well A Tops.CRV"; a blank header gives "Well A Biostrat.CRV".
-                    DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " " & CurrentHeader & ".CRV"
+                    DefinitionFile = DefinitionsFolder & WellPrefix & " " & CurrentHeader & ".CRV"
                 End If
                 bs.ReadBiostratAttributes()
                 bs.ShowDialog()
@@ -255,9 +255,9 @@ L0:
                     IInstr = InStr(WellPrefix, ".")
                     If IInstr = 0 Then Exit Sub
                     WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-                    DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " O_Frame.CRV"
-                    If File.Exists("C:\BugCAD\Definitions\CompanyLogo.jpg") Then
-                        fr.Image2.Image = Bitmap.FromFile("C:\BugCAD\Definitions\CompanyLogo.jpg")
+                    DefinitionFile = DefinitionsFolder & WellPrefix & " O_Frame.CRV"
+                    If File.Exists(DefinitionsFolder & "CompanyLogo.jpg") Then
+                        fr.Image2.Image = Bitmap.FromFile(DefinitionsFolder & "CompanyLogo.jpg")
                     End If
                     fr.TabControl1.SelectedTab = fr.TabControl1.TabPages.Item(1)
                     fr.lblDefinitionFile_O.Text = "Definition file: " & DefinitionFile
@@ -274,9 +274,9 @@ L0:
                     IInstr = InStr(WellPrefix, ".")
                     If IInstr = 0 Then Exit Sub
                     WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-                    DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " I_Frame.CRV"
-                    If File.Exists("C:\BugCAD\Definitions\CompanyLogo.jpg") Then
-                        fr.Image1.Image = Bitmap.FromFile("C:\BugCAD\Definitions\CompanyLogo.jpg")
+                    DefinitionFile = DefinitionsFolder & WellPrefix & " I_Frame.CRV"
+                    If File.Exists(DefinitionsFolder & "CompanyLogo.jpg") Then
+                        fr.Image1.Image = Bitmap.FromFile(DefinitionsFolder & "CompanyLogo.jpg")
                     End If
                     fr.TabControl1.SelectedTab = fr.TabControl1.TabPages.Item(0)
                     fr.GetIndividualFrameAttribs()
@@ -294,14 +294,14 @@ L0:
                 ' With no dot, or no source at all, the header dialog opens without reading any
                 ' definition file.
                 If IInstr = 0 Then
-                    If File.Exists("C:\BugCAD\Definitions\CompanyLogo.jpg") Then
-                        hd.Image1.Image = Bitmap.FromFile("C:\BugCAD\Definitions\CompanyLogo.jpg")
+                    If File.Exists(DefinitionsFolder & "CompanyLogo.jpg") Then
+                        hd.Image1.Image = Bitmap.FromFile(DefinitionsFolder & "CompanyLogo.jpg")
                     End If
                     hd.ShowDialog()
                     Exit Sub
                 End If
                 WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-                DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " Well Header.CRV"
+                DefinitionFile = DefinitionsFolder & WellPrefix & " Well Header.CRV"
                 hd.txtSourceFile.Text = DataSourceFile
                 hd.ReadHeaderAttributes()
                 hd.ShowDialog()
@@ -331,7 +331,7 @@ L0:
                     lc.txtBW_AgeZoneSource.Text = DataSourceFile
                 End If
                 If CurrentHeader <> "" Then
-                    DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " " & CurrentHeader & ".CRV"
+                    DefinitionFile = DefinitionsFolder & WellPrefix & " " & CurrentHeader & ".CRV"
                     dgvMainTemplate.Rows.Item(CurrentRow).Cells(2).Value = CurrentHeader
                     lc.txtLabelColumnHeader.Text = CurrentHeader
                     lc.ReadLabelColumnAttributes()
@@ -398,7 +398,7 @@ L0:
                                 ' This Exit For leaves only the forward search.
                                 If IInstr = 0 Then Exit For
                                 WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-                                DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " I_Frame.CRV"
+                                DefinitionFile = DefinitionsFolder & WellPrefix & " I_Frame.CRV"
                                 frmFraming.GetIndividualFrameAttribs()
                                 Exit For
                             End If
@@ -414,10 +414,10 @@ L0:
                         ' stops drawing every remaining row, and the form still closes.
                         If IInstr = 0 Then Exit For
                         WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-                        DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " Scale.CRV"
+                        DefinitionFile = DefinitionsFolder & WellPrefix & " Scale.CRV"
                         ' A well without its own definition file falls back to the shared Default
                         ' file of the same type.
-                        If Not File.Exists(DefinitionFile) Then DefinitionFile = "C:\BugCAD\Definitions\Default Scale.crv"
+                        If Not File.Exists(DefinitionFile) Then DefinitionFile = DefinitionsFolder & "Default Scale.CRV"
                         sc.ReadScaleAttributes()
                         sc.GetScale()
                         sc.DrawScaleNow()
@@ -437,8 +437,8 @@ L0:
                         IInstr = InStr(WellPrefix, ".")
                         If IInstr = 0 Then Exit For
                         WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-                        DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " Sample Depths.CRV"
-                        If Not File.Exists(DefinitionFile) Then DefinitionFile = "C:\BugCAD\Definitions\Default Sample Depths.crv"
+                        DefinitionFile = DefinitionsFolder & WellPrefix & " Sample Depths.CRV"
+                        If Not File.Exists(DefinitionFile) Then DefinitionFile = DefinitionsFolder & "Default Sample Depths.crv"
                         sm.ReadSamDepthsAttributes()
                         sm.LoadSamples()
                         sm.DrawSamplesNow()
@@ -508,8 +508,8 @@ L0:
                             IInstr = InStr(WellPrefix, ".")
                             If IInstr = 0 Then Exit For
                             WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-                            DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " O_Frame.CRV"
-                            If Not File.Exists(DefinitionFile) Then DefinitionFile = "C:\BugCAD\Definitions\Default O_Frame.crv"
+                            DefinitionFile = DefinitionsFolder & WellPrefix & " O_Frame.CRV"
+                            If Not File.Exists(DefinitionFile) Then DefinitionFile = DefinitionsFolder & "Default O_Frame.crv"
                             fr.GetOverallFrameAttribs()
                             fr.cmdDrawOverall_Click(Nothing, New EventArgs())
                         Else
@@ -521,8 +521,8 @@ L0:
                             IInstr = InStr(WellPrefix, ".")
                             If IInstr = 0 Then Exit For
                             WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-                            DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " I_Frame.CRV"
-                            If Not File.Exists(DefinitionFile) Then DefinitionFile = "C:\BugCAD\Definitions\Default I_Frame.crv"
+                            DefinitionFile = DefinitionsFolder & WellPrefix & " I_Frame.CRV"
+                            If Not File.Exists(DefinitionFile) Then DefinitionFile = DefinitionsFolder & "Default I_Frame.crv"
                             'Get the Framing attributes  Scale.DataSourceFile, Scale.AutoTopScale, .AutoBottomScale, .LengthAboveTop, .LengthBelowBottom
                             fr.GetIndividualFrameAttribs()
                             EntityType = "Framing"
@@ -552,9 +552,9 @@ L0:
                             Exit Sub
                         End If
                         WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-                        DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " Well Header.CRV"
+                        DefinitionFile = DefinitionsFolder & WellPrefix & " Well Header.CRV"
                         If Not File.Exists(DefinitionFile) Then
-                            DefinitionFile = "C:\BugCAD\Definitions\Default Well Header.crv"
+                            DefinitionFile = DefinitionsFolder & "Default Well Header.CRV"
                             ' With no per-well header file, the default file is used and the
                             ' header text is set to the well prefix.
                             he.txtBigWellHeader.Text = WellPrefix
@@ -574,10 +574,10 @@ L0:
                         WellPrefix = Path.GetFileName(DataSourceFile)
                         IInstr = InStr(WellPrefix, ".")
                         WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-                        DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " " & CurrentHeader & ".CRV"
+                        DefinitionFile = DefinitionsFolder & WellPrefix & " " & CurrentHeader & ".CRV"
                         ' The Label Boxes default file is named after the header, so header "Ages"
-                        ' falls back to "Default Ages.crv".
-                        If Not File.Exists(DefinitionFile) Then DefinitionFile = "C:\BugCAD\Definitions\Default " & CurrentHeader & ".crv"
+                        ' falls back to "Default Ages.CRV".
+                        If Not File.Exists(DefinitionFile) Then DefinitionFile = DefinitionsFolder & "Default " & CurrentHeader & ".CRV"
                         lc.txtLabelColumnHeader.Text = CurrentHeader
                         lc.ReadLabelColumnAttributes()
                         lc.DrawLabelColumn()
@@ -636,14 +636,14 @@ L0:
         With SaveFileDialog1
             .DefaultExt = ".BCT"
             .Filter = "BugCAD Templates|*.BCT"
-            .InitialDirectory = "C:\BugCAD\Definitions\"
+            .InitialDirectory = DefinitionsFolder
         End With
         SaveFileDialog1.ShowDialog()
         CurrentBCT = SaveFileDialog1.FileName()
         SaveTemplate()
-        ' Mid from 23 drops the 22-character folder C:\BugCAD\Definitions\ so the box shows just
+        ' Mid past the length of the Definitions folder drops that folder, so the box shows just
         ' the name. A file saved in another folder is cut at the same place.
-        cmbCurrentProject.Text = Mid(CurrentBCT, 23)
+        cmbCurrentProject.Text = Mid(CurrentBCT, Len(DefinitionsFolder) + 1)
     End Sub
 
     ''' <summary>
@@ -669,8 +669,7 @@ L0:
             'Format each cell's contents, then print to a text file.
             c0 = Trim(dgvMainTemplate.Rows.Item(j).Cells(0).Value)
             If Trim(c0) = "" Then c0 = False
-            If c0 Then c0 = 1
-            If Not c0 Then c0 = 0
+            If c0 Then c0 = 1 Else c0 = 0
             If UCase(c0) = "1" Then c0 = "1 "
             If UCase(c0) = "0" Then c0 = "0 "
             If c0 = "  " Then c0 = "0 "
@@ -680,8 +679,8 @@ L0:
             ' it fills columns 3 to 32, which LoadTemplate reads back with Mid(c0, 3, 30).
             c1 = c1.Substring(0, 30)
             If Trim(c1) = "" Then
-                PrintLine(Filenum, " ")
-                PrintLine(Filenum, " ")
+                ut.WriteLine(" ")
+                ut.WriteLine(" ")
                 ut.Close()
                 GridChanged = False
                 Exit Sub
@@ -725,7 +724,7 @@ L0:
         'BCT = Current Project
         'BCtemp = Template Backup
 
-        Dim di As New IO.DirectoryInfo("C:\BugCAD\Definitions\")
+        Dim di As New IO.DirectoryInfo(DefinitionsFolder)
         Dim i, j As Integer
         Dim aryFi As IO.FileInfo() = di.GetFiles("*.BCT")
         Dim fi As IO.FileInfo
@@ -786,9 +785,12 @@ L0:
             MsgBox(Err.Number & ErrorToString(Err.Number))
         End If
     End Sub
+    Private Sub optMostRecent_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optMostRecent.CheckedChanged
+        Call LoadTemplateComboBox()
+    End Sub
     Private Sub cmbCurrentProject_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCurrentProject.SelectedIndexChanged
         ' List items are bare file names, so the fixed folder is put back in front.
-        CurrentBCT = "C:\BugCAD\Definitions\" & cmbCurrentProject.SelectedItem
+        CurrentBCT = DefinitionsFolder & cmbCurrentProject.SelectedItem
         Call LoadTemplate()
         dgvMainTemplate.Select()
     End Sub
@@ -825,12 +827,12 @@ L0:
             Else
                 dgvMainTemplate.Rows.Item(cnt - 1).Cells(0).Value = 0
             End If
-            dgvMainTemplate.Rows.Item(cnt - 1).Cells(1).Value = Mid(c0, 3, 30)
+            dgvMainTemplate.Rows.Item(cnt - 1).Cells(1).Value = Trim(Mid(c0, 3, 30))
             If Trim(Mid(c0, 3, 30)) = "Spacer" Then
                 dgvMainTemplate.Rows.Item(cnt - 1).Cells(1).Style.BackColor = System.Drawing.Color.Yellow
             End If
-            dgvMainTemplate.Rows.Item(cnt - 1).Cells(2).Value = Mid(c0, 33, 35)
-            dgvMainTemplate.Rows.Item(cnt - 1).Cells(3).Value = Mid(c0, 68, 150)
+            dgvMainTemplate.Rows.Item(cnt - 1).Cells(2).Value = Trim(Mid(c0, 33, 35))
+            dgvMainTemplate.Rows.Item(cnt - 1).Cells(3).Value = Trim(Mid(c0, 68, 150))
             ' Keeps two spare rows beyond the last filled one, so Rows.Item(cnt - 1) always exists
             ' for the next line. The first line fits in the initial 10 rows.
             dgvMainTemplate.RowCount = cnt + 2
@@ -850,7 +852,7 @@ L0:
                 IInstr = InStr(Module1.WellPrefix, ".")
                 If IInstr = 0 Then Exit Sub
                 WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-                DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " Scale.CRV"
+                DefinitionFile = DefinitionsFolder & WellPrefix & " Scale.CRV"
                 sc.ReadScaleAttributes()
                 sc.GetScale()
                 Exit For
@@ -886,7 +888,7 @@ L0:
         With OpenFileDialog1
             .DefaultExt = ".BCT"
             .Filter = "BugCAD Templates|*.BCT"
-            .InitialDirectory = "C:\BugCAD\Definitions\"
+            .InitialDirectory = DefinitionsFolder
         End With
         OpenFileDialog1.ShowDialog()
         CurrentBCT = OpenFileDialog1.FileName()
@@ -900,15 +902,15 @@ L0:
     ''' keeping only the user from the old file. Nothing is written if the file does not exist yet.
     ''' </summary>
     Private Sub FrmBugCAD_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        If File.Exists("C:\BugCAD\AutoRun.txt") Then File.Delete("C:\BugCAD\AutoRun.txt")
+        If File.Exists(BugCADFolder & "AutoRun.txt") Then File.Delete(BugCADFolder & "AutoRun.txt")
         'Save the current displayed template in a text file to be loaded when program starts.
-        If File.Exists("C:\BugCAD\Definitions\UserDefaults.fil") Then
+        If File.Exists(DefinitionsFolder & "UserDefaults.fil") Then
             'Save the current project name in the User Defaults file.
-            Dim ut As New StreamReader("C:\BugCAD\Definitions\UserDefaults.fil")
+            Dim ut As New StreamReader(DefinitionsFolder & "UserDefaults.fil")
             dummy = ut.ReadLine() 'User ID
             DefaultUser = ut.ReadLine()
             ut.Close()
-            Dim uq As New StreamWriter("C:\BugCAD\Definitions\UserDefaults.fil")
+            Dim uq As New StreamWriter(DefinitionsFolder & "UserDefaults.fil")
             uq.WriteLine("[User]")
             uq.WriteLine(DefaultUser)
             uq.WriteLine("[Current Project]")
@@ -982,7 +984,7 @@ L0:
         Else
             ' Backs up the saved file before the row is inserted above the current one. Without a
             ' file name, the insert still happens after the warning.
-            FileCopy(CurrentBCT, "C:\BugCAD\Definitions\Template_Backup.BCt")
+            FileCopy(CurrentBCT, DefinitionsFolder & "Template_Backup.BCt")
         End If
         CurrentRow = dgvMainTemplate.CurrentRow.Index
         dgvMainTemplate.Rows.Insert(CurrentRow)
@@ -1013,14 +1015,14 @@ L0:
         If Trim(CurrentBCT) = "" Then
             MsgBox("Please save this project using the File-Save As menu.")
         Else
-            FileCopy(CurrentBCT, "C:\BugCAD\Definitions\Template_Backup.BCt")
+            FileCopy(CurrentBCT, DefinitionsFolder & "Template_Backup.BCt")
         End If
         'Overwrite current row with the one in the clipboard
         Dim Index As Short
 
         Index = dgvMainTemplate.CurrentRow.Index
-        ' The copied check value is held as text, and only "1" ticks the pasted row.
-        If RowClipboard0 = "1" Then
+        ' The copied check value is held as text: "1", or "True" for a box ticked by the user.
+        If RowClipboard0 = "1" Or RowClipboard0 = "True" Then
             dgvMainTemplate.Rows.Item(Index).Cells(0).Value = 1
         Else
             dgvMainTemplate.Rows.Item(Index).Cells(0).Value = 0
@@ -1039,7 +1041,7 @@ L0:
         If Trim(CurrentBCT) = "" Then
             MsgBox("Please save this project using the File-Save As menu.")
         Else
-            FileCopy(CurrentBCT, "C:\BugCAD\Definitions\Template_Backup.BCt")
+            FileCopy(CurrentBCT, DefinitionsFolder & "Template_Backup.BCt")
         End If
 
         Dim sRow As DataGridViewRow

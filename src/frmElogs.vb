@@ -80,7 +80,7 @@ Friend Class frmElogs
 	    If DefaultDataFolder <> ""  Then
 			OpenFileDialog1.InitialDirectory = DefaultDataFolder
         Else
-			OpenFileDialog1.InitialDirectory = "C:\BugCAD\Data\"
+			OpenFileDialog1.InitialDirectory = DataFolder
         End If
         ' The dialog result is not checked. On Cancel, FileName stays as cleared above, and both
         ' loaders below return early when DataSourceFile is blank.
@@ -152,7 +152,7 @@ ErrHandler:     'user pressed the Cancel button
 		If Trim(CurrentHeader) = "" Then
 			Exit Sub
 		End If
-		filename = "C:\BugCAD\Definitions\" & CurrentHeader & ".elg"
+		filename = DefinitionsFolder & CurrentHeader & ".elg"
 
 		Dim writeText As System.IO.StreamWriter
 		writeText = New System.IO.StreamWriter(filename)
@@ -241,7 +241,7 @@ ErrHandler:
 
 		On Error GoTo ErrHandler
 
-		filename = "C:\BugCAD\Definitions\" & CurrentHeader & ".elg"
+		filename = DefinitionsFolder & CurrentHeader & ".elg"
 
 		If Not System.IO.File.Exists(filename) Then
 			Exit Sub

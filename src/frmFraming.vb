@@ -119,7 +119,7 @@ ErrHand:
     ' Closes any files opened through the Visual Basic file functions before the message is shown.
     FileClose()
     MsgBox("In sub cmdDrawBigFrame - " & ErrorToString(Err.Number) & _
-            ".  Make sure that you have a file named  C:\BugCAD\Definitions\CompanyLogo.jpg")
+            ".  Make sure that you have a file named  " & DefinitionsFolder & "CompanyLogo.jpg")
   End Sub
 
   Public Sub cmdDrawOverall_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -294,10 +294,10 @@ FindNoDefinitionError:
 
     On Error GoTo FindNoDefinitionError
 
-    DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " I_Frame.CRV"
+    DefinitionFile = DefinitionsFolder & WellPrefix & " I_Frame.CRV"
 
     If System.IO.File.Exists(DefinitionFile) = False Then
-      DefinitionFile = "C:\BugCAD\Definitions\Default I_Frame.crv"
+      DefinitionFile = DefinitionsFolder & "Default I_Frame.crv"
       If System.IO.File.Exists(DefinitionFile) = False Then
         Exit Sub
       End If
@@ -382,7 +382,7 @@ FindNoDefinitionError:
     On Error GoTo CancelSaveFileNameRequest
 
     SaveFileDialog1.FileName = vbNullString
-    SaveFileDialog1.InitialDirectory = "C:\BugCAD\Definitions\"
+    SaveFileDialog1.InitialDirectory = DefinitionsFolder
     SaveFileDialog1.Filter = "BugCAD Definition File (*.CRV)|*.CRV"
     SaveFileDialog1.ShowDialog()
 
@@ -393,7 +393,7 @@ CancelSaveFileNameRequest:
     On Error GoTo CancelSaveFileNameRequest
 
     SaveFileDialog1.FileName = vbNullString
-    SaveFileDialog1.InitialDirectory = "C:\BugCAD\Definitions\"
+    SaveFileDialog1.InitialDirectory = DefinitionsFolder
     SaveFileDialog1.Filter = "BugCAD Definition File (*.CRV)|*.CRV"
     SaveFileDialog1.ShowDialog()
 
@@ -419,7 +419,7 @@ CancelSaveFileNameRequest:
     On Error GoTo WriteBigFrameAttribsError
 
     ' The file is named from WellPrefix, and an existing file of that name is overwritten.
-    DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " I_Frame.CRV"
+    DefinitionFile = DefinitionsFolder & WellPrefix & " I_Frame.CRV"
 
     Dim myFileS As New System.IO.StreamWriter(DefinitionFile)
 
@@ -455,7 +455,7 @@ CancelSaveFileNameRequest:
     'save as default
     If chkSaveI_FrameAsDefault.Checked = True Then
       ' The copy comes after Close so the default receives the complete file.
-      FileCopy("C:\BugCAD\Definitions\" & WellPrefix & " I_Frame.CRV", "C:\BugCAD\Definitions\Default I_Frame.crv")
+      FileCopy(DefinitionsFolder & WellPrefix & " I_Frame.CRV", DefinitionsFolder & "Default I_Frame.crv")
     End If
     Exit Sub
 
@@ -469,7 +469,7 @@ WriteBigFrameAttribsError:
 
     On Error GoTo WriteBigFrameAttribsError
 
-    DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " O_Frame.CRV"
+    DefinitionFile = DefinitionsFolder & WellPrefix & " O_Frame.CRV"
 
     If DefinitionFile = "" Then Exit Sub
 
@@ -516,7 +516,7 @@ WriteBigFrameAttribsError:
     'save as default
     If chkSaveO_FrameAsDefault.Checked = True Then
       ' Overwrites any existing default, and runs only after the file is closed.
-      System.IO.File.Copy(DefinitionFile, "C:\BugCAD\Definitions\Default O_Frame.crv", True)
+      System.IO.File.Copy(DefinitionFile, DefinitionsFolder & "Default O_Frame.crv", True)
     End If
     Exit Sub
 

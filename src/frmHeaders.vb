@@ -18,7 +18,7 @@ Friend Class frmHeaders
 		If DefaultDataFolder <> "" Then
 			OpenFileDialog1.InitialDirectory = DefaultDataFolder
 		Else
-			OpenFileDialog1.InitialDirectory = "C:\BugCAD\Data\"
+			OpenFileDialog1.InitialDirectory = DataFolder
 		End If
 
 		If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
@@ -170,7 +170,7 @@ PROC_ERR:
 		WellPrefix = WellPrefix.Substring(0, IInstr - 1)
 
 		' E.g. "C:\Data\W1.bwd" gives "C:\BugCAD\Definitions\W1 Well Header.CRV".
-		DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " Well Header.CRV"
+		DefinitionFile = DefinitionsFolder & WellPrefix & " Well Header.CRV"
 		objWriter = New System.IO.StreamWriter(DefinitionFile)
 		
 		objWriter.WriteLine("[X coordinate]")
@@ -180,7 +180,7 @@ PROC_ERR:
 		
 		' Only a source named like "Default.bwd" gives this path. A blank line is written there,
 		' and the reader turns a blank caption into WellPrefix.
-		If DefinitionFile = "C:\BugCAD\Definitions\Default Well Header.CRV" Then
+		If DefinitionFile = DefinitionsFolder & "Default Well Header.CRV" Then
 			objWriter.WriteLine(" ")
 		Else
 			If Trim(txtBigWellHeader.Text) = "" Then
@@ -219,7 +219,7 @@ PROC_ERR:
 
 		' The copy runs after Close so the file is complete, and it replaces any existing default.
 		If chkSaveAsDefaultHeader.Checked Then
-			System.IO.File.Copy(DefinitionFile, "C:\BugCAD\Definitions\Default Well Header.CRV", True)
+			System.IO.File.Copy(DefinitionFile, DefinitionsFolder & "Default Well Header.CRV", True)
 		End If
 		
 		
@@ -238,7 +238,7 @@ PROC_ERR:
 		
 		' An empty DefinitionFile falls back to the default header file.
 		If Trim(DefinitionFile) = "" Then
-			DefinitionFile = "C:\BugCAD\Definitions\Default Well Header.CRV"
+			DefinitionFile = DefinitionsFolder & "Default Well Header.CRV"
         End If
 		
         If Not System.IO.File.Exists(DefinitionFile) Then Exit Sub

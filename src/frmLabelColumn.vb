@@ -40,8 +40,8 @@ Friend Class frmLabelColumn
         Dim IRowCount As Integer
 
         On Error GoTo AnErrorHasOccured
-        If File.Exists("C:\BugCAD\Chronostrat\Age Event Color Lookup.txt") = True Then
-            Dim MyStreamReader As StreamReader = File.OpenText("C:\BugCAD\Chronostrat\Age Event Color Lookup.txt")
+        If File.Exists(ChronostratFolder & "Age Event Color Lookup.txt") = True Then
+            Dim MyStreamReader As StreamReader = File.OpenText(ChronostratFolder & "Age Event Color Lookup.txt")
             i = 0
             While MyStreamReader.Peek() <> -1
                 LineReadIn = MyStreamReader.ReadLine()
@@ -88,7 +88,7 @@ Friend Class frmLabelColumn
             MyStreamReader.Close()
             Exit Sub
         Else
-            MsgBox("Definition file C:\BugCAD\Chronostrat\Age Event Color Lookup.txt" & " not found, cannot assign colors.")
+            MsgBox("Definition file " & ChronostratFolder & "Age Event Color Lookup.txt" & " not found, cannot assign colors.")
             Exit Sub
         End If
 AnErrorHasOccured:
@@ -113,7 +113,7 @@ AnErrorHasOccured:
         If DefaultDataFolder <> "" Then
             OpenFileDialog1.InitialDirectory = DefaultDataFolder
         Else
-            OpenFileDialog1.InitialDirectory = "C:\BugCAD\Data\"
+            OpenFileDialog1.InitialDirectory = DataFolder
         End If
 
 
@@ -308,7 +308,7 @@ AnErrorHasOccured:
         WellPrefix = System.IO.Path.GetFileName(DataSourceFile)
         IInstr = InStr(WellPrefix, ".")
         WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-        DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " " & CurrentHeader & ".CRV"
+        DefinitionFile = DefinitionsFolder & WellPrefix & " " & CurrentHeader & ".CRV"
         ' The main template row is updated before the file is written, so it changes even if the
         ' write fails.
         mycallerLabelColumn.dgvMainTemplate.Rows(CurrentMainGridRow).Cells(2).Value = txtLabelColumnHeader.Text
@@ -540,7 +540,7 @@ AnErrorHasOccured:
         ' With no definition path there is nothing to load, and the grid stays empty.
         If Trim(DefinitionFile) = "" Then GoTo exitheremson
         If Not File.Exists(DefinitionFile) Then
-            DefinitionFile = "C:\BugCAD\Definitions\Default " & CurrentHeader & ".CRV"
+            DefinitionFile = DefinitionsFolder & "Default " & CurrentHeader & ".CRV"
         End If
         ' In AutoRunMode, or when neither the well file nor the "Default <header>.CRV" file
         ' exists, the grid is built from the data file and colored, and no definition file is
@@ -963,11 +963,11 @@ AnErrorHasOccured:
 
 
         On Error GoTo AnErrorHasOccured
-        Process.Start("notepad.exe", "C:\BugCAD\Chronostrat\Age Event Color Lookup.txt")
+        Process.Start("notepad.exe", ChronostratFolder & "Age Event Color Lookup.txt")
         Exit Sub
 AnErrorHasOccured:
         FileClose()
-        MsgBox("Error opening or reading " & "C:\BugCAD\Chronostrat\Age Event Color Lookup.txt" & " -  " & Err.Number & ErrorToString(Err.Number))
+        MsgBox("Error opening or reading " & ChronostratFolder & "Age Event Color Lookup.txt" & " -  " & Err.Number & ErrorToString(Err.Number))
         Exit Sub
     End Sub
     Private Sub txtLabelColumnColumnWidth_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtLabelColumnWidth.TextChanged

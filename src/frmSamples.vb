@@ -149,8 +149,8 @@ L0:
         CurveHeader = Trim(txtHeader.Text)
         If CurveHeader = "" Then Exit Sub
         If Not System.IO.File.Exists(DefinitionFile) Then
-            If Not System.IO.File.Exists("C:\BugCAD\Definitions\Default Sample Depths.crv") Then Exit Sub
-            DefinitionFile = "C:\BugCAD\Definitions\Default Sample Depths.crv"
+            If Not System.IO.File.Exists(DefinitionsFolder & "Default Sample Depths.crv") Then Exit Sub
+            DefinitionFile = DefinitionsFolder & "Default Sample Depths.crv"
         End If
 
         ' Open file for reading.
@@ -226,7 +226,7 @@ L17:
         If DefaultDataFolder <> "" Then
             OpenFileDialog1.InitialDirectory = DefaultDataFolder
         Else
-            OpenFileDialog1.InitialDirectory = "C:\BugCAD\Data\"
+            OpenFileDialog1.InitialDirectory = DataFolder
         End If
         OpenFileDialog1.ShowDialog()
         txtSourceFile.Text = OpenFileDialog1.FileName
@@ -277,7 +277,7 @@ L0:
         WellPrefix = System.IO.Path.GetFileName(DataSourceFile)
         IInstr = InStr(WellPrefix, ".")
         WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-        DefinitionFile = "C:\BugCAD\Definitions\" & WellPrefix & " Sample Depths.CRV"
+        DefinitionFile = DefinitionsFolder & WellPrefix & " Sample Depths.CRV"
 
         Dim writer As New System.IO.StreamWriter(DefinitionFile)
         writer.WriteLine("[X coordinate]")
@@ -303,7 +303,7 @@ L0:
         writer.Close()
         ' Overwrites the shared default so that wells without their own file pick up these
         ' settings.
-        If chkSaveAsDefaultSamples.Checked = True Then System.IO.File.Copy(DefinitionFile, "C:\BugCAD\Definitions\Default Sample Depths.crv", True)
+        If chkSaveAsDefaultSamples.Checked = True Then System.IO.File.Copy(DefinitionFile, DefinitionsFolder & "Default Sample Depths.crv", True)
         Exit Sub
 L0:
         If writer IsNot Nothing Then writer.Close()

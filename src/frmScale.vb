@@ -451,7 +451,7 @@ Err_Handler:
         If DefinitionFile = "" Then Exit Sub
         ' The default file has a fixed path and is overwritten each time. It has no feet or meters
         ' entry.
-        isScaleAttributes = New System.IO.StreamWriter("C:\BugCAD\Definitions\Default Scale.CRV")
+        isScaleAttributes = New System.IO.StreamWriter(DefinitionsFolder & "Default Scale.CRV")
         isScaleAttributes.WriteLine("[txtShiftWellValue]")
         isScaleAttributes.WriteLine(txtShiftWellValue.Text)
         isScaleAttributes.WriteLine("[X coordinate]")
@@ -607,7 +607,7 @@ Err_Handler:
         OpenFileDialog1.DefaultExt = CurrentBrowserExtension
         OpenFileDialog1.Filter = "ElnoNia Data Files (*.BWD)|*.bwd|ElnoNia Data Files (*.DEN)|*.den|ElnoNia DEF Files (*.DEF)|*.def|LAS Files (*.LAS)|*.las|Comma Delimited (*.CSV)|*.csv"
         OpenFileDialog1.FileName = Nothing
-        If DefaultDataFolder <> "" Then OpenFileDialog1.InitialDirectory = DefaultDataFolder Else OpenFileDialog1.InitialDirectory = "C:\BugCAD\Data\"
+        If DefaultDataFolder <> "" Then OpenFileDialog1.InitialDirectory = DefaultDataFolder Else OpenFileDialog1.InitialDirectory = DataFolder
         OpenFileDialog1.ShowDialog()
         txtSourceFile.Text = OpenFileDialog1.FileName
         DataSourceFile = OpenFileDialog1.FileName
@@ -618,7 +618,7 @@ Err_Handler:
         IInstr = InStr(WellPrefix, ".")
         If IInstr = 0 Then Exit Sub
         WellPrefix = WellPrefix.Substring(0, IInstr - 1)
-        DefinitionFile = "C:\BugCAD\Definitions\" + WellPrefix + " Scale.CRV"
+        DefinitionFile = DefinitionsFolder + WellPrefix + " Scale.CRV"
         DefaultDataFolder = Path.GetDirectoryName(OpenFileDialog1.FileName)
         ' A newly chosen file always starts in automatic mode, so GetScale sets the limits from
         ' the data rounded to hundreds.

@@ -15,7 +15,7 @@ Friend Class frmSpacer
         Dim myRecord As String
         Dim myFile As System.IO.StreamWriter
 
-        myFile = New System.IO.StreamWriter("C:\BugCAD\Definitions\" & CurveHeader & ".crv")
+        myFile = New System.IO.StreamWriter(DefinitionsFolder & CurveHeader & ".crv")
 
         myFile.WriteLine("[Spacer Distance]")
         myRecord = txtSpacerSize.Text
@@ -29,9 +29,9 @@ Friend Class frmSpacer
     Sub ReadSpacerAttributes()
         Dim myLine As String
         Dim myFile As System.IO.StreamReader
-        If Not File.Exists("C:\BugCAD\Definitions\Spacer.crv") Then Exit Sub
+        If Not File.Exists(DefinitionsFolder & "Spacer.crv") Then Exit Sub
         On Error GoTo ErrHandler
-        myFile = New System.IO.StreamReader("C:\BugCAD\Definitions\Spacer.crv")
+        myFile = New System.IO.StreamReader(DefinitionsFolder & "Spacer.crv")
 
         ' Each line overwrites the box, so only the last line counts; the "[Spacer Distance]"
         ' header is replaced by the value after it.

@@ -27,11 +27,11 @@ Partial Friend Class frmStandardCurve
 
         ' If there is no definition file, the method returns and the form keeps its current
         ' settings.
-        If System.IO.File.Exists("C:\BugCAD\Definitions\" & CurveHeader & ".crv") = False Then
+        If System.IO.File.Exists(DefinitionsFolder & CurveHeader & ".crv") = False Then
             Exit Sub
         End If
 
-        Dim objReader As New System.IO.StreamReader("C:\BugCAD\Definitions\" & CurveHeader & ".crv")
+        Dim objReader As New System.IO.StreamReader(DefinitionsFolder & CurveHeader & ".crv")
 
         Do While objReader.Peek() <> -1
 
@@ -307,7 +307,7 @@ BugErrorHandler:
         If DefaultDataFolder <> "" Then
             OpenFileDialog1.InitialDirectory = DefaultDataFolder
         Else
-            OpenFileDialog1.InitialDirectory = "C:\BugCAD\Data\"
+            OpenFileDialog1.InitialDirectory = DataFolder
         End If
 
         OpenFileDialog1.ShowDialog()

@@ -367,7 +367,7 @@ DataFileErr:
         ' The header text becomes the file name, so an existing file with that header is
         ' overwritten. A header with characters not allowed in a path sends control to
         ' CurveAttError.
-        Dim tw As New System.IO.StreamWriter("C:\BugCAD\Definitions\" & CurveHeader & ".crv")
+        Dim tw As New System.IO.StreamWriter(DefinitionsFolder & CurveHeader & ".crv")
         tw.WriteLine("[X coordinate]")
         tw.WriteLine("")
 

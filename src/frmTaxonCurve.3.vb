@@ -13,8 +13,8 @@ Partial Class frmTaxonCurve
     Public Sub ReadDefaultCurveAttribs()
         Dim TxtLine As String
         ' If the file is absent, every control keeps its current value.
-        If File.Exists("C:\BugCAD\Taxon Definitions\Default Taxon.crv") Then
-            Dim FileIn As New StreamReader("C:\BugCAD\Taxon Definitions\Default Taxon.crv")
+        If File.Exists(TaxonDefinitionsFolder & "Default Taxon.crv") Then
+            Dim FileIn As New StreamReader(TaxonDefinitionsFolder & "Default Taxon.crv")
             ' Peek returns -1 at end of file, which ends the scan after the last line.
             Do While FileIn.Peek <> -1
                 TxtLine = FileIn.ReadLine

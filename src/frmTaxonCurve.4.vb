@@ -19,11 +19,11 @@ Partial Friend Class frmTaxonCurve
         Module1.CurveHeader = Trim(cmbExistingCurves.Text)
 
         ' First look for curve definition based on taxon name in the Taxon Definitions folder
-        If System.IO.File.Exists("C:\BugCAD\Taxon Definitions\" & CurveHeader & ".crv") = True Then
-            Module1.DefinitionFile = "C:\BugCAD\Taxon Definitions\" & CurveHeader & ".crv"
+        If System.IO.File.Exists(TaxonDefinitionsFolder & CurveHeader & ".crv") = True Then
+            Module1.DefinitionFile = TaxonDefinitionsFolder & CurveHeader & ".crv"
         Else    ' Default to Default Taxon curve definition
-            If System.IO.File.Exists("C:\BugCAD\Taxon Definitions\Default Taxon.crv") = True Then
-                Module1.DefinitionFile = "C:\BugCAD\Taxon Definitions\Default Taxon.crv"
+            If System.IO.File.Exists(TaxonDefinitionsFolder & "Default Taxon.crv") = True Then
+                Module1.DefinitionFile = TaxonDefinitionsFolder & "Default Taxon.crv"
             Else    ' Bail out
                 ' Neither file exists: return quietly with no message.
                 Exit Sub
@@ -239,7 +239,7 @@ OpenError:
         If Module1.CurveHeader = "" Then Exit Sub
 
         'Instantiate new StreamWriter object and specify file
-        MyFileWriter = New StreamWriter("C:\BugCAD\Taxon Definitions\Default Taxon.crv")
+        MyFileWriter = New StreamWriter(TaxonDefinitionsFolder & "Default Taxon.crv")
         ' Any existing default file is replaced in full.
         MyFileWriter.WriteLine("[X coordinate]")
         MyFileWriter.WriteLine(txtXCoord.Text)
@@ -325,7 +325,7 @@ WriteError:
         If Module1.CurveHeader = "" Then Exit Sub
 
         'Instantiate new StreamWriter object and specify file
-        MyFileWriter = New StreamWriter("C:\BugCAD\Taxon Definitions\" & CurveHeader & ".crv")
+        MyFileWriter = New StreamWriter(TaxonDefinitionsFolder & CurveHeader & ".crv")
         ' A header with quotes or slashes fails when the file is opened and ends up in WriteError.
         MyFileWriter.WriteLine("[X coordinate]")
         MyFileWriter.WriteLine(txtXCoord.Text)

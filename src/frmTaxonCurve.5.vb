@@ -23,7 +23,7 @@ Partial Friend Class frmTaxonCurve
         'First Get Existing Taxon Definitions Array
         'Set up existing definitions array
         Dim FullDefinition As StreamReader
-        FullDefinition = New StreamReader("C:\BugCAD\Taxon Definitions\Taxon Definitions.CSV")
+        FullDefinition = New StreamReader(TaxonDefinitionsFolder & "Taxon Definitions.CSV")
         ArrayRow = 0
         While FullDefinition.Peek <> -1
             sAryLine = FullDefinition.ReadLine().Split(",")
@@ -97,7 +97,7 @@ Partial Friend Class frmTaxonCurve
         Next
 
         ' Now rewrite all rows of data from the matrix to CSV.
-        WriteToFile = New StreamWriter("C:\BugCAD\Taxon Definitions\Taxon Definitions.CSV")
+        WriteToFile = New StreamWriter(TaxonDefinitionsFolder & "Taxon Definitions.CSV")
         For ArrayRow = 0 To NumExistingTaxa ' in here we write all the rows one at a time with their comma seperated colums.
             ArrayCol = 0  ' ArrayCol = loop counter for comma columns
             Do
@@ -116,7 +116,7 @@ Partial Friend Class frmTaxonCurve
         OutRow = lstTaxaInGroup.Items.Count
         ' A .grp file is written only when the group holds more than one taxon.
         If OutRow > 1 Then
-            WriteToFile = New StreamWriter("C:\BugCAD\Taxon Definitions\" & Trim(CurrentHeader) & ".grp")
+            WriteToFile = New StreamWriter(TaxonDefinitionsFolder & Trim(CurrentHeader) & ".grp")
             For ArrayCol = 0 To OutRow - 1
                 WriteToFile.WriteLine(lstTaxaInGroup.Items(ArrayCol))
             Next
@@ -147,8 +147,8 @@ ErrCSVwrite:
         CurveHeader = Trim(cmbExistingCurves.Text)
         If Trim(CurveHeader) = "" Then Exit Sub
 
-        If System.IO.File.Exists("C:\BugCAD\Taxon Definitions\" & CurveHeader & ".grp") Then
-            Dim myReadTaxon As New StreamReader("C:\BugCAD\Taxon Definitions\" & CurveHeader & ".grp")
+        If System.IO.File.Exists(TaxonDefinitionsFolder & CurveHeader & ".grp") Then
+            Dim myReadTaxon As New StreamReader(TaxonDefinitionsFolder & CurveHeader & ".grp")
             ' The list is cleared only when a .grp file exists; otherwise it keeps its previous
             ' taxa.
             lstTaxaInGroup.Items.Clear()    ' clears group list as we add each line of the array
@@ -158,7 +158,7 @@ ErrCSVwrite:
             Loop
             myReadTaxon.Close()
         End If
-        CSVreader = New StreamReader("C:\BugCAD\Taxon Definitions\Taxon Definitions.CSV")
+        CSVreader = New StreamReader(TaxonDefinitionsFolder & "Taxon Definitions.CSV")
         Do While CSVreader.Peek <> -1
             LineRead = CSVreader.ReadLine
             strAryWords = LineRead.Split(",")
@@ -229,11 +229,11 @@ ErrReadCSVdefinition: MsgBox(Err.Number & " - In Read CSV Definitions row: " & N
 	Private Sub cmdBrowse_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdBrowse.Click
 		LastDepth = 0
 		On Error GoTo ComDlgError1
-		OpenFileDialog1.FileName = "C:\BugCAD\data\*.bwd"
+		OpenFileDialog1.FileName = DataFolder & "*.bwd"
 		OpenFileDialog1.DefaultExt = ".den"
 		OpenFileDialog1.Filter = "ElnoNia Data (*.BWD)|*.bwd|ElnoNia Data (*.DEN)|*.den|ElnoNia Data (*.DEF)|*.def|Comma Delimited (*.CSV)|*.csv"
 		OpenFileDialog1.FileName = vbNullString
-		If DefaultDataFolder <> "" Then OpenFileDialog1.InitialDirectory = DefaultDataFolder Else OpenFileDialog1.InitialDirectory = "C:\BugCAD\Data\"
+		If DefaultDataFolder <> "" Then OpenFileDialog1.InitialDirectory = DefaultDataFolder Else OpenFileDialog1.InitialDirectory = DataFolder
 		OpenFileDialog1.ShowDialog()
 		txtSourceFile.Text = OpenFileDialog1.FileName
 		DataSourceFile = OpenFileDialog1.FileName
@@ -477,7 +477,7 @@ ErrCSVGetData: MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 	    Dim strAryWords() As String
 	    Dim AllTaxaFromDefs As StreamReader
 	    'Set up existing definitions array
-	    AllTaxaFromDefs = New StreamReader("C:\BugCAD\Taxon Definitions\Taxon Definitions.CSV")
+	    AllTaxaFromDefs = New StreamReader(TaxonDefinitionsFolder & "Taxon Definitions.CSV")
 	    On Error GoTo ErrLoadExistingCurvList
 	    cmbExistingCurves.Items.Clear()
 	    Do While AllTaxaFromDefs.Peek <> -1

@@ -4,7 +4,7 @@ Public Class ProgramTests
         Dim data = Path.Combine(Path.GetTempPath(), "W1.BWD")
         File.WriteAllText(data, "@4150-4160" & vbCrLf & "." & vbCrLf & "@4440-4450" & vbCrLf & "." & vbCrLf & "...")
         Dim rowType As String = Nothing
-        Dim shown = Ui.Run(Sub()
+        Ui.Run(Sub()
                                AddHandler Ui.Forms.FrmBugCAD.Shown, Sub()
                                             Dim main = Ui.Forms.FrmBugCAD
                                             rowType = main.dgvMainTemplate.Rows(0).Cells(1).Value
@@ -17,7 +17,6 @@ Public Class ProgramTests
         Assert.Equal("Scale", rowType)
         Assert.Contains("[Scale]", Ui.Output)
         Assert.Contains("4200 at 0.4, -1", Ui.Output)
-        Assert.Contains("Path not found", shown(0))
     End Sub
 
     <Fact>

@@ -15,8 +15,26 @@ Module Ui
 
     Public Output As String
 
+    ''' <summary>A fresh copy of the repository's BugCAD folder, where BUGCAD_FOLDER points.</summary>
+    Public ReadOnly Folder As String = CopyOfBugCADFolder()
+
+    Function CopyOfBugCADFolder() As String
+        Dim copy = Path.Combine(Path.GetTempPath(), "BugCAD-" & Guid.NewGuid().ToString("N"))
+        FileIO.FileSystem.CopyDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "BugCAD"), copy)
+        Environment.SetEnvironmentVariable("BUGCAD_FOLDER", copy)
+        Return copy & Path.DirectorySeparatorChar
+    End Function
+
+    ''' <summary>Writes a data file into the BugCAD folder's Data and gives its path.</summary>
+    Function DataFile(name As String, ParamArray lines As String()) As String
+        Dim file = Path.Combine(Folder, "Data", name)
+        IO.File.WriteAllText(file, String.Join(vbCrLf, lines) & vbCrLf)
+        Return file
+    End Function
+
     Function Run(body As Action) As List(Of String)
         Dim shown As New List(Of String)
+        Environment.SetEnvironmentVariable("BUGCAD_FOLDER", Folder)
         Dim drawn As New StringWriter, console = System.Console.Out
         System.Console.SetOut(drawn)
         Dim failure As Exception = Nothing
