@@ -159,6 +159,8 @@ ErrHandler:
 
 	Private Sub cmdDrawBiostrat_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDrawBiostrat.Click
 		DrawBiostrat()
+		EntityType = "Biostrat"
+		myCallerBiostrat.doSmth1.Invoke()
 	End Sub
 
 	Private Sub cmdLastX_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdLastX.Click

@@ -326,6 +326,7 @@ L0:
                 DataSourceFile = Trim(dgvMainTemplate.Rows.Item(CurrentRow).Cells(3).Value)
                 WellPrefix = Path.GetFileName(DataSourceFile)
                 IInstr = InStr(WellPrefix, ".")
+                If IInstr = 0 Then Exit Sub
                 WellPrefix = WellPrefix.Substring(0, IInstr - 1)
                 If Trim(lc.txtBW_AgeZoneSource.Text) = "" Then
                     lc.txtBW_AgeZoneSource.Text = DataSourceFile
@@ -385,6 +386,7 @@ L0:
 
                     Case "Scale"
                         EntityType = "Scale"
+                        DataSourceFile = dgvMainTemplate.Rows.Item(i).Cells(3).Value
                         ' Looks forward from this Scale row for an Individual Frame row that comes
                         ' before any blank header. If found, its frame attributes are loaded
                         ' before the scale is drawn.
@@ -406,7 +408,6 @@ L0:
                         Dim sc As frmScale = New frmScale()
                         sc.mycallerScale = Me
                         sc.txtHeader.Text = Trim(CurrentHeader)
-                        DataSourceFile = dgvMainTemplate.Rows.Item(i).Cells(3).Value
                         'For the scale that comes before the first well defined, a scale DataSourceFile exists even though defined for a later well.
                         WellPrefix = Path.GetFileName(DataSourceFile)
                         IInstr = InStr(WellPrefix, ".")
@@ -421,8 +422,7 @@ L0:
                         sc.ReadScaleAttributes()
                         sc.GetScale()
                         sc.DrawScaleNow()
-                        ' doSmth1 runs after every drawn column except a Spacer and the overall
-                        ' frame.
+                        ' doSmth1 runs after every drawn column except a Spacer.
                         doSmth1.Invoke()
 
                     Case "Sample Depths"
@@ -430,6 +430,7 @@ L0:
                         EntityType = "Sample Depths"
                         Dim sm As frmSamples = New frmSamples()
                         sm.myCallerSamples = Me
+                        CurrentHeader = Trim(dgvMainTemplate.Rows.Item(i).Cells(2).Value)
                         sm.txtHeader.Text = CurrentHeader
                         DataSourceFile = dgvMainTemplate.Rows.Item(i).Cells(3).Value
                         sm.txtSourceFile.Text = DataSourceFile
@@ -495,6 +496,7 @@ L0:
                         DataSourceFile = Trim(dgvMainTemplate.Rows.Item(i).Cells(3).Value)
                         RotateHeader = False
                         bs.ReadBiostratAttributes()
+                        bs.txtHeader.Text = CurrentHeader
                         Call bs.DrawBiostrat()
                         EntityType = "Biostrat"
                         doSmth1.Invoke()
@@ -512,6 +514,8 @@ L0:
                             If Not File.Exists(DefinitionFile) Then DefinitionFile = DefinitionsFolder & "Default O_Frame.crv"
                             fr.GetOverallFrameAttribs()
                             fr.cmdDrawOverall_Click(Nothing, New EventArgs())
+                            EntityType = "Overall Frame"
+                            doSmth1.Invoke()
                         Else
                             ' The individual frame reads no source cell of its own. WellPrefix
                             ' comes from DataSourceFile as it was left by the last row that set
@@ -525,6 +529,7 @@ L0:
                             If Not File.Exists(DefinitionFile) Then DefinitionFile = DefinitionsFolder & "Default I_Frame.crv"
                             'Get the Framing attributes  Scale.DataSourceFile, Scale.AutoTopScale, .AutoBottomScale, .LengthAboveTop, .LengthBelowBottom
                             fr.GetIndividualFrameAttribs()
+                            fr.DrawBigFrame()
                             EntityType = "Framing"
                             doSmth1.Invoke()
                         End If
@@ -555,12 +560,15 @@ L0:
                         DefinitionFile = DefinitionsFolder & WellPrefix & " Well Header.CRV"
                         If Not File.Exists(DefinitionFile) Then
                             DefinitionFile = DefinitionsFolder & "Default Well Header.CRV"
-                            ' With no per-well header file, the default file is used and the
-                            ' header text is set to the well prefix.
-                            he.txtBigWellHeader.Text = WellPrefix
                         End If
                         he.txtSourceFile.Text = DataSourceFile
                         he.ReadHeaderAttributes()
+                        ' With no per-well header file, the default file is used and the
+                        ' header text is set to the well prefix.
+                        If DefinitionFile = DefinitionsFolder & "Default Well Header.CRV" Then
+                            he.txtBigWellHeader.Text = WellPrefix
+                            MainWellHeaderCaption = WellPrefix
+                        End If
                         EntityType = "Well Header Info"
                         doSmth1.Invoke()
 
@@ -573,6 +581,7 @@ L0:
                         DataSourceFile = Trim(dgvMainTemplate.Rows.Item(i).Cells(3).Value)
                         WellPrefix = Path.GetFileName(DataSourceFile)
                         IInstr = InStr(WellPrefix, ".")
+                        If IInstr = 0 Then Exit For
                         WellPrefix = WellPrefix.Substring(0, IInstr - 1)
                         DefinitionFile = DefinitionsFolder & WellPrefix & " " & CurrentHeader & ".CRV"
                         ' The Label Boxes default file is named after the header, so header "Ages"

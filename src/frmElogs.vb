@@ -116,6 +116,8 @@ ErrHandler:     'user pressed the Cancel button
 
     Private Sub cmdDrawElogNow_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDrawElogNow.Click
 		DrawElog()
+		EntityType = "Abundance Column"
+		mycallerElogs.doSmth1.Invoke()
 	End Sub
 
     Private Sub cmdLastX_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdLastX.Click

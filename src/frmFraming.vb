@@ -44,10 +44,12 @@ ErrHand:
     txtTier3HeaderBox.Text = CStr(Tier3BoxHt)
 
 
+    LeftEdge = CurrentWellLeftEdge
     RightEdge = XOffset
     MaxXcoord = XOffset
-    ' Only wells 1 to 5 have edge slots; any other count records no edges.
-    Select Case NumWellsDrawn
+    ' Only wells 1 to 5 have edge slots; any other count records no edges. Each Spacer before
+    ' this well has counted one well drawn.
+    Select Case NumWellsDrawn + 1
       Case 1
         Well_1_LeftEdge = LeftEdge
         Well_1_RightEdge = RightEdge
@@ -122,7 +124,7 @@ ErrHand:
             ".  Make sure that you have a file named  " & DefinitionsFolder & "CompanyLogo.jpg")
   End Sub
 
-  Public Sub cmdDrawOverall_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+  Public Sub cmdDrawOverall_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDrawOverall.Click
 
     Dim ret(2), tmpOverallLineWeight As Double
     Dim tmpOverallLineColor As Short

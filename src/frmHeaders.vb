@@ -72,6 +72,7 @@ PROC_ERR:
         If Not System.IO.File.Exists(DataSourceFile) Then
             Exit Sub
         End If
+		Array.Clear(WellHeaderInfo, 0, WellHeaderInfo.Length)
 
 		If txtBigWellHeader.Text = "" Then
 			txtBigWellHeader.Text = WellPrefix

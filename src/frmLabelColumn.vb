@@ -946,6 +946,8 @@ AnErrorHasOccured:
     End Sub
     Private Sub cmdLabelColumn_Click(sender As System.Object, e As System.EventArgs) Handles cmdLabelColumn.Click
         DrawLabelColumn()
+        EntityType = "Label Boxes"
+        mycallerLabelColumn.doSmth1.Invoke()
     End Sub
     Private Sub cmdViewBugWareFile_Click(sender As System.Object, e As System.EventArgs) Handles cmdViewBugWareFile.Click
         On Error GoTo AnErrorHasOccured

@@ -312,6 +312,8 @@ L0:
 
     Private Sub cmdDrawSamplesNow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDrawSamplesNow.Click
         DrawSamplesNow()
+        EntityType = "Sample Depths"
+        myCallerSamples.doSmth1.Invoke()
     End Sub
     Private Sub txtSampleDepthHeaderSize_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSampleDepthHeaderSize.TextChanged
         HeaderFontSize = Val(txtSampleDepthHeaderSize.Text)

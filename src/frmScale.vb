@@ -418,6 +418,8 @@ Err_Handler:
         ' The text height is read from the box so drawing uses what is currently typed.
         CurrentTextHeight = Val(txtScaleFontSize.Text)
         DrawScaleNow()
+        EntityType = "Scale"
+        mycallerScale.doSmth1.Invoke()
     End Sub
 
   

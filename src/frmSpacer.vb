@@ -54,7 +54,7 @@ ErrHandler:
 
     '==================================================================================
 
-    Sub AddSpacerNow()
+    Sub AddSpacerNow() Handles cmdDrawNow.Click
         WellSpacer = txtSpacerSize.Text
         ' Val reads only the leading number: "2.5 in" adds 2.5, and text with no number adds 0,
         ' leaving the offset unchanged.

@@ -362,7 +362,8 @@ BugErrorHandler:
     Private Sub cmdDrawCurveNow_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDrawCurveNow.Click
 
         DrawCurveNow()
-
+        EntityType = "Abundance Column"
+        mycallerStandardCurve.doSmth1.Invoke()
     End Sub
 
 

@@ -470,6 +470,8 @@ ErrCSVGetData: MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 
 	Private Sub cmdDrawCurveNow_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDrawCurveNow.Click
 		Call DrawCurveNow
+		EntityType = "Abundance Column"
+		mycallerTaxonCurve.doSmth1.Invoke()
 	End Sub
 		
 	Public Sub LoadExistingCurves()
