@@ -53,6 +53,7 @@ ErrHandler:
 		If MultSamp = 0 Then MultSamp = 1
 
 		CurrentHeader = txtHeader.Text
+		CurrentTextColorIndex = CInt(VB.Val(txtBiostratTextColor.Text))
 
 		' Widths under 0.5 are treated as unset and replaced with 3.
 		If CurrentColumnWidth < 0.5 Then CurrentColumnWidth = 3
@@ -95,7 +96,7 @@ ErrHandler:
 
 						' TextTop keeps its value for later lines of this marker once it is set.
 						If TextTop <> "" Then 'Biostrat data found; array contains biostrat tops or data to read from secondary text file
-							XPt(BiostratArray_Count) = ColumnOffset + 0.1 'Put text just to right of column centerline
+							XPt(BiostratArray_Count) = XOffset + 0.1 'Put text just to right of column centerline
 
 							If DoTVD = True Then
 								' Linear interpolation between survey stations. E.g. MDSrv 1000
@@ -119,8 +120,9 @@ ErrHandler:
 										Yval = ((TVDInterp * MultSamp - MinDepth) * -0.01 * MultVert) - ShiftWellValue
 										RotateHeader = False
 										JustifyMode = "Left"
-										CurrentHeader = tempbio
-										CurrentTextColorIndex = CInt(VB.Val(txtBiostratTextColor.Text))
+										YPt(BiostratArray_Count) = Yval
+										BiostratArray(BiostratArray_Count) = tempbio
+										BiostratArray_Count = BiostratArray_Count + 1
 										' Leaves the inner loop at the first matching survey
 										' interval and resumes scanning for the next "@" marker.
 										GoTo exitsub
@@ -251,7 +253,7 @@ ErrHandler:
 
 		On Error GoTo ErrHandler
 
-		DefinitionFile = DefinitionsFolder & "Default " & CurveHeader & " Biostrat.CRV"
+		DefinitionFile = DefinitionsFolder & "Default Biostrat.CRV"
 
 		Dim myDefaultFile As New System.IO.StreamWriter(DefinitionFile)
 

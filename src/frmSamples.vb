@@ -40,11 +40,11 @@ Friend Class frmSamples
             For IInstr = 1 To myU
                 Zline = Split(ZLines(IInstr), ",")
                 If Trim(Zline(0)) = "" Then Exit For
-                ' CSV depths always go into the feet array, whatever SourceIsFeetOrMeters says.
-                Samples_Feet(IInstr - 1) = Zline(0)
-                cmbSampleList.Items.Add(CStr(Samples_Feet(IInstr - 1)))
+                ' CSV depths go into the array that SourceIsFeetOrMeters names.
+                If SourceIsFeetOrMeters = "FEET" Then Samples_Feet(IInstr - 1) = Zline(0) Else Samples_Meters(IInstr - 1) = Zline(0)
+                cmbSampleList.Items.Add(CStr(Val(Zline(0))))
             Next
-            NumSamp = UBound(ZLines)
+            NumSamp = IInstr - 1
         ElseIf CurrentExtension = ".DEF" Or CurrentExtension = ".DEN" Or CurrentExtension = ".BWD" Then
             ' Open file for reading.
 

@@ -19,9 +19,8 @@ Public Class frmScale
             txtLastOnScale.Text = MaxScale
             txtFirstOnScale.Text = MinScale
         End If
-        WellPrefix = DataSourceFile
-        ' This runs on the full path, so the first dot anywhere in the path, including in a folder
-        ' name, ends the prefix.
+        ' The prefix is the file name up to its first dot, as everywhere else.
+        WellPrefix = Path.GetFileName(DataSourceFile)
         IInstr = InStr(WellPrefix, ".")
         If IInstr = 0 Then Exit Sub
         WellPrefix = WellPrefix.Substring(0, IInstr - 1)
@@ -189,14 +188,10 @@ Public Class frmScale
         txtFirstSample.Text = MinDepth
         ' The top of the range is never shallower than the first scale value.
         If MinDepth <= Val(txtFirstOnScale.Text) Then MinDepth = Val(txtFirstOnScale.Text)
-        ' Y runs negative going down the sheet. With MaxDepth 5000, MinScale 4000 and MultVert 1,
-        ' this is -10 - 0.2 = -10.2. MaxYCoord keeps the most negative value seen.
-        TempMaxY = ((MaxDepth - MinScale) * -0.01 * MultVert) - 0.2
-        If TempMaxY < MaxYCoord Then MaxYCoord = TempMaxY 'maxycoord is for setting managed drafting extents
-        'extents for the code view window is taken care of within the drawgurro under the qType = "lod" portion
+        ' The top is rounded down and the bottom up to the hundred, so the scale covers the data.
         If AutoVerticleScale = True Then
             txtFirstOnScale.Text = (Int(MinDepth * 0.01)) * 100
-            txtLastOnScale.Text = (Int(LastDepth * 0.01)) * 100
+            txtLastOnScale.Text = -(Int(-LastDepth * 0.01)) * 100
         End If
         ' From here on, the depth pair and the scale pair both equal the two limit boxes, and
         ' drawing reads these globals.
@@ -204,6 +199,11 @@ Public Class frmScale
         MaxDepth = Val(txtLastOnScale.Text)
         MaxScale = Val(txtLastOnScale.Text)
         MinScale = Val(txtFirstOnScale.Text)
+        ' Y runs negative going down the sheet. With MaxDepth 5000, MinScale 4000 and MultVert 1,
+        ' this is -10 - 0.2 = -10.2. MaxYCoord keeps the most negative value seen.
+        TempMaxY = ((MaxDepth - MinScale) * -0.01 * MultVert) - 0.2
+        If TempMaxY < MaxYCoord Then MaxYCoord = TempMaxY 'maxycoord is for setting managed drafting extents
+        'extents for the code view window is taken care of within the drawgurro under the qType = "lod" portion
         Exit Sub
 Err_Handler:
         MsgBox("Error in GetScale sub" + DataSourceFile + ".  " + Err.Number.ToString + " - " + Err.Description)

@@ -10,14 +10,14 @@ Public Class DrawChartTests
 
     <Fact>
     Sub TwoWellTemplateHandsEveryColumnWithItsOwnWellsValues()
-        Dim w1 = Ui.DataFile("W1.BWD", "@4150-4160", "!Top A", ".", "@4450-4480", ".", "...")
-        Dim w2 = Ui.DataFile("W2.BWD", "Well two", "@5150-5160", "!Top B", ".", "...")
+        Dim w1 = Ui.DataFile("D1.BWD", "@4150-4160", "!Top A", ".", "@4450-4480", ".", "...")
+        Dim w2 = Ui.DataFile("D2.BWD", "Well two", "@5150-5160", "!Top B", ".", "...")
         Dim handed As New List(Of String)
         Ui.Run(Sub()
-                   Define("W1 I_Frame.CRV", "[txtTier1HeaderBox]", "3", "[txtTier3HeaderBox]", "2")
-                   Define("W2 I_Frame.CRV", "[txtTier1HeaderBox]", "1", "[txtTier3HeaderBox]", "1")
-                   Define("W1 Tops.CRV", "[X coordinate]", "2")
-                   Define("W2 Tops.CRV", "[X coordinate]", "6")
+                   Define("D1 I_Frame.CRV", "[txtTier1HeaderBox]", "3", "[txtTier3HeaderBox]", "2")
+                   Define("D2 I_Frame.CRV", "[txtTier1HeaderBox]", "1", "[txtTier3HeaderBox]", "1")
+                   Define("D1 Tops.CRV", "[X coordinate]", "2")
+                   Define("D2 Tops.CRV", "[X coordinate]", "6")
                    Define("Spacer.crv", "[Spacer Distance]", "1")
                    Define("Default Well Header.CRV", "[Big Well Header]", "Another Well")
                    NumWellsDrawn = 0
@@ -46,7 +46,7 @@ Public Class DrawChartTests
         Assert.Contains("|1|3|3|", handed(7))
         Assert.Equal(3, Well_2_LeftEdge)
         Assert.True(CDbl(handed(8).Split("|"c)(4)) > 0)
-        Assert.EndsWith("|W2", handed(9))
+        Assert.EndsWith("|D2", handed(9))
     End Sub
 
     <Fact>
