@@ -55,8 +55,8 @@ Partial Class frmTaxonCurve
 
     Sub BWorCSVframe()
 
-        ' This comparison is case-sensitive, so ".csv" in lowercase takes the other branch.
-        If CurrentExtension = ".CSV" Then
+        ' The extension is compared upper-cased, so ".csv" also shows the CSV frame.
+        If UCase(CurrentExtension) = ".CSV" Then
             'automatically show the CSV Frame
             cmbExistingCurves.Visible = False
             fraBugWareSource.Visible = False

@@ -118,11 +118,13 @@ GotoNextDo:
                     ' A blank line keeps whatever color string the module already held, possibly
                     ' from an earlier curve.
                     If LineIn <> "" Then Module1.BugCAD_Color_Saved_To_Txt = LineIn
+                    ' The box keeps the stored form, as the CSV row holds it, so applying again
+                    ' writes no commas into that row.
+                    txtCurveFillColor.Text = Module1.BugCAD_Color_Saved_To_Txt
                     ' Underscores are stored in place of commas. For example, "0_128_255" becomes
                     ' "0,128,255", which ColorConverter reads as an RGB color. Text it cannot
                     ' parse raises an error and ends the read.
                     Module1.BugCAD_Color_Saved_To_Txt = BugCAD_Color_Saved_To_Txt.Replace("_", ",")
-                    txtCurveFillColor.Text = Module1.BugCAD_Color_Saved_To_Txt
 
                     Module1.BugCAD_Color = MyColor.ConvertFromString(Module1.BugCAD_Color_Saved_To_Txt)
 
@@ -263,7 +265,7 @@ OpenError:
         MyFileWriter.WriteLine(optMultLogBy.Checked)
         MyFileWriter.WriteLine("[txtMultLogBy]")
         MyFileWriter.WriteLine(txtMultLogBy.Text)
-        MyFileWriter.WriteLine("[txtCurveColor]")
+        MyFileWriter.WriteLine("[txtCurveFillColor]")
         MyFileWriter.WriteLine(txtCurveFillColor.Text)
         MyFileWriter.WriteLine("[txtBackColor]")
         MyFileWriter.WriteLine(txtBackColor.Text)

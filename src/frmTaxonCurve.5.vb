@@ -81,6 +81,7 @@ Partial Friend Class frmTaxonCurve
                 Else
                     DataMatrix(ArrayCol + 1, 3) = "HISTOGRAM"
                 End If
+                Module1.BugCAD_Color_Saved_To_Txt = txtCurveFillColor.Text
                 DataMatrix(ArrayCol + 1, 4) = BugCAD_Color_Saved_To_Txt
                 DataMatrix(ArrayCol + 1, 5) = txtHatchPattern.Text
                 DataMatrix(ArrayCol + 1, 6) = txtHatchScale.Text
@@ -114,8 +115,8 @@ Partial Friend Class frmTaxonCurve
 
         'Also writes the taxa of each Group to a file named after its Header (now all files are "groups").
         OutRow = lstTaxaInGroup.Items.Count
-        ' A .grp file is written only when the group holds more than one taxon.
-        If OutRow > 1 Then
+        ' A .grp file is written whenever the group holds a taxon.
+        If OutRow > 0 Then
             WriteToFile = New StreamWriter(TaxonDefinitionsFolder & Trim(CurrentHeader) & ".grp")
             For ArrayCol = 0 To OutRow - 1
                 WriteToFile.WriteLine(lstTaxaInGroup.Items(ArrayCol))
@@ -210,6 +211,8 @@ ErrCSVwrite:
         Loop
         If DefaultAttributes = False Then Call ReadDefaultCurveAttribs()
         CSVreader.Close()
+        ' The curve's own .crv holds the settings the CSV row has no field for.
+        If File.Exists(TaxonDefinitionsFolder & CurveHeader & ".crv") Then ReadCurveAttributes()
 		Exit Sub
 
 ErrReadCSVdefinition: MsgBox(Err.Number & " - In Read CSV Definitions row: " & NumDefinitionRows & " - " & ErrorToString(Err.Number))
@@ -363,8 +366,10 @@ ErrChkCSV: MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
         'Set File Begin Values
         PreviewX(0) = 0
         PreviewY(0) = MinDepth
-        XPt(0) = 0
+        XPt(0) = XOffset + ColumnOffset
         YPt(0) = 0
+        ColumnWidthFactor = Val(txtColumnWidth.Text)
+        If ColumnWidthFactor = 0 Then ColumnWidthFactor = 1
 
         'Get Array of All values in CSV file 
         NumSamp = 0
@@ -432,22 +437,22 @@ GotHeadCol:
                 YPt(NumSamp) = ((((Val(strLineItem) * MultSamp) - MinDepth) * -0.01) * MultVert)
             End If
 
-            ' The value is taken as a percentage of the column width. With value 25 and
-            ' MultCurveBy 2, XPt is XOffset + 0.5.
-            XPt(NumSamp) = XOffset + (CDbl(ValueItem) * MultCurveBy * 0.01)
-            ' X is capped at one unit plus ColumnOffset to the right of XOffset, so a large
-            ' multiplier cannot push the curve past its column.
-            If XPt(NumSamp) > (XOffset + ColumnOffset + 1) Then
-                XPt(NumSamp) = XOffset + ColumnOffset + 1 'Trap for MultCurveBy or Line Multiplier Error
-                ActualXValue(NumSamp) = LastDepth
+            ' The value is taken as a percentage of the column width. With value 25,
+            ' MultCurveBy 2 and width factor 1, XPt is XOffset + 0.5.
+            XPt(NumSamp) = XOffset + ColumnOffset + (CDbl(ValueItem) * MultCurveBy * 0.01 * ColumnWidthFactor)
+            ' X is capped at the column width to the right of XOffset plus ColumnOffset, so a
+            ' large multiplier cannot push the curve past its column.
+            If XPt(NumSamp) > (XOffset + ColumnOffset + ColumnWidthFactor) Then
+                XPt(NumSamp) = XOffset + ColumnOffset + ColumnWidthFactor 'Trap for MultCurveBy or Line Multiplier Error
+                ActualXValue(NumSamp) = ValueItem
             End If
         Next lItem
 
-        'Closes curve back to X 0 with Low Scale Limit and zero depth corresponding to base column.
+        'Closes curve back to the column's left edge with Low Scale Limit and zero depth corresponding to base column.
         lItem = NumSamp + 1
         PreviewX(lItem) = 0
         PreviewY(lItem) = MaxScale
-        XPt(lItem) = 0 '*** this pulls X position back to zero to close array.
+        XPt(lItem) = XOffset + ColumnOffset '*** this pulls X position back to the column's left edge to close array.
         YPt(lItem) = MaxYCoord
 
         Exit Sub
@@ -508,6 +513,7 @@ ErrLoadExistingCurvList: MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 			Exit Sub
 		End If
 		Call WriteDefinitionInCSV()
+		Call WriteCurveAttributes()
 		If chkSaveAsDefault.Checked Then Call WriteDefaultCurveAttributes
 		' Hidden rather than closed so the form can be shown again. It is reached only after a
 		' successful save; an error leaves the form open.

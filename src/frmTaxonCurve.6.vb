@@ -193,10 +193,10 @@ Partial Friend Class frmTaxonCurve
                             ' Example: value 40, MultCurveBy 1, factor 1.1, XOffset 2 gives 2.44.
                             XPt(NumSamp) = (SampleValue * MultCurveBy * 0.01 * ColumnWidthFactor) + XOffset + ColumnOffset
                         End If
-                        ' In spillover mode a point is held to one unit right of the column start,
-                        ' and its real value is kept in ActualXValue.
-                        If optSpilloverNums.Checked = True And XPt(NumSamp) > XOffset + ColumnOffset + 1 Then
-                            XPt(NumSamp) = XOffset + ColumnOffset + 1
+                        ' In spillover mode a point is held to the column width right of the column
+                        ' start, and its real value is kept in ActualXValue.
+                        If optSpilloverNums.Checked = True And XPt(NumSamp) > XOffset + ColumnOffset + ColumnWidthFactor Then
+                            XPt(NumSamp) = XOffset + ColumnOffset + ColumnWidthFactor
                             ActualXValue(NumSamp) = SampleValue
                         End If
                         If optAllNums.Checked = True Or chkSymbols.Checked = True Then
@@ -326,9 +326,9 @@ L0:
 
 
         CurrentExtension = Path.GetExtension(DataSourceFile)
-        ' The comparison is case-sensitive. Only ".CSV" in upper case goes to GetCSVdata, and all
+        ' The extension is compared upper-cased. ".CSV" or ".csv" goes to GetCSVdata, and all
         ' other names are read as the "@"/"=" format.
-        If CurrentExtension = ".CSV" Then
+        If UCase(CurrentExtension) = ".CSV" Then
             GetCSVdata()
         Else
             GetBWCurveData()
@@ -382,7 +382,7 @@ L0:
         If (optSawTooth.Checked = True) Then        ' **************SawTooth(TaxonCurve) Coding
             CurrentCurveStyle = "SAWTOOTH"
             CurrentLineColorIndex = Val(txtCurveLineColor.Text)
-            CurrentHatchColorIndex = CurveColor
+            CurrentHatchColorIndex = Val(txtCurveFillColor.Text)
             CurrentLineThickness = CDbl(txtLineThickness.Text)
         ElseIf (optHistogram.Checked = True) Then        'histogram
             CurrentCurveStyle = "BARS"
@@ -418,14 +418,16 @@ DrawTCurve:
         Dim TempDouble As Double
         TempDouble = 50 / MultCurveBy
         txtScaleNum2.Text = CStr(Int(TempDouble))
-        TempDouble = 100 / MultCurveBy
+        TempDouble = Val(txtMaxHorizScale.Text)
         txtScaleNum3.Text = CStr(Int(TempDouble))
-        ' Writing the text back raises this handler again. It stops once the recomputed integer
-        ' equals the text already shown.
+        ' Writing the text back raises this handler again. It stops once the integer equals the
+        ' text already shown, so a typed whole number stays as it is.
         txtMaxHorizScale.Text = CStr(Int(TempDouble))
-        CaptureData()
-        DrawBox()
-        DrawPreviewCurve()
+        If Trim(txtSourceFile.Text) <> "" Then
+            CaptureData()
+            DrawBox()
+            DrawPreviewCurve()
+        End If
     End Sub
 
     Sub GetSpecs()
@@ -536,27 +538,27 @@ L0:
             MsgBox("There are no samples in the depth range. Adjust your Scale to match this project.")
             Exit Sub
         End If
-        ' The vertical scale spans from the first preview depth to the one before the last sample.
-        YPointLength = PreviewY(NumSamp - 1) - PreviewY(0)
+        ' The vertical scale spans from the first preview depth to the closing point.
+        YPointLength = PreviewY(NumSamp + 1) - PreviewY(0)
         If YPointLength = 0 Then Exit Sub
         NormalizeY = BoxHeight / YPointLength
         NormalizeX = BoxWidth / MaxHorizScale
         x = 932
         y = 165
-        ReDim Points(NumSamp)
+        ReDim Points(NumSamp + 1)
         Points(0) = New Point(x, y)
         For i = 1 To NumSamp
-            XPointWidth = x + (PreviewX(i - 1) * NormalizeX)
+            XPointWidth = x + (PreviewX(i) * NormalizeX)
             ' Values past the box are drawn 5 pixels inside its right edge.
             If XPointWidth >= (x + BoxWidth) Then XPointWidth = x + BoxWidth - 5
             z = XPointWidth
-            YPointLength = y + ((PreviewY(1) - PreviewY(i - 1)) * -NormalizeY)
+            YPointLength = y + ((PreviewY(0) - PreviewY(i)) * -NormalizeY)
             Points(i) = New Point(XPointWidth, YPointLength)
             ' Each sample also gets a horizontal bar from the box's left edge.
             g.DrawLine(pen, x, YPointLength, z, YPointLength)
         Next i
-        ' The last point is replaced by the box's bottom-left corner to close the polygon.
-        Points(NumSamp) = New Point(x, (y + BoxHeight))
+        ' The closing point is the box's bottom-left corner, which closes the polygon.
+        Points(NumSamp + 1) = New Point(x, (y + BoxHeight))
         Dim pen2 As Pen = New Pen(Color.White, 2)
         g.DrawPolygon(pen2, Points)
         Exit Sub

@@ -52,10 +52,6 @@ Partial Friend Class frmTaxonCurve
     ''' overflow; NumFieldsinAry and NumberOfOverlays have the same limit.
     ''' </summary>
     Dim MaxHorizScale As Short
-    ''' <summary>
-    ''' Holds 1000 entries, indexes 0 to 999; an index of 1000 throws IndexOutOfRangeException.
-    ''' </summary>
-    Dim ActualXValue(999) As Object
     Dim MaxScaleHeader As Double
     ''' <summary>
     ''' No bounds are given, so these arrays are Nothing until they are assigned, and reading Length
