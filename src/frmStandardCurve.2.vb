@@ -142,9 +142,9 @@ Partial Friend Class frmStandardCurve
                     strInputFromCurve = objReader.ReadLine()
                     txtMaxHorizScale.Text = strInputFromCurve
                     ' This scales the curve so the maximum scale fills 100. For example, a maximum
-                    ' of 25 gives a multiplier of 4. A blank or zero value makes the double
-                    ' division return Infinity instead of raising an error.
-                    MultCurveBy = 100 / Val(txtMaxHorizScale.Text)
+                    ' of 25 gives a multiplier of 4. A blank or zero value, as saved with Auto Max
+                    ' Scale, keeps the multiplier the auto scale found.
+                    If Val(txtMaxHorizScale.Text) > 0 Then MultCurveBy = 100 / Val(txtMaxHorizScale.Text)
                 Case "[txtMultLogBy]"
                     strInputFromCurve = objReader.ReadLine()
                     txtMultLogBy.Text = strInputFromCurve

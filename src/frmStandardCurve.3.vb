@@ -43,6 +43,7 @@ Partial Friend Class frmStandardCurve
         AutoMaxScale = 0 'This will be filled in with maximum curve value in curve data file. Then, MaxScale (wide version of histogram) will be adjusted.
         Dim TypeIDSubTypeValue As Integer 'For Type ID curves
         CurveHeader = Trim(txtHeader.Text)
+        If optTypeID.Checked Then TypeID_SearchString = TypeIDString()
 
         'OPEN THE DATA SOURCE TEXT FILE
         If DataSourceFile = "" Then Exit Sub
@@ -62,6 +63,11 @@ Partial Friend Class frmStandardCurve
         If Not System.IO.File.Exists(DataSourceFile) Then
             MsgBox("Source file not found: " & DataSourceFile)
             Exit Sub
+        End If
+        ' New Tops counts the names new at each depth, between the same first and closing points.
+        If CurveHeader = "New Tops" Then
+            GetNewTopsData()
+            GoTo closecurve
         End If
 
         Dim SR As New System.IO.StreamReader(DataSourceFile)
@@ -140,10 +146,10 @@ Partial Friend Class frmStandardCurve
                     End If
 
                     'Get number and position on x axis
-                    Do While Line.Substring(0, 1) <> "."
+                    Do While Line.Length = 0 OrElse Line.Substring(0, 1) <> "."
                         ' Each depth record must be closed by a line starting with ".". Otherwise
                         ' this loop keeps reading into the next record or past the end of the
-                        ' file.
+                        ' file. A blank line is passed over.
                         Line = SR.ReadLine()
                         'Read another line from the data source text file
 
@@ -309,6 +315,7 @@ nextdepth5:
         Loop
 
         SR.Close()
+closecurve:
 
         ' Closing anchor after the last sample, so each array needs at least NumSamp + 2 entries.
         Dim LastArray As Short
@@ -384,20 +391,7 @@ DataFileErr:
             tw.WriteLine("")
             tw.WriteLine("[Type ID Digits]")
 
-            ' Empty boxes become one space so the later digits keep their positions in the joined
-            ' Type ID string.
-            If Trim(txtTypeID_1.Text) = "" Then txtTypeID_1.Text = " "
-            If Trim(txtTypeID_2.Text) = "" Then txtTypeID_2.Text = " "
-            If Trim(txtTypeID_3.Text) = "" Then txtTypeID_3.Text = " "
-            If Trim(txtTypeID_4.Text) = "" Then txtTypeID_4.Text = " "
-            If Trim(txtTypeID_5.Text) = "" Then txtTypeID_5.Text = " "
-            If Trim(txtTypeID_6.Text) = "" Then txtTypeID_6.Text = " "
-            If Trim(txtTypeID_7.Text) = "" Then txtTypeID_7.Text = " "
-            If Trim(txtTypeID_8.Text) = "" Then txtTypeID_8.Text = " "
-            If Trim(txtTypeID_9.Text) = "" Then txtTypeID_9.Text = " "
-            If Trim(txtTypeID_10.Text) = "" Then txtTypeID_10.Text = " "
-
-            tw.WriteLine(txtTypeID_1.Text & txtTypeID_2.Text & txtTypeID_3.Text & txtTypeID_4.Text & txtTypeID_5.Text & txtTypeID_6.Text & txtTypeID_7.Text & txtTypeID_8.Text & txtTypeID_9.Text & txtTypeID_10.Text)
+            tw.WriteLine(TypeIDString())
 
             tw.WriteLine("")
         Else
@@ -489,6 +483,13 @@ DataFileErr:
 CurveAttError:
         MsgBox("Writing Standard Curve Attributes - " & Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
+    ''' <summary>
+    ''' The ten Type ID boxes joined, one character each and a space for an empty box, so the
+    ''' later digits keep their positions.
+    ''' </summary>
+    Private Function TypeIDString() As String
+        Return String.Concat({txtTypeID_1, txtTypeID_2, txtTypeID_3, txtTypeID_4, txtTypeID_5, txtTypeID_6, txtTypeID_7, txtTypeID_8, txtTypeID_9, txtTypeID_10}.Select(Function(box) Strings.Left(box.Text & " ", 1)))
+    End Function
     Private Sub cmdViewDataFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdViewDataFile.Click
 
         DataSourceFile = txtSourceFile.Text

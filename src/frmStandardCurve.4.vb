@@ -129,10 +129,10 @@ ErrorHandler:
 		txtMultCurveBy.Text = CStr(MultCurveBy)
 		bx = 50 / MultCurveBy
 		txtScaleNum2.Text = CStr(Int(bx))
-		bx = 100 / MultCurveBy
+		bx = Val(txtMaxHorizScale.Text)
 		txtScaleNum3.Text = CStr(Int(bx))
 		' Only the integer part is kept. Writing it back raises this handler again when the text
-		' differs, so 37.5 becomes 37 and the factor is recomputed from 37.
+		' differs, so 37.5 becomes 37 and the factor is recomputed from 37; a whole number stays.
 		txtMaxHorizScale.Text = CStr(Int(bx))
 		If Trim(txtSourceFile.Text) <> "" Then
 			CaptureData()
@@ -182,7 +182,7 @@ ErrorHandler:
 		' first and last samples share a depth.
 		If TotalX = 0 Then Exit Sub
 		'-----------------------
-    TotalY = PreviewY(NumSamp - 1) - PreviewY(0)
+    TotalY = PreviewY(NumSamp + 1) - PreviewY(0)
 		If TotalY = 0 Then Exit Sub
 		YScale = BoxHeight / TotalY
 		' Example: a maximum of 50 in a 170 pixel box gives 3.4 pixels per unit, so a value of 20
@@ -191,27 +191,26 @@ ErrorHandler:
     LastX = BoxXposition
     LastY = 160
 
-    ' B holds NumSamp + 1 points: the top-left corner, then the samples, then the bottom-left
+    ' B holds NumSamp + 2 points: the top-left corner, then the samples, then the bottom-left
     ' corner.
-    Dim B(NumSamp) As Point
+    Dim B(NumSamp + 1) As Point
     B(0) = New Point(CInt(LastX), CInt(LastY))
 
     For i = 1 To NumSamp
-      X11 = LastX + (PreviewX(i - 1) * XScale)
+      X11 = LastX + (PreviewX(i) * XScale)
       ' Values beyond the maximum are pinned 5 pixels inside the right edge.
       If X11 >= LastX + BoxWidth Then
         X11 = (LastX + BoxWidth) - 5
       End If
 			X1 = X11
-			Y1 = LastY + (((MinDepth - PreviewY(i - 1)) * -YScale))
+			Y1 = LastY + (((MinDepth - PreviewY(i)) * -YScale))
       B(i) = New Point(CInt(X11), CInt(Y1))
       ' Each sample draws a horizontal bar from the left edge to its value.
       FormGraphicsLoc.DrawLine(aPen, LastX, Y1, X1, Y1)
     Next
 
-    ' This replaces the point set for the last sample with the bottom-left corner, closing the
-    ' polygon along the left edge.
-    B(NumSamp) = New Point(CInt(LastX), CInt(LastY + BoxHeight))
+    ' The bottom-left corner follows the last sample, closing the polygon along the left edge.
+    B(NumSamp + 1) = New Point(CInt(LastX), CInt(LastY + BoxHeight))
     FormGraphicsLoc.DrawPolygon(New Pen(Color.White, 2), B)
 
     Exit Sub
@@ -292,6 +291,14 @@ ErrorHandler:
     txtHeader.Text = "New Tops"
     CurveType = "New Tops"
     If Not InReadAttribs Then ReadCurveAttributes()
+  End Sub
+
+  Private Sub optShelfRestricted_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optShelfRestricted.Click
+    txtHeader.Text = optShelfRestricted.Text
+    CurveType = optShelfRestricted.Text
+    If Not InReadAttribs Then
+      ReadCurveAttributes()
+    End If
   End Sub
 
   Private Sub optNewTops_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optNewTops.Click
@@ -540,6 +547,7 @@ ErrorHandler:
       CurrentLineColorIndex = Val(txtCurveLineColor.Text)
       CurrentLineThickness = Val(txtLineThickness.Text)
     Else
+      CurrentCurveStyle = "BARS"
       CurrentLineColorIndex = Val(txtCurveLineColor.Text)
       CurrentLineThickness = Val(txtLineThickness.Text)
     End If

@@ -43,6 +43,9 @@ Partial Friend Class frmStandardCurve
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        ' The PELBENEX user gets its own set of curve buttons in place of the standard set.
+        fraPDIcurves.Visible = (DefaultUser = "PELBENEX")
+        fraCannedNanno.Visible = (DefaultUser <> "PELBENEX")
     End Sub
 
     'Form overrides dispose to clean up the component list.

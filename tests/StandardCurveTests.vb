@@ -1,0 +1,133 @@
+Public Class StandardCurveTests
+    ''' <summary>A species line: its count after "[", its type code from column 53.</summary>
+    Shared Function Species(sign As String, name As String, count As Integer, code As String) As String
+        Return (sign & name.PadRight(32) & "[" & count & "]").PadRight(52) & code
+    End Function
+
+    Shared ReadOnly Counts As String() = {
+        "@4150", Species("=", "Calc A", 10, "01"), Species("=", "Plank B", 20, "02"), Species("=", "Aren C", 5, "03SH"), Species("-", "Cretaceous D", 3, ""), ".",
+        "@4250", Species("=", "Calc A", 4, "01"), Species("=", "New E", 7, "02"), "."}
+
+    ''' <summary>A standard curve dialog, shown, on a well of the given lines and the scale 4100-4500.</summary>
+    Friend Shared Function Dialog(ParamArray lines As String()) As frmStandardCurve
+        MinScale = 4100 : MaxScale = 4500 : MinDepth = 4100 : MaxDepth = 4500 : MultVert = 1 : MultSamp = 1
+        XOffset = 0 : MaxYCoord = -4.2 : DoTVD = False : DefaultUser = "" : MultCurveBy = 1
+        DataSourceFile = Ui.DataFile("Std.BWD", lines)
+        Array.ForEach(Directory.GetFiles(DefinitionsFolder, "*.crv"), AddressOf File.Delete)
+        Dim st As New frmStandardCurve With {.mycallerStandardCurve = Ui.Forms.FrmBugCAD}
+        st.txtSourceFile.Text = DataSourceFile
+        st.Show()
+        Return st
+    End Function
+
+    <Fact>
+    Sub EachCurveButtonSetsItsHeaderAndCapturesItsCount()
+        Dim values As New List(Of String)
+        Ui.Run(Sub()
+                   Dim st = Dialog(Counts)
+                   For Each button In {st.optTotalAbundance, st.optTotalPlanktic, st.optTotalBenthic, st.optTotalArenaceous, st.optTotalCalcBenthic,
+                                       st.optSimpleDiversity, st.optRewK, st.optShelfRestricted, st.optNewTops}
+                       button.PerformClick()
+                       st.CaptureData()
+                       values.Add(st.txtHeader.Text & " " & PreviewX(1) & "/" & PreviewX(2) & " " & XPt(0) & "," & XPt(NumSamp + 1) & "," & YPt(NumSamp + 1))
+                   Next
+                   st.optTotalPlanktic.PerformClick()
+                   st.chkPercentToTotal.Checked = True
+                   st.CaptureData()
+                   values.Add("% " & PreviewX(1))
+               End Sub)
+        Assert.Equal({"Total Abundance 35/11 0,0,-4.2", "Total Planktic 20/7 0,0,-4.2", "Total Benthic 15/4 0,0,-4.2", "Total Arenaceous 5/0 0,0,-4.2",
+                      "Total Calc Benthic 10/4 0,0,-4.2", "Simple Diversity 3/2 0,0,-4.2", "Reworked Cretaceous 3/0 0,0,-4.2", "Shelf Restricted 5/0 0,0,-4.2",
+                      "New Tops 0/0 0,0,-4.2", "% 57"}, values.ToArray())
+    End Sub
+
+    <Fact>
+    Sub NewTopsPlotsTheNamesNewAtEachDepth()
+        Dim points As String = Nothing
+        Ui.Run(Sub()
+                   Dim st = Dialog(Counts)
+                   st.optNewTops.PerformClick()
+                   st.CaptureData()
+                   points = String.Join(" ", Enumerable.Range(0, NumSamp + 2).Select(Function(i) XPt(i) & "," & YPt(i)))
+               End Sub)
+        Assert.Equal("0,0 0.03,-0.5 0.01,-1.5 0,-4.2", points)
+    End Sub
+
+    <Fact>
+    Sub TypeIdTypedIntoTheBoxesIsSearchedAtItsPositionAndSavedSo()
+        Dim found As New List(Of String)
+        Ui.Run(Sub()
+                   Dim st = Dialog(Counts)
+                   st.txtHeader.Text = "Shelf code"
+                   st.txtTypeID_3.Text = "S"
+                   st.txtTypeID_4.Text = "H"
+                   st.CaptureData()
+                   found.Add(CStr(PreviewX(1)))
+                   st.cmdOK.PerformClick()
+                   found.Add(File.ReadAllLines(DefinitionsFolder & "Shelf code.crv").SkipWhile(Function(l) l <> "[Type ID Digits]").ElementAt(1))
+               End Sub)
+        Assert.Equal({"5", "  SH      "}, found.ToArray())
+    End Sub
+
+    <Fact>
+    Sub DefinitionSavedWithAutoMaxScaleReopensAndDrawsFinitePoints()
+        Dim result As New List(Of String)
+        Ui.Run(Sub()
+                   Dim st = Dialog(Counts)
+                   st.optTotalAbundance.PerformClick()
+                   st.chkAutoMaxScale.CheckState = CheckState.Checked
+                   result.Add(st.txtMaxHorizScale.Text)
+                   st.optHistogram.Checked = True
+                   st.cmdOK.PerformClick()
+                   MultCurveBy = 0
+                   Dim again As New frmStandardCurve With {.mycallerStandardCurve = Ui.Forms.FrmBugCAD}
+                   again.txtSourceFile.Text = DataSourceFile
+                   again.Show()
+                   again.txtHeader.Text = "Total Abundance"
+                   again.DrawCurveNow()
+                   result.Add(again.chkAutoMaxScale.Checked & " " & Math.Round(XPt(1), 3) & " " & CurrentCurveStyle)
+               End Sub)
+        Assert.Equal({"35", "True 1 BARS"}, result.ToArray())
+    End Sub
+
+    <Fact>
+    Sub AutoMaxScaleOfElevenEndsWithEleven()
+        Dim scale As String = Nothing
+        Ui.Run(Sub()
+                   Dim st = Dialog("@4150", Species("=", "Calc A", 11, "01"), ".")
+                   st.txtHeader.Text = "Total Abundance"
+                   st.chkAutoMaxScale.CheckState = CheckState.Checked
+                   scale = st.txtMaxHorizScale.Text
+               End Sub)
+        Assert.Equal("11", scale)
+    End Sub
+
+    <Fact>
+    Sub BlankLineInsideASampleIsPassedOver()
+        Dim shown As List(Of String) = Nothing
+        Dim values As String = Nothing
+        shown = Ui.Run(Sub()
+                           Dim st = Dialog("@4150", Species("=", "Calc A", 10, "01"), "", Species("=", "Plank B", 20, "02"), ".", "@4250", Species("=", "Calc A", 4, "01"), ".")
+                           st.txtHeader.Text = "Total Abundance"
+                           st.CaptureData()
+                           values = NumSamp & ":" & PreviewX(1) & "/" & PreviewX(2)
+                       End Sub)
+        Assert.Equal("2:30/4", values)
+        Assert.Empty(shown)
+    End Sub
+
+    <Fact>
+    Sub PelbenexButtonsShowForThatUserOnly()
+        Dim visible As New List(Of Boolean)
+        Ui.Run(Sub()
+                   DefaultUser = "PELBENEX"
+                   Dim forPelbenex As New frmStandardCurve
+                   DefaultUser = ""
+                   Dim forOthers As New frmStandardCurve
+                   forPelbenex.Show()
+                   forOthers.Show()
+                   visible.AddRange({forPelbenex.optPELBENEX_Shelf.CanSelect, forPelbenex.optTotalAbundance.Visible, forOthers.optPELBENEX_Shelf.Visible, forOthers.optTotalAbundance.CanSelect})
+               End Sub)
+        Assert.Equal({True, False, False, True}, visible.ToArray())
+    End Sub
+End Class
