@@ -52,7 +52,7 @@ Friend Class frmElogs
 	''' <summary>
 	''' Reloads saved settings for the name in CurrentHeader, not for the text now in the combo.
 	''' </summary>
-	Private Sub cmbElogChartHeader_DropButtonClick()
+	Private Sub cmbElogChartHeader_DropButtonClick() Handles cmbElogChartHeader.DropDown
         GetElogAttribs()
     End Sub
 
@@ -529,7 +529,7 @@ ErrorHandler:
         'There is a negative scale value textbox, hence the negative and postive scale option 20201106
 
         NumSamp = 0
-        For i = 0 To NumEdata - 1 Step SkipDataPoint  
+        For i = 0 To NumEdata - 1
 															 
 			If EDepth(i) >= MinDepth Then 'don't plot curve data if depth above the view
 				If chkLogarithmic.Checked Then
@@ -555,6 +555,7 @@ ErrorHandler:
                 If EDepth(NumSamp) >= MaxDepth Then
                     ' Example: depth 4500, MinDepth 4000 and MultVert 2 give -10.
                     YPt(NumSamp) = ((EDepth(NumSamp) - MinDepth) * -0.01 * MultVert)
+                    NumSamp += 1
                     Exit For
                 Else
 
@@ -786,7 +787,7 @@ ErrorHandler:
     End Sub
     Private Sub GetCurrColPos()
 
-        ' updates the variable Curr Col Pos which is the column position of the Current Header
+        ' updates the variable Curr Col Pos which is the column position of the raw curve chosen
 
         On Error GoTo ErrorHandler
 
@@ -794,7 +795,7 @@ ErrorHandler:
         For i = 0 To UBound(aryRawHeaders) - 1
             ' The match is exact and case-sensitive. If no name matches, CurrColPos keeps its
             ' previous value.
-            If aryRawHeaders(i) = Trim(CurrentHeader) Then
+            If aryRawHeaders(i) = Trim(RawFileHeader) Then
                 CurrColPos = i + 1
                 Exit Sub
             End If
@@ -925,9 +926,9 @@ ErrorHandler:
                             ' handler.
                             EData(NumEdata) = CDbl(aryFields(i))
                             cmbViewData.Items.Add(EDepth(NumEdata) & "   " & EData(NumEdata))
-                            ' A null value copies the previous sample, but only once NumEdata is
-                            ' above 1. A null at index 0 or 1 stays as read.
-                            If EData(NumEdata) = NullValue And NumEdata > 1 Then EData(NumEdata) = EData(NumEdata - 1)
+                            ' A null value copies the previous sample. A null in the first row stays
+                            ' as read.
+                            If EData(NumEdata) = NullValue And NumEdata > 0 Then EData(NumEdata) = EData(NumEdata - 1)
                             NumEdata = NumEdata + 1
                             DataColumnPos = 0 'reset the data column value so that if the columns had double spaces it resets to zero
                             Exit For

@@ -13,7 +13,7 @@ Friend Class frmLabelColumn
     ''' </summary>
     Dim RowClipboard0, RowClipboard1, RowClipboard2, RowClipboard3, RowClipboard4, RowClipboard5, RowClipboard6, RowClipboard7, RowClipboard8, RowClipboard9 As String
     Dim SelStatus As Boolean
-    Dim LabelColumnWidth, ToDepth, FromDepth, ColumnWidth, LabelBoxHeight, LabelBoxWidth, LabelBoxStart, RectangleHeight, HeaderTextHeight As Double
+    Dim LabelColumnWidth, ToDepth, FromDepth, LabelBoxHeight, LabelBoxWidth, LabelBoxStart, RectangleHeight, HeaderTextHeight As Double
     Dim LabelText As String
     Dim BW_AgeZoneSource As String
     Dim UserLineWeight As Integer
@@ -315,6 +315,10 @@ AnErrorHasOccured:
         mycallerLabelColumn.dgvMainTemplate.Rows(CurrentMainGridRow).Cells(3).Value = DataSourceFile
 
         WriteLabelColumnAttributes()
+        If chkSaveAsDefaultLabelBox.Checked Then
+            DefinitionFile = DefinitionsFolder & "Default " & CurrentHeader & ".CRV"
+            WriteDefaultLabelBoxAttributes()
+        End If
 
     End Sub
     Sub WriteDefaultLabelBoxAttributes()
@@ -569,6 +573,7 @@ AnErrorHasOccured:
                     CurrentColDepth = MyStreamReader4.ReadLine()
                     ' A zero or blank X keeps the current XOffset.
                     If Val(CurrentColDepth) <> 0 Then
+                        txtXCoord.Text = CurrentColDepth
                         XOffset = Val(CurrentColDepth)
                     End If
                 Case "[Column Width]"
@@ -798,6 +803,7 @@ exitheremson:
             MsgBox("Please enter Header text for this column.")
             Exit Sub
         End If
+        Array.Clear(LabelBoxData, 0, LabelBoxData.Length)
 
         Dim ThereIsNOLabel As Boolean
 
@@ -817,9 +823,9 @@ exitheremson:
             End If
             LabelText = CStr(dgvLabelGrid.Rows(iii).Cells(2).Value)
             FromDepth = Val(dgvLabelGrid.Rows(iii).Cells(0).Value)
-            ' Rows starting outside MinScale..MaxScale are skipped, and their LabelBoxData entries
-            ' are left as they were.
-            If (FromDepth < MinScale Or FromDepth > MaxScale) Then
+            ' Rows starting below MaxScale are skipped, and their LabelBoxData entries are left
+            ' empty. A box starting above MinScale is clipped to it below.
+            If (FromDepth > MaxScale) Then
                 GoTo nextone
             End If
             ToDepth = Val(dgvLabelGrid.Rows(iii).Cells(1).Value)
@@ -851,7 +857,7 @@ exitheremson:
                 ' A hatch color of 0 forces "NO HATCH". Any other color with a blank pattern
                 ' becomes "SOLID" below.
                 If RectHatchColor = 0 Then opHatch = "NO HATCH"
-                If CStr(dgvLabelGrid.Rows(iii).Cells(9).Value) = "1" Then RotateLabelAngle = 90 Else RotateLabelAngle = 0
+                If CStr(dgvLabelGrid.Rows(iii).Cells(9).Value) = "1" Or CStr(dgvLabelGrid.Rows(iii).Cells(9).Value) = "True" Then RotateLabelAngle = 90 Else RotateLabelAngle = 0
                 If RectHatchColor <> 0 And opHatch = "" Then opHatch = "SOLID"
                 ' Depths scale down the page as negative Y. For example, with From 1000, To 1100,
                 ' MultSamp 1, MultVert 1, MinDepth 900 and no shift, RectHeight is -1.0, Corner1Y
@@ -894,6 +900,8 @@ nextone:
         ' This is the index of the row that stopped the loop, or the row count when none did.
         NumLabelRows = iii
         LastX = XOffset
+        LabelColumnDrawHeader()
+        DrawLabelColumnFrame()
         Exit Sub
 
 AnErrorHasOccured:
