@@ -349,7 +349,6 @@ ErrChkCSV: MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     ''' curve and the point after the last sample closes it.
     ''' </summary>
     Private Sub GetCSVdata()
-        Dim LastDepth As Long
         Dim lItem As Short
         Dim strLineItem As String
         Dim ValueItem As String
