@@ -151,7 +151,7 @@ L0:
                     sc.GetScale()
                 End If
                 sc.lblDefinitionFile.Text = "Definition File: " & DefinitionFile
-                sc.ShowDialog()
+                ShowAttribsDialog(sc)
 
             Case "Sample Depths"
                 'Open the Samples Attributes Form and Read the definition file for "Sample Depths"
@@ -168,7 +168,7 @@ L0:
                 WellPrefix = WellPrefix.Substring(0, IInstr - 1)
                 DefinitionFile = DefinitionsFolder & WellPrefix & " Sample Depths.CRV"
                 sd.ReadSamDepthsAttributes()
-                sd.ShowDialog()
+                ShowAttribsDialog(sd)
 
             Case "Taxon Curve"
                 Dim sc As New frmScale
@@ -194,7 +194,7 @@ L0:
                 tx.BWorCSVframe()  'Changes csv files in the Data Sources folder to .bw files
                 tx.ReadDefinitionInCSV()
                 tx.GetSpecs()
-                tx.ShowDialog()
+                ShowAttribsDialog(tx)
 
             Case "Standard Curve"
                 Dim stc As New frmStandardCurve
@@ -208,7 +208,7 @@ L0:
                 CurrentExtension = Path.GetExtension(DataSourceFile)
                 Dim sc As New frmScale()
                 sc.GetScale()
-                stc.ShowDialog()
+                ShowAttribsDialog(stc)
 
             Case "E-log"
                 Dim els As New frmElogs
@@ -220,7 +220,7 @@ L0:
                 els.txtSourceFile.Text = dgvMainTemplate.Rows.Item(CurrentRow).Cells(3).Value
                 DataSourceFile = dgvMainTemplate.Rows.Item(CurrentRow).Cells(3).Value
                 els.GetElogAttribs()
-                els.ShowDialog()
+                ShowAttribsDialog(els)
 
             Case "Biostrat"
                 Dim bs As New frmBiostrat
@@ -242,7 +242,7 @@ L0:
                     DefinitionFile = DefinitionsFolder & WellPrefix & " " & CurrentHeader & ".CRV"
                 End If
                 bs.ReadBiostratAttributes()
-                bs.ShowDialog()
+                ShowAttribsDialog(bs)
 
             Case "Framing"
                 Dim fr As New frmFraming
@@ -282,7 +282,7 @@ L0:
                     fr.GetIndividualFrameAttribs()
                 End If
                 fr.lblDefinitionfile_I.Text = "Definition file: " & DefinitionFile
-                fr.ShowDialog()
+                ShowAttribsDialog(fr)
 
             Case "Well Header Info"
                 Dim hd As New frmHeaders
@@ -297,14 +297,14 @@ L0:
                     If File.Exists(DefinitionsFolder & "CompanyLogo.jpg") Then
                         hd.Image1.Image = Bitmap.FromFile(DefinitionsFolder & "CompanyLogo.jpg")
                     End If
-                    hd.ShowDialog()
+                    ShowAttribsDialog(hd)
                     Exit Sub
                 End If
                 WellPrefix = WellPrefix.Substring(0, IInstr - 1)
                 DefinitionFile = DefinitionsFolder & WellPrefix & " Well Header.CRV"
                 hd.txtSourceFile.Text = DataSourceFile
                 hd.ReadHeaderAttributes()
-                hd.ShowDialog()
+                ShowAttribsDialog(hd)
 
             Case "Spacer"
                 'Open the Spacer Attributes Form and Read the definition file for "Spacer"
@@ -312,7 +312,7 @@ L0:
                 sp.mycallerSpacer = Me
                 CurveHeader = "Spacer"
                 sp.ReadSpacerAttributes()
-                sp.ShowDialog()
+                ShowAttribsDialog(sp)
                 ' Spacer rows are marked yellow here and again in LoadTemplate, so the colour
                 ' survives a reload.
                 dgvMainTemplate.Rows.Item(CurrentRow).Cells(1).Style.BackColor = System.Drawing.Color.Yellow
@@ -338,13 +338,23 @@ L0:
                     lc.ReadLabelColumnAttributes()
                 End If
                 CurrentMainGridRow = CurrentRow
-                lc.ShowDialog()
+                ShowAttribsDialog(lc)
 
         End Select
 
         Exit Sub
 L0:
         MsgBox("Error in Sub DefineAttribs. Current Column Header: " & CurrentHeader & ". " & Err.Number & " - " & ErrorToString(Err.Number))
+    End Sub
+    ''' <summary>
+    ''' Shows an attribute dialog modally and disposes it once it ends, so no closed dialog is left
+    ''' to the finalizer. Mono leaves this window disabled when a dialog ends by hiding itself, so it
+    ''' is enabled again here.
+    ''' </summary>
+    Private Sub ShowAttribsDialog(ByVal dialog As Form)
+        dialog.ShowDialog()
+        dialog.Dispose()
+        Me.Enabled = True
     End Sub
     ''' <summary>
     ''' Searches upward from CurrentMainGridRow, that row included, for a row whose type is SCALE in
@@ -719,7 +729,11 @@ L0:
         GridChanged = False
     End Sub
 
-    Private Sub mnuSaveTemplate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveTemplate.Click
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
+    Private Sub mnuSaveTemplate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveTemplate.Click, cmdSaveBCT.Click
         SaveTemplate()
     End Sub
 

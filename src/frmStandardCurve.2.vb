@@ -366,5 +366,9 @@ BugErrorHandler:
         mycallerStandardCurve.doSmth1.Invoke()
     End Sub
 
+    Private Sub cmdLastX_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdLastX.Click
+        txtXCoord.Text = CStr(LastX)
+    End Sub
+
 
 End Class

@@ -477,6 +477,10 @@ ErrCSVGetData: MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 		EntityType = "Abundance Column"
 		mycallerTaxonCurve.doSmth1.Invoke()
 	End Sub
+
+	Private Sub cmdLastX_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdLastX.Click
+		txtXCoord.Text = CStr(LastX)
+	End Sub
 		
 	Public Sub LoadExistingCurves()
 	    Dim LineRead As String

@@ -75,6 +75,22 @@ Public Class TemplateTests
     End Sub
 
     <Fact>
+    Sub ToolbarSaveWritesTheTemplateAndFileExitClosesSavingTheUserDefaults()
+        Dim closed As Boolean
+        Ui.Run(Sub()
+                   Dim main = Ui.Forms.FrmBugCAD
+                   main.Show()
+                   main.CurrentBCT = DefinitionsFolder & "Toolbar.BCT"
+                   main.cmdSaveBCT.PerformClick()
+                   main.ExitToolStripMenuItem.PerformClick()
+                   closed = main.IsDisposed
+               End Sub)
+        Assert.True(closed)
+        Assert.StartsWith("1 Scale", File.ReadAllText(Ui.Folder & "Definitions/Toolbar.BCT"))
+        Assert.Contains("Toolbar.BCT", File.ReadAllText(Ui.Folder & "Definitions/UserDefaults.fil"))
+    End Sub
+
+    <Fact>
     Sub PasteOfARowTickedByTheUserPastesItTicked()
         Dim pasted As Object = Nothing
         Ui.Run(Sub()

@@ -60,9 +60,11 @@ Module Ui
                 Next
             End Sub)
         t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
         t.Start()
-        t.Join()
+        Dim ended = t.Join(TimeSpan.FromSeconds(60))
         System.Console.SetOut(console)
+        If Not ended Then Throw New TimeoutException("The program did not return.")
         Output = drawn.ToString()
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
         Return shown
