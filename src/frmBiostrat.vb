@@ -58,13 +58,13 @@ ErrHandler:
 		' Widths under 0.5 are treated as unset and replaced with 3.
 		If CurrentColumnWidth < 0.5 Then CurrentColumnWidth = 3
 
+		BiostratArray_Count = 0
 		If Not System.IO.File.Exists(DataSourceFile) Then
 			MsgBox("Data source file not found: " & DataSourceFile)
 
 		Else 'Source file exists - draw template
 
 			biostrat = New System.IO.StreamReader(DataSourceFile)
-			BiostratArray_Count = 0
 			Do While biostrat.Peek <> -1
 				ReadLine = biostrat.ReadLine()
 				If Microsoft.VisualBasic.Trim$(ReadLine & vbNullString) <> vbNullString And Microsoft.VisualBasic.Trim$(ReadLine & vbNullString) <> "..." And VB.Left(ReadLine, 1) = "@" Then 'Top marker
@@ -311,6 +311,7 @@ ErrHandler:
 					' A zero or non-numeric X keeps the current XOffset.
 					If VB.Val(TextLine) = 0 Then Continue Do
 					XOffset = VB.Val(TextLine) 'Read default x coordinate
+					txtXCoord.Text = TextLine
 				Case "[txtBiostratColumnWidth]"
 					TextLine = GetBM.ReadLine
 					If VB.Val(TextLine) <> 0 Then ColumnWidth = VB.Val(TextLine) 'Apply width only if a value is given

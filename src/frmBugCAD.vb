@@ -144,9 +144,11 @@ L0:
                     DefinitionFile = ""
                 End If
                 If sc.txtHeader.Text = "" Then sc.txtHeader.Text = "Scale"
+                ' The scale is automatic unless the definition says manual, as LoadTemplate
+                ' leaves it.
+                AutoVerticleScale = True
                 sc.ReadScaleAttributes()
-                ' The scale is recalculated here only when AutoVerticleScale is on; LoadTemplate
-                ' always turns it on.
+                ' The scale is recalculated here only when AutoVerticleScale is on.
                 If AutoVerticleScale = True Then
                     sc.GetScale()
                 End If
@@ -242,6 +244,7 @@ L0:
                     DefinitionFile = DefinitionsFolder & WellPrefix & " " & CurrentHeader & ".CRV"
                 End If
                 bs.ReadBiostratAttributes()
+                bs.txtHeader.Text = CurrentHeader
                 ShowAttribsDialog(bs)
 
             Case "Framing"
@@ -429,6 +432,7 @@ L0:
                         ' A well without its own definition file falls back to the shared Default
                         ' file of the same type.
                         If Not File.Exists(DefinitionFile) Then DefinitionFile = DefinitionsFolder & "Default Scale.CRV"
+                        AutoVerticleScale = True
                         sc.ReadScaleAttributes()
                         sc.GetScale()
                         sc.DrawScaleNow()
@@ -524,8 +528,6 @@ L0:
                             If Not File.Exists(DefinitionFile) Then DefinitionFile = DefinitionsFolder & "Default O_Frame.crv"
                             fr.GetOverallFrameAttribs()
                             fr.cmdDrawOverall_Click(Nothing, New EventArgs())
-                            EntityType = "Overall Frame"
-                            doSmth1.Invoke()
                         Else
                             ' The individual frame reads no source cell of its own. WellPrefix
                             ' comes from DataSourceFile as it was left by the last row that set

@@ -200,6 +200,8 @@ ErrHand:
     ObjectArray(1) = BottomEdge - .25 - ShiftWellValue
     ' Today and TimeOfDay are formatted by the current culture.
     msg = "Created in BugCAD on " & Today & "  " & TimeOfDay()
+    EntityType = "Overall Frame"
+    myCallerFraming.doSmth1.Invoke()
   End Sub
 
   ''' <summary>
@@ -471,7 +473,11 @@ WriteBigFrameAttribsError:
 
     On Error GoTo WriteBigFrameAttribsError
 
-    DefinitionFile = DefinitionsFolder & WellPrefix & " O_Frame.CRV"
+    ' Named from the template, as DefineAttribs and CmdDrawChart read it.
+    Dim TemplatePrefix As String = System.IO.Path.GetFileName(myCallerFraming.CurrentBCT)
+    IInstr = InStr(TemplatePrefix, ".")
+    If IInstr = 0 Then Exit Sub
+    DefinitionFile = DefinitionsFolder & TemplatePrefix.Substring(0, IInstr - 1) & " O_Frame.CRV"
 
     If DefinitionFile = "" Then Exit Sub
 

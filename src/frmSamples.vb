@@ -162,7 +162,7 @@ L0:
             Select Case MyStringLine
                 Case "[X coordinate]"
                     MyNewSetting = MyReader.ReadLine()
-                    If Val(MyNewSetting) <> 0 Then XOffset = Val(MyNewSetting)
+                    If Val(MyNewSetting) <> 0 Then XOffset = Val(MyNewSetting) : txtXCoord.Text = MyNewSetting
                 Case "[txtTextSize]"
                     MyNewSetting = MyReader.ReadLine()
                     If Val(MyNewSetting) = 0 Then MyNewSetting = ".06"

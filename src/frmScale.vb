@@ -43,10 +43,10 @@ Public Class frmScale
                     ReadingField = objReader.ReadLine()
                     If ReadingField Is Nothing Then Exit Do
                     If Trim(ReadingField) = "" Then Continue Do
-                    ' Depth is taken from the first six characters of each line. A nonblank line
-                    ' shorter than six characters raises an error that jumps to Err_Handler.
-                    If Val(ReadingField.Substring(0, 6)) > 0 Then
-                        MinDepth = Val(ReadingField.Substring(0, 6))
+                    ' Depth is taken from the first six characters of each line, or from the
+                    ' whole of a shorter line.
+                    If Val(Mid(ReadingField, 1, 6)) > 0 Then
+                        MinDepth = Val(Mid(ReadingField, 1, 6))
                         NumSamp = NumSamp + 1
                     End If
                 Loop
@@ -55,8 +55,8 @@ Public Class frmScale
                 Do While objReader.Peek() <> -1
                     ReadingField = objReader.ReadLine()
                     If Trim(ReadingField) = "" Then Continue Do
-                    If Val(ReadingField.Substring(0, 6)) > 0 Then
-                        MaxDepth = Val(ReadingField.Substring(0, 6))
+                    If Val(Mid(ReadingField, 1, 6)) > 0 Then
+                        MaxDepth = Val(Mid(ReadingField, 1, 6))
                         LastDepth = MaxDepth
                         NumSamp = NumSamp + 1
                     End If

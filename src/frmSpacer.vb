@@ -55,7 +55,7 @@ ErrHandler:
     '==================================================================================
 
     Sub AddSpacerNow() Handles cmdDrawNow.Click
-        WellSpacer = txtSpacerSize.Text
+        WellSpacer = Val(txtSpacerSize.Text)
         ' Val reads only the leading number: "2.5 in" adds 2.5, and text with no number adds 0,
         ' leaving the offset unchanged.
         XOffset = XOffset + Val(WellSpacer)

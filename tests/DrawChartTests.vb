@@ -63,7 +63,40 @@ Public Class DrawChartTests
                    Dim before = XOffset
                    spacer.cmdDrawNow.PerformClick()
                    handed.Add(CStr(XOffset - before))
+                   spacer.txtSpacerSize.Text = ""
+                   spacer.cmdDrawNow.PerformClick()
+                   handed.Add(CStr(XOffset - before))
                End Sub)
-        Assert.Equal({"Sample Depths", "1"}, handed.ToArray())
+        Assert.Equal({"Sample Depths", "1", "1"}, handed.ToArray())
+    End Sub
+
+    <Fact>
+    Sub OverallFrameSetUpFromANewFramingRowIsReadBackAndHandedOnceByEachDraw()
+        Dim handed As New List(Of String)
+        Ui.Run(Sub()
+                   Dim main = Ui.Forms.FrmBugCAD
+                   main.Show()
+                   main.NewTemplateToolStripMenuItem.PerformClick()
+                   main.doSmth1 = Sub() handed.Add(EntityType & "|" & CurrentHeader & "|" & RectXval)
+                   TemplateTests.SetRow(main.dgvMainTemplate, 0, 1, "Scale", "Scale", Path.Combine(Ui.Folder, "Data", "W1.BWD"))
+                   TemplateTests.SetRow(main.dgvMainTemplate, 1, 1, "Framing", "", "")
+                   main.CurrentBCT = DefinitionsFolder & "Framed.BCT"
+                   Ui.Later(Sub()
+                                Dim fr = Application.OpenForms.OfType(Of frmFraming).Single()
+                                fr.TabControl1.SelectedIndex = 1
+                                fr.txtOverallTitle.Text = "Example chart"
+                                fr.txtOverallLeftMarg.Text = "2"
+                                fr.cmdQuitSaveOverall.PerformClick()
+                            End Sub)
+                   DialogTests.DoubleClickRow(main.dgvMainTemplate, 1)
+                   Ui.Later(Sub()
+                                Dim fr = Application.OpenForms.OfType(Of frmFraming).Single()
+                                fr.cmdDrawOverall.PerformClick()
+                                fr.cmdQuitSaveOverall.PerformClick()
+                            End Sub)
+                   DialogTests.DoubleClickRow(main.dgvMainTemplate, 1)
+                   main.CmdDrawChart.PerformClick()
+               End Sub)
+        Assert.Equal({"Overall Frame|Example chart|-2", "Scale", "Overall Frame|Example chart|-2"}, handed.Select(Function(h) If(h.StartsWith("Scale"), "Scale", h)).ToArray())
     End Sub
 End Class

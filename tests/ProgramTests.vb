@@ -9,7 +9,7 @@ Public Class ProgramTests
                                             Dim main = Ui.Forms.FrmBugCAD
                                             rowType = main.dgvMainTemplate.Rows(0).Cells(1).Value
                                             main.dgvMainTemplate.Rows(0).Cells(3).Value = data
-                                            AutoVerticleScale = True ' as a loaded template leaves it
+                                            AutoVerticleScale = False : MinScale = 0 : MaxScale = 0 ' as the program starts
                                             main.CmdDrawChart.PerformClick()
                                         End Sub
                                Program.Main()

@@ -11,7 +11,7 @@ Public Class ScaleSamplesBiostratTests
         Dim found As New List(Of String)
         Ui.Run(Sub()
                    Dim sc As New frmScale
-                   For Each source In {Well, Ui.DataFile("W2.CSV", "Depth,Count", "4150,3", "4480,5")}
+                   For Each source In {Ui.DataFile("S.CSV", "Depth,Count", "915,4", "990,2", "1005,3"), Well, Ui.DataFile("W2.CSV", "Depth,Count", "4150,3", "4480,5")}
                        DataSourceFile = source
                        AutoVerticleScale = True
                        DoTVD = False
@@ -26,7 +26,7 @@ Public Class ScaleSamplesBiostratTests
                    sc.DrawScaleNow()
                    found.Add(ScaleTextValues(NumberOfScales - 1))
                End Sub)
-        Assert.Equal({"W1|4100|4500|-4.2", "W2|4100|4500|-4.2", " 4400"}, found.ToArray())
+        Assert.Equal({"S|900|1100|-2.2", "W1|4100|4500|-4.2", "W2|4100|4500|-4.2", " 4400"}, found.ToArray())
         Assert.Contains("[txtLastOnScale]" & Environment.NewLine & "4500", File.ReadAllText(Ui.Folder & "Definitions/W2 Scale.CRV"))
     End Sub
 
@@ -108,5 +108,79 @@ Public Class ScaleSamplesBiostratTests
                    x = XOffset
                End Sub)
         Assert.Equal(5, x)
+    End Sub
+End Class
+
+Public Class ReopenedColumnTests
+    <Fact>
+    Sub NewWellsScaleDialogOpensWithTheAutomaticScale()
+        Dim limits As String = Nothing
+        Ui.Run(Sub()
+                   Dim main = Ui.Forms.FrmBugCAD
+                   main.Show()
+                   main.NewTemplateToolStripMenuItem.PerformClick()
+                   TemplateTests.SetRow(main.dgvMainTemplate, 0, 1, "Scale", "Scale", Ui.DataFile("N1.BWD", "Well N1", "@5120-5130", ".", "@5680-5690", ".", "..."))
+                   AutoVerticleScale = False
+                   Ui.Later(Sub()
+                                Dim sc = Application.OpenForms.OfType(Of frmScale).Single()
+                                limits = sc.txtFirstOnScale.Text & "-" & sc.txtLastOnScale.Text
+                                sc.Close()
+                            End Sub)
+                   DialogTests.DoubleClickRow(main.dgvMainTemplate, 0)
+               End Sub)
+        Assert.Equal("5100-5700", limits)
+    End Sub
+
+    <Fact>
+    Sub SamplesAndBiostratRowsKeepTheirXAndTheirOwnHeaderThroughReopenAndApply()
+        Dim well = Path.Combine(Ui.Folder, "Data", "W1.BWD")
+        File.WriteAllText(Ui.Folder & "Definitions/W1 Sample Depths.CRV", "[X coordinate]" & vbCrLf & "3" & vbCrLf)
+        File.WriteAllText(Ui.Folder & "Definitions/W1 Tops.CRV", "[X coordinate]" & vbCrLf & "4" & vbCrLf & "[txtHeader]" & vbCrLf & "Tops" & vbCrLf)
+        File.WriteAllText(Ui.Folder & "Definitions/Default Biostrat.CRV", "[txtHeader]" & vbCrLf & "Tops" & vbCrLf)
+        Dim shown As New List(Of String)
+        Ui.Run(Sub()
+                   Dim main = Ui.Forms.FrmBugCAD
+                   main.Show()
+                   main.NewTemplateToolStripMenuItem.PerformClick()
+                   TemplateTests.SetRow(main.dgvMainTemplate, 1, 1, "Sample Depths", "Samples", well)
+                   TemplateTests.SetRow(main.dgvMainTemplate, 2, 1, "Biostrat", "Tops", well)
+                   TemplateTests.SetRow(main.dgvMainTemplate, 3, 1, "Biostrat", "Comments", well)
+                   Ui.Later(Sub()
+                                Dim sd = Application.OpenForms.OfType(Of frmSamples).Single()
+                                shown.Add(sd.txtXCoord.Text)
+                                sd.cmdOK.PerformClick()
+                            End Sub)
+                   DialogTests.DoubleClickRow(main.dgvMainTemplate, 1)
+                   For Each row In {2, 3}
+                       Ui.Later(Sub()
+                                    Dim bs = Application.OpenForms.OfType(Of frmBiostrat).Single()
+                                    shown.Add(If(row = 2, bs.txtXCoord.Text & " ", "") & bs.txtHeader.Text)
+                                    bs.cmdOK.PerformClick()
+                                End Sub)
+                       DialogTests.DoubleClickRow(main.dgvMainTemplate, row)
+                   Next
+                   shown.Add(main.dgvMainTemplate.Rows(3).Cells(2).Value)
+               End Sub)
+        Assert.Equal({"3", "4 Tops", "Comments", "Comments"}, shown.ToArray())
+        Assert.Contains("[X coordinate]" & Environment.NewLine & "3", File.ReadAllText(Ui.Folder & "Definitions/W1 Sample Depths.CRV"))
+        Assert.Contains("[X coordinate]" & Environment.NewLine & "4", File.ReadAllText(Ui.Folder & "Definitions/W1 Tops.CRV"))
+        Assert.True(File.Exists(Ui.Folder & "Definitions/W1 Comments.CRV"))
+        Assert.Contains("Tops", File.ReadAllText(Ui.Folder & "Definitions/Default Biostrat.CRV"))
+    End Sub
+
+    <Fact>
+    Sub BiostratWithAMissingSourceHandsNoTops()
+        Dim counts As New List(Of Integer)
+        Dim shown = Ui.Run(Sub()
+                               Dim bs As New frmBiostrat
+                               MinScale = 4100 : MaxScale = 4500 : MinDepth = 4100 : MultVert = 1 : MultSamp = 1 : DoTVD = False
+                               For Each source In {"W1.BWD", "Gone.BWD"}
+                                   DataSourceFile = Path.Combine(Ui.Folder, "Data", source)
+                                   bs.DrawBiostrat()
+                                   counts.Add(BiostratArray_Count)
+                               Next
+                           End Sub)
+        Assert.Equal({2, 0}, counts.ToArray())
+        Assert.StartsWith("Data source file not found", shown.Single())
     End Sub
 End Class

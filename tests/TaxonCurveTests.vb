@@ -4,7 +4,7 @@ Public Class TaxonCurveTests
     ''' <summary>A taxon dialog on the shipped well, with the scale 4100-4500 of that well.</summary>
     Friend Shared Function Dialog(header As String) As frmTaxonCurve
         MinScale = 4100 : MaxScale = 4500 : MinDepth = 4100 : MultVert = 1 : MultSamp = 1 : DoTVD = False
-        XOffset = 0 : MaxYCoord = -4.2 : CurrentRow = 0
+        XOffset = 0 : MaxYCoord = -4.2
         DataSourceFile = Well
         Dim tx As New frmTaxonCurve With {.mycallerTaxonCurve = Ui.Forms.FrmBugCAD}
         tx.txtSourceFile.Text = Well

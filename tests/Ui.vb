@@ -35,6 +35,7 @@ Module Ui
     Function Run(body As Action) As List(Of String)
         Dim shown As New List(Of String)
         Environment.SetEnvironmentVariable("BUGCAD_FOLDER", Folder)
+        CurrentRow = 0 ' as the program starts
         Dim drawn As New StringWriter, console = System.Console.Out
         System.Console.SetOut(drawn)
         Dim failure As Exception = Nothing
