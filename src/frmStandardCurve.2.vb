@@ -60,32 +60,43 @@ Partial Friend Class frmStandardCurve
 
                     Else
                         strInputFromCurve = objReader.ReadLine()
-                        Select Case strInputFromCurve
-                            Case optTotalAbundance.Text
-                                optTotalAbundance.Checked = True
-                                CurveType = optTotalAbundance.Text
-                            Case optSimpleDiversity.Text
-                                optSimpleDiversity.Checked = True
-                                CurveType = optSimpleDiversity.Text
-                            Case optRewK.Text
-                                optRewK.Checked = True
-                                CurveType = optRewK.Text
-                            Case optNewTops.Text
-                                optNewTops.Checked = True
-                                CurveType = optNewTops.Text
-                            Case optTotalPlanktic.Text
-                                optTotalPlanktic.Checked = True
-                                CurveType = optTotalPlanktic.Text
-                            Case optTotalBenthic.Text
-                                optTotalBenthic.Checked = True
-                                CurveType = optTotalBenthic.Text
-                            Case optTotalArenaceous.Text
-                                optTotalArenaceous.Checked = True
-                                CurveType = optTotalArenaceous.Text
-                            Case optTotalCalcBenthic.Text
-                                optTotalCalcBenthic.Checked = True
-                                CurveType = optTotalArenaceous.Text
-                        End Select
+                        ' The button is picked from the set that WriteCurveAttributes uses for this
+                        ' user; the PELBENEX user's buttons replace the hidden standard ones.
+                        If DefaultUser = "PELBENEX" Then
+                            For Each opt In {optPELBENEX_TotAbund, optPELBENEX_RewK, optPELBENEX_NewTops, optPELBENEX_SimpDiversity, optPELBENEX_TotPlank, optPELBENEX_TotBenth, optPELBENEX_Shelf, optPELBENEX_MidLowBath}
+                                If opt.Text = strInputFromCurve Then opt.Checked = True : CurveType = opt.Text
+                            Next
+                        Else
+                            Select Case strInputFromCurve
+                                Case optTotalAbundance.Text
+                                    optTotalAbundance.Checked = True
+                                    CurveType = optTotalAbundance.Text
+                                Case optSimpleDiversity.Text
+                                    optSimpleDiversity.Checked = True
+                                    CurveType = optSimpleDiversity.Text
+                                Case optRewK.Text
+                                    optRewK.Checked = True
+                                    CurveType = optRewK.Text
+                                Case optNewTops.Text
+                                    optNewTops.Checked = True
+                                    CurveType = optNewTops.Text
+                                Case optTotalPlanktic.Text
+                                    optTotalPlanktic.Checked = True
+                                    CurveType = optTotalPlanktic.Text
+                                Case optTotalBenthic.Text
+                                    optTotalBenthic.Checked = True
+                                    CurveType = optTotalBenthic.Text
+                                Case optTotalArenaceous.Text
+                                    optTotalArenaceous.Checked = True
+                                    CurveType = optTotalArenaceous.Text
+                                Case optTotalCalcBenthic.Text
+                                    optTotalCalcBenthic.Checked = True
+                                    CurveType = optTotalArenaceous.Text
+                                Case optShelfRestricted.Text
+                                    optShelfRestricted.Checked = True
+                                    CurveType = optShelfRestricted.Text
+                            End Select
+                        End If
                     End If
 
                 Case "[Type ID Selected]"

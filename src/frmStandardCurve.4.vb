@@ -98,6 +98,7 @@ Partial Friend Class frmStandardCurve
               AddtoTVD = TVDiff * MDiffPercent
               TVDInterp = TVDSrv(NumIndex) + AddtoTVD
               YPt(NumSamp) = ((TVDInterp * MultSamp) - MinDepth) * -0.01 * MultVert
+              PreviewY(NumSamp) = TVDInterp
               Exit For
             End If
           Next
@@ -107,8 +108,15 @@ Partial Friend Class frmStandardCurve
           ' Depths below MinDepth map to negative Y, 100 depth units per drawing unit at MultVert
           ' 1. Example: depth 1500, MinDepth 1000 and MultSamp 1 give -5.
           YPt(NumSamp) = ((Val(CStartVal) * MultSamp) - MinDepth) * -0.01 * MultVert
+          PreviewY(NumSamp) = Val(CStartVal)
 
         End If
+        ' The value list, the preview and the auto maximum take the count, as GetBWCurveData
+        ' does for the other curves.
+        If AutoMaxScale < NUnits Then AutoMaxScale = NUnits
+        PreviewX(NumSamp) = NUnits
+        cmbViewData.Items.Add(CStartVal & "  " & NUnits)
+        If NumSamp = 1 Then cmbViewData.Text = CStartVal & "  " & NUnits
       End If
     Loop
     InFile.Close()

@@ -490,6 +490,8 @@ ErrCSVGetData: MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 	    AllTaxaFromDefs = New StreamReader(TaxonDefinitionsFolder & "Taxon Definitions.CSV")
 	    On Error GoTo ErrLoadExistingCurvList
 	    cmbExistingCurves.Items.Clear()
+	    ' The title row is passed over, as WriteDefinitionInCSV does.
+	    LineRead = AllTaxaFromDefs.ReadLine()
 	    Do While AllTaxaFromDefs.Peek <> -1
 	        LineRead = AllTaxaFromDefs.ReadLine()
 	        strAryWords = LineRead.Split(",")

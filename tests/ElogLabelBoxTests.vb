@@ -94,6 +94,22 @@ Public Class ElogLabelBoxTests
     End Sub
 
     <Fact>
+    Sub LabelRowWithRotTickedByTheUserPastesRotated()
+        Dim pasted As Object = Nothing
+        Ui.Run(Sub()
+                   Dim lc = LabelDialog()
+                   lc.Show()
+                   lc.dgvLabelGrid.Rows(1).Cells(9).Value = True
+                   lc.dgvLabelGrid.CurrentCell = lc.dgvLabelGrid.Rows(1).Cells(0)
+                   lc.cmdRowCopy.PerformClick()
+                   lc.dgvLabelGrid.CurrentCell = lc.dgvLabelGrid.Rows(2).Cells(0)
+                   lc.cmdRowPaste.PerformClick()
+                   pasted = lc.dgvLabelGrid.Rows(2).Cells(9).Value
+               End Sub)
+        Assert.Equal(1, pasted)
+    End Sub
+
+    <Fact>
     Sub LabelDefinitionKeepsItsXAndItsDefaultServesAnotherWell()
         Dim x As New List(Of String)
         Ui.Run(Sub()

@@ -38,19 +38,47 @@ Public Class StandardCurveTests
                End Sub)
         Assert.Equal({"Total Abundance 35/11 0,0,-4.2", "Total Planktic 20/7 0,0,-4.2", "Total Benthic 15/4 0,0,-4.2", "Total Arenaceous 5/0 0,0,-4.2",
                       "Total Calc Benthic 10/4 0,0,-4.2", "Simple Diversity 3/2 0,0,-4.2", "Reworked Cretaceous 3/0 0,0,-4.2", "Shelf Restricted 5/0 0,0,-4.2",
-                      "New Tops 0/0 0,0,-4.2", "% 57"}, values.ToArray())
+                      "New Tops 3/1 0,0,-4.2", "% 57"}, values.ToArray())
     End Sub
 
     <Fact>
     Sub NewTopsPlotsTheNamesNewAtEachDepth()
-        Dim points As String = Nothing
+        Dim points As New List(Of String)
         Ui.Run(Sub()
                    Dim st = Dialog(Counts)
                    st.optNewTops.PerformClick()
                    st.CaptureData()
-                   points = String.Join(" ", Enumerable.Range(0, NumSamp + 2).Select(Function(i) XPt(i) & "," & YPt(i)))
+                   points.Add(String.Join(" ", Enumerable.Range(0, NumSamp + 2).Select(Function(i) XPt(i) & "," & YPt(i))))
+                   points.Add(String.Join(" ", Enumerable.Range(0, NumSamp + 2).Select(Function(i) PreviewX(i) & ":" & PreviewY(i))))
+                   points.Add(String.Join(",", st.cmbViewData.Items.Cast(Of String)))
+                   st.chkAutoMaxScale.CheckState = CheckState.Checked
+                   points.Add(st.txtMaxHorizScale.Text)
                End Sub)
-        Assert.Equal("0,0 0.03,-0.5 0.01,-1.5 0,-4.2", points)
+        Assert.Equal({"0,0 0.03,-0.5 0.01,-1.5 0,-4.2", "0:4100 3:4150 1:4250 0:4500", "4150  3,4250  1", "3"}, points.ToArray())
+    End Sub
+
+    <Fact>
+    Sub CurveReopensWithTheButtonItWasSavedFromForEachUser()
+        Dim selected As New List(Of Boolean)
+        Ui.Run(Sub()
+                   Dim st = Dialog(Counts)
+                   st.optShelfRestricted.PerformClick()
+                   st.cmdOK.PerformClick()
+                   DefaultUser = "PELBENEX"
+                   st = New frmStandardCurve With {.mycallerStandardCurve = Ui.Forms.FrmBugCAD}
+                   st.Show()
+                   st.optPELBENEX_TotPlank.PerformClick()
+                   st.cmdOK.PerformClick()
+                   For Each user In {"", "PELBENEX"}
+                       DefaultUser = user
+                       Dim again As New frmStandardCurve
+                       again.txtHeader.Text = If(user = "", "Shelf Restricted", "Total Planktic")
+                       again.ReadCurveAttributes()
+                       selected.AddRange({again.optShelfRestricted.Checked, again.optPELBENEX_TotPlank.Checked, again.optTotalPlanktic.Checked})
+                   Next
+                   DefaultUser = ""
+               End Sub)
+        Assert.Equal({True, False, False, False, True, False}, selected.ToArray())
     End Sub
 
     <Fact>

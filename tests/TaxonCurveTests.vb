@@ -31,6 +31,24 @@ Public Class TaxonCurveTests
     End Sub
 
     <Fact>
+    Sub ExistingCurvesListHoldsOnlyCurveHeadersAndEachLoads()
+        Dim curves As String() = Nothing
+        Dim shown = Ui.Run(Sub()
+                               Dim tx = Dialog("")
+                               CurrentExtension = ".BWD"
+                               tx.BWorCSVframe()
+                               tx.Show()
+                               curves = tx.cmbExistingCurves.Items.Cast(Of String).ToArray()
+                               For i = 0 To curves.Length - 1
+                                   tx.cmbExistingCurves.SelectedIndex = i
+                               Next
+                           End Sub)
+        Assert.Contains("Globigerina bulloides", curves)
+        Assert.DoesNotContain("Header", curves)
+        Assert.Empty(shown)
+    End Sub
+
+    <Fact>
     Sub AppliedDefinitionIsReadBackWholeAndDrawnAsTheDialogShowedIt()
         Dim read As New List(Of String)
         Ui.Run(Sub()
