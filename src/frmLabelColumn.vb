@@ -780,8 +780,7 @@ exitheremson:
         dgvLabelGrid.Rows(dr).Cells(8).Value = RowClipboard8
         ' Rotation is restored from "1" or from a box ticked by the user (True), as DrawLabelColumn
         ' reads it; any other copied value clears it.
-        If RowClipboard9 = "1" Or RowClipboard9 = "True" Then dgvLabelGrid.Rows(dr).Cells(9).Value = 1
-        If RowClipboard9 <> "1" And RowClipboard9 <> "True" Then dgvLabelGrid.Rows(dr).Cells(9).Value = 0
+        If RowClipboard9 = "1" Or RowClipboard9 = "True" Then dgvLabelGrid.Rows(dr).Cells(9).Value = 1 Else dgvLabelGrid.Rows(dr).Cells(9).Value = 0
     End Sub
     Sub DrawLabelColumn()
 
