@@ -13,14 +13,12 @@ Friend Class frmBiostrat
 
 		'----- Reset common dialog
 		OpenFileDialog1.Filter = "ElnoNia BWD Files (*.BWD)|*.bwd|ElnoNia DEF Files (*.DEF)|*.def|ElnoNia DEN Files (*.DEN)|*.den|Text Files (*.TXT)|*.txt|Comma Delimited (*.CSV)|*.csv"
-		' Clearing the name makes a cancelled dialog give an empty file name instead of the
-		' previous one.
 		OpenFileDialog1.FileName = vbNullString
 
 		If DefaultDataFolder <> "" Then OpenFileDialog1.InitialDirectory = DefaultDataFolder Else OpenFileDialog1.InitialDirectory = DataFolder
 
-		'----- Show "Open" dialog box
-		OpenFileDialog1.ShowDialog()
+		'----- Show "Open" dialog box; a cancelled dialog keeps the current file
+		If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
 		'----- Load file name
 		txtSourceFile.Text = OpenFileDialog1.FileName
@@ -86,6 +84,7 @@ ErrHandler:
 					Do While VB.Left(ReadLine, 1) <> "."
 						If Microsoft.VisualBasic.Trim$(ReadLine & vbNullString) = "..." Then Exit Do 'Reached end of data file
 						ReadLine = biostrat.ReadLine()
+						If ReadLine Is Nothing Then Exit Do 'End of file without a closing line
 						' Blank lines become "blank" so the prefix tests below see a non-empty
 						' line.
 						If Microsoft.VisualBasic.Trim$(ReadLine & vbNullString) = vbNullString Then ReadLine = "blank"
@@ -155,7 +154,7 @@ exitsub:
 		Exit Sub
 
 ErrHandler:
-		biostrat.Close()
+		If biostrat IsNot Nothing Then biostrat.Close()
 		MsgBox("Error drawing Biostrat column. " & Err.Number & " - " & Err.Description & " Sample: " & Depth)
 	End Sub
 
@@ -246,7 +245,7 @@ ErrHandler:
 
 ErrHandler:
 		MsgBox(Err.Number & " - " & Err.Description)
-		WriteCRV.Close()
+		If WriteCRV IsNot Nothing Then WriteCRV.Close()
 	End Sub
 
 	Public Sub WriteDefaultBiostratAttributes() 'Write attributes to default file
@@ -283,7 +282,7 @@ ErrHandler:
 
 ErrHandler:
 		MsgBox(Err.Number & " - " & Err.Description)
-		myDefaultFile.Close()
+		If myDefaultFile IsNot Nothing Then myDefaultFile.Close()
 	End Sub
 
 	Public Sub ReadBiostratAttributes() 'Read default attributes

@@ -24,9 +24,9 @@ Friend Class frmHeaders
 		If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 		txtSourceFile.Text = OpenFileDialog1.FileName
 		DataSourceFile = OpenFileDialog1.FileName
-		' The extension is the 3 characters after the first dot in the full path, e.g.
-		' "C:\Data\W1.bwd" gives "bwd".
-		IInstr = InStr(DataSourceFile, ".")
+		' The extension is the 3 characters after the last dot in the full path, e.g.
+		' "C:\Data.1\W1.bwd" gives "bwd".
+		IInstr = InStrRev(DataSourceFile, ".")
 		CurrentExtension = Mid(DataSourceFile, IInstr + 1, 3)
 
 		Dim argFullFileName As String = OpenFileDialog1.FileName

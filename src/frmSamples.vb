@@ -14,6 +14,7 @@ Friend Class frmSamples
         Dim ISamp As Short
         Dim Zline() As String
         Dim ZLines() As String
+        Dim MyReader As System.IO.StreamReader
         On Error GoTo L0
 
         SampFt = 0
@@ -30,13 +31,14 @@ Friend Class frmSamples
             On Error GoTo L0
             Dim Reader As New System.IO.StreamReader(DataSourceFile)
             Dim Buffer As String = Reader.ReadToEnd
-            ' Splitting on CRLF leaves the first line out as a header (the loop starts at 1) and
-            ' also leaves out the last element. For "Depth\r\n100\r\n200\r\n" the UBound is 3 and
-            ' myU is 2, so 100 and 200 land at indexes 0 and 1. Reading stops at the first row
-            ' whose first field is blank.
+            Reader.Close()
+            ' Splitting on CRLF leaves the first line out as a header (the loop starts at 1). For
+            ' "Depth\r\n100\r\n200\r\n" the UBound is 3, so 100 and 200 land at indexes 0 and 1.
+            ' Reading stops at the first row whose first field is blank, such as the empty element
+            ' after a final line break.
             ZLines = Split(Buffer, vbCrLf)
             Dim myU As Short
-            myU = UBound(ZLines) - 1
+            myU = UBound(ZLines)
             For IInstr = 1 To myU
                 Zline = Split(ZLines(IInstr), ",")
                 If Trim(Zline(0)) = "" Then Exit For
@@ -49,7 +51,7 @@ Friend Class frmSamples
             ' Open file for reading.
 
             Dim MyStringLine As String
-            Dim MyReader As New System.IO.StreamReader(DataSourceFile)
+            MyReader = New System.IO.StreamReader(DataSourceFile)
             ' Loop through entire file.
             While MyReader.Peek() <> -1
                 ' Read each line of the file into a string variable.
@@ -134,6 +136,7 @@ Friend Class frmSamples
         Exit Sub
 
 L0:
+        If MyReader IsNot Nothing Then MyReader.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number) & " Loading Sample depths.")
     End Sub
     ''' <summary>
@@ -209,7 +212,7 @@ L17:
         ' Error 53 (file not found) is ignored without a message.
         If Err.Number <> 53 Then
             MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
-            MyReader.Close()
+            If MyReader IsNot Nothing Then MyReader.Close()
         End If
         Exit Sub
 
@@ -220,15 +223,14 @@ L17:
 
         OpenFileDialog1.DefaultExt = CurrentBrowserExtension
         OpenFileDialog1.Filter = "ElnoNia Data Files (*.BWD)|*.bwd|ElnoNia DEF Files (*.DEF)|*.def|ElnoNia DEN Files (*.DEN)|*.den|LAS Files (*.LAS)|*.las|Comma Delimited (*.CSV)|*.csv"
-        ' Cancelling the dialog leaves FileName empty, which also blanks txtSourceFile and
-        ' DataSourceFile.
         OpenFileDialog1.FileName = vbNullString
         If DefaultDataFolder <> "" Then
             OpenFileDialog1.InitialDirectory = DefaultDataFolder
         Else
             OpenFileDialog1.InitialDirectory = DataFolder
         End If
-        OpenFileDialog1.ShowDialog()
+        ' A cancelled dialog keeps the current file.
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         txtSourceFile.Text = OpenFileDialog1.FileName
         DataSourceFile = OpenFileDialog1.FileName
 
@@ -332,8 +334,9 @@ L0:
         Dim WellXOffset As Double
         WellXOffset = XOffset
         If ColumnWidth = 0 Then ColumnWidth = 0.5
-        ' ColumnWidth is shared, so the doubled width stays in effect after this call.
-        If DoTVD = True Then ColumnWidth = ColumnWidth * 2
+        ' ColumnWidth is shared, so the doubled width stays in effect after this call. It is
+        ' doubled from the column's own width, so drawing again does not widen it further.
+        If DoTVD = True Then ColumnWidth = Val(txtColumnWidth.Text) * 2
         If MultSamp = 0 Then MultSamp = 1
         For ISamp = 0 To NumSamp - 1
             If SourceIsFeetOrMeters = "FEET" Then
@@ -380,7 +383,11 @@ L0:
                                 CurrentHeader = Trim(Samples_Meters(ISamp)) & " / " & Trim(Samples_Feet(ISamp))
                             End If
                         Else 'IF DUAL SAMPLE DEPTHS ARE NOT SELECTED, SHOW JUST FEET/METERS AS SELECTED
-                            CurrentHeader = Trim(Samples_Feet(ISamp))
+                            If SourceIsFeetOrMeters = "FEET" Then
+                                CurrentHeader = Trim(Samples_Feet(ISamp))
+                            Else
+                                CurrentHeader = Trim(Samples_Meters(ISamp))
+                            End If
                         End If
                         CurrentTextColorIndex = 6
                         Exit For

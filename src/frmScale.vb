@@ -61,6 +61,7 @@ Public Class frmScale
                         NumSamp = NumSamp + 1
                     End If
                 Loop
+                objReader.Close()
             Case ".DEF", ".DEN", ".BWD"
 
                 Dim InStart As System.IO.StreamReader = IO.File.OpenText(DataSourceFile)
@@ -94,6 +95,7 @@ Public Class frmScale
                         End If
                     End If
                 Loop
+                InStart.Close()
             Case ".LAS", ".TXT"
                 Dim InStart As System.IO.StreamReader = IO.File.OpenText(DataSourceFile)
                 Dim ReadingField As String
@@ -388,7 +390,7 @@ Err_Handler:
                     If optManualScale.Checked = True Then
                         ReadInput = InStart.ReadLine
                         txtLastOnScale.Text = ReadInput
-                        MaxScale = ReadInput
+                        MaxScale = Val(ReadInput)
                     End If
                 Case "[chkSaveAsDefaultScale]"
                     ReadInput = InStart.ReadLine
@@ -411,6 +413,7 @@ Err_Handler:
         InStart.Close()
         Exit Sub
 Err_Handler:
+        If InStart IsNot Nothing Then InStart.Close()
         MsgBox("Error getting Scale Attributes. " + DefinitionFile + "  " + Err.Number.ToString + " - " + Err.Description)
     End Sub
 
@@ -504,7 +507,7 @@ Err_Handler:
         isScaleAttributes.Close()
         Exit Sub
 Err_Handler:
-        isScaleAttributes.Close()
+        If isScaleAttributes IsNot Nothing Then isScaleAttributes.Close()
         MsgBox("Error writing Scale attributes.. - " + Err.Number.ToString + ": " + Err.Description)
     End Sub
     Public Sub WriteScaleAttributes()
@@ -571,7 +574,7 @@ Err_Handler:
         isScaleAttributes.Close()
         Exit Sub
 Err_Handler:
-        isScaleAttributes.Close()
+        If isScaleAttributes IsNot Nothing Then isScaleAttributes.Close()
         MsgBox("Error writing Scale attributes.. - " + Err.Number.ToString + ": " + Err.Description)
     End Sub
 
@@ -580,7 +583,7 @@ Err_Handler:
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.DefaultExt = ".TVD"
         OpenFileDialog1.Filter = "Data File (*.tvd)|*.tvd|LAS File (*.las)|*.las"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         txtTVDFile.Text = OpenFileDialog1.FileName
         Exit Sub
 Err_Handler:
@@ -610,7 +613,8 @@ Err_Handler:
         OpenFileDialog1.Filter = "ElnoNia Data Files (*.BWD)|*.bwd|ElnoNia Data Files (*.DEN)|*.den|ElnoNia DEF Files (*.DEF)|*.def|LAS Files (*.LAS)|*.las|Comma Delimited (*.CSV)|*.csv"
         OpenFileDialog1.FileName = Nothing
         If DefaultDataFolder <> "" Then OpenFileDialog1.InitialDirectory = DefaultDataFolder Else OpenFileDialog1.InitialDirectory = DataFolder
-        OpenFileDialog1.ShowDialog()
+        ' A cancelled dialog keeps the current file.
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         txtSourceFile.Text = OpenFileDialog1.FileName
         DataSourceFile = OpenFileDialog1.FileName
 
@@ -623,8 +627,9 @@ Err_Handler:
         DefinitionFile = DefinitionsFolder + WellPrefix + " Scale.CRV"
         DefaultDataFolder = Path.GetDirectoryName(OpenFileDialog1.FileName)
         ' A newly chosen file always starts in automatic mode, so GetScale sets the limits from
-        ' the data rounded to hundreds.
+        ' the data rounded to hundreds, with no top limit left from the previous file.
         AutoVerticleScale = True
+        txtFirstOnScale.Text = ""
         GetScale()
 
 
@@ -714,7 +719,7 @@ Err_Handler:
             ' Same depth-to-Y formula as GetScale, less the well shift. With MinDepth 4000, depth
             ' 4100, MultVert 1 and shift 0, Y = -1.
             LineStartY = ((CDbl(ReadingFieldStr) - MinDepth) * -0.01 * MultVert) - ShiftWellValue
-            If LineStartY >= MaxYCoord Then Exit Do 'stop drawing lines
+            If LineStartY <= MaxYCoord Then Exit Do 'stop drawing lines below the extent
             If (inx Mod 10 = 0) Then LineEndX = XOffset + 0.05 Else LineEndX = XOffset + 0.025
             LineEndY = ((CDbl(ReadingFieldStr) - MinDepth) * -0.01 * MultVert) - ShiftWellValue
             SendObjectToBack = False

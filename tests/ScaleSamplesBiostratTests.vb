@@ -31,7 +31,7 @@ Public Class ScaleSamplesBiostratTests
     End Sub
 
     <Fact>
-    Sub DirectionalWellConvertsTheScaleToTrueVerticalDepth()
+    Sub DirectionalWellConvertsTheScaleToTrueVerticalDepthAndDoublesTheSampleColumnOnce()
         Dim limits As String = Nothing
         Ui.Run(Sub()
                    Dim sc As New frmScale
@@ -40,10 +40,16 @@ Public Class ScaleSamplesBiostratTests
                    AutoVerticleScale = True
                    DoTVD = True
                    sc.GetScale()
-                   DoTVD = False
                    limits = MinScale & "-" & MaxScale
+                   Dim sm As New frmSamples
+                   sm.txtSourceFile.Text = Well
+                   sm.LoadSamples()
+                   sm.DrawSamplesNow()
+                   sm.DrawSamplesNow()
+                   DoTVD = False
+                   limits &= " width " & ColumnWidth
                End Sub)
-        Assert.Equal("3700-4100", limits)
+        Assert.Equal("3700-4100 width 1", limits)
     End Sub
 
     <Fact>
@@ -60,8 +66,12 @@ Public Class ScaleSamplesBiostratTests
                    sm.LoadSamples()
                    counts.Add(NumSamp & ":" & Samples_Meters(NumSamp - 1))
                    SourceIsFeetOrMeters = "FEET"
+                   sm.txtSourceFile.Text = Ui.DataFile("W4.CSV", "Depth,Count", "1200,3", "1300,5")
+                   File.WriteAllText(sm.txtSourceFile.Text, File.ReadAllText(sm.txtSourceFile.Text).TrimEnd())
+                   sm.LoadSamples()
+                   counts.Add(NumSamp & ":" & Samples_Feet(NumSamp - 1))
                End Sub)
-        Assert.Equal({"3:4450", "3:1400"}, counts.ToArray())
+        Assert.Equal({"3:4450", "3:1400", "2:1300"}, counts.ToArray())
     End Sub
 
     <Fact>
@@ -169,18 +179,112 @@ Public Class ReopenedColumnTests
     End Sub
 
     <Fact>
-    Sub BiostratWithAMissingSourceHandsNoTops()
+    Sub BiostratWithAMissingSourceHandsNoTopsAndOneEndingInsideATopReturns()
         Dim counts As New List(Of Integer)
         Dim shown = Ui.Run(Sub()
                                Dim bs As New frmBiostrat
                                MinScale = 4100 : MaxScale = 4500 : MinDepth = 4100 : MultVert = 1 : MultSamp = 1 : DoTVD = False
-                               For Each source In {"W1.BWD", "Gone.BWD"}
+                               Ui.DataFile("Open.BWD", "Well O", "@4300-4310", "=Globigerina bulloides           [3")
+                               For Each source In {"W1.BWD", "Gone.BWD", "Open.BWD"}
                                    DataSourceFile = Path.Combine(Ui.Folder, "Data", source)
                                    bs.DrawBiostrat()
                                    counts.Add(BiostratArray_Count)
                                Next
                            End Sub)
-        Assert.Equal({2, 0}, counts.ToArray())
+        Assert.Equal({2, 0, 0}, counts.ToArray())
         Assert.StartsWith("Data source file not found", shown.Single())
+    End Sub
+End Class
+
+Public Class ScaleSamplesBiostratFileTests
+    Shared ReadOnly Well As String = Path.Combine(Ui.Folder, "Data", "W1.BWD")
+
+    <Fact>
+    Sub BrowseKeepsTheFileOnCancelAndReadsTheNewFileAfresh()
+        Dim seen As New List(Of String)
+        Dim dotted = Path.Combine(Ui.Folder, "Data.1", "W1.BWD")
+        Directory.CreateDirectory(Path.GetDirectoryName(dotted))
+        File.Copy(Well, dotted, True)
+        Dim shown = Ui.Run(Sub()
+                   Dim sc As New frmScale, sm As New frmSamples, bs As New frmBiostrat, hd As New frmHeaders
+                   For Each f As Form In {sc, sm, bs, hd}
+                       f.Show()
+                   Next
+                   DataSourceFile = Well
+                   sc.txtSourceFile.Text = Well : sm.txtSourceFile.Text = Well : bs.txtSourceFile.Text = Well
+                   sc.txtTVDFile.Text = "W1.TVD"
+                   Ui.Browse(sc.cmdBrowse, sc.OpenFileDialog1, Nothing)
+                   Ui.Browse(sc.cmdBrowseDirSurveyFile, sc.OpenFileDialog1, Nothing)
+                   Ui.Browse(sm.cmdBrowse, sm.OpenFileDialog1, Nothing)
+                   Ui.Browse(bs.cmdBrowse, bs.OpenFileDialog1, Nothing)
+                   seen.Add(String.Join("|", sc.txtSourceFile.Text, sc.txtTVDFile.Text, sm.txtSourceFile.Text, bs.txtSourceFile.Text, DataSourceFile))
+                   sc.txtFirstOnScale.Text = "4100"
+                   MaxYCoord = 0
+                   Ui.Browse(sc.cmdBrowse, sc.OpenFileDialog1, Ui.DataFile("Shallow.CSV", "Depth,Count", "915,4", "1005,3"))
+                   seen.Add(sc.txtFirstOnScale.Text & "-" & sc.txtLastOnScale.Text)
+                   Ui.Browse(hd.cmdBrowse, hd.OpenFileDialog1, dotted)
+                   seen.Add(CurrentExtension)
+               End Sub)
+        Assert.Empty(shown)
+        Assert.Equal({String.Join("|", Well, "W1.TVD", Well, Well, Well), "900-1100", "BWD"}, seen.ToArray())
+    End Sub
+
+    <Fact>
+    Sub FilesThatCannotBeOpenedOrWrittenGiveAMessageAndNoCrash()
+        Dim shown = Ui.Run(Sub()
+                               Dim bs As New frmBiostrat, sc As New frmScale, sm As New frmSamples
+                               MinScale = 4100 : MaxScale = 4500 : MinDepth = 4100 : DoTVD = False
+                               DataSourceFile = Well
+                               Ui.WhileLocked(Well, Sub() bs.DrawBiostrat())
+                               Dim definitions = DefinitionsFolder
+                               DefinitionsFolder = Ui.Folder & "Gone" & Path.DirectorySeparatorChar
+                               CurveHeader = "Tops" : CurrentHeader = "Tops"
+                               bs.WriteBiostratAttributes()
+                               bs.WriteDefaultBiostratAttributes()
+                               sc.txtHeader.Text = "Scale"
+                               DefinitionFile = DefinitionsFolder & "W1 Scale.CRV"
+                               sc.WriteScaleAttributes()
+                               sc.WriteDefualtScaleAttributes()
+                               DefinitionsFolder = definitions
+                               DefinitionFile = DefinitionsFolder & "W1 Sample Depths.CRV"
+                               File.WriteAllText(DefinitionFile, "[txtTextSize]" & vbCrLf & ".1" & vbCrLf)
+                               sm.txtHeader.Text = "Samples"
+                               Ui.WhileLocked(DefinitionFile, Sub() sm.ReadSamDepthsAttributes())
+                           End Sub)
+        Assert.Equal(6, shown.Count)
+        Assert.StartsWith("Error drawing Biostrat column", shown(0))
+        Assert.All(shown.Skip(3).Take(2), Sub(m) Assert.StartsWith("Error writing Scale attributes", m))
+    End Sub
+
+    <Fact>
+    Sub ReadersLeaveTheirFilesFreeAndReadToTheEnd()
+        Dim free As New List(Of Boolean)
+        Dim units As String = Nothing
+        Ui.Run(Sub()
+                   Dim sc As New frmScale, sm As New frmSamples
+                   Dim csv = Ui.DataFile("Free.CSV", "Depth,Count", "915,4", "1005,3")
+                   Dim empty = Ui.DataFile("Empty.BWD", "Well E", "...")
+                   AutoVerticleScale = True : DoTVD = False
+                   For Each source In {csv, Well}
+                       DataSourceFile = source
+                       sc.GetScale()
+                       free.Add(Ui.IsFree(source))
+                   Next
+                   For Each source In {csv, empty}
+                       sm.txtSourceFile.Text = source
+                       sm.LoadSamples()
+                       free.Add(Ui.IsFree(source))
+                   Next
+                   DefinitionFile = DefinitionsFolder & "Bad Scale.CRV"
+                   File.WriteAllText(DefinitionFile, "[txtFirstOnScale]" & vbCrLf & "99999999999" & vbCrLf)
+                   sc.ReadScaleAttributes()
+                   free.Add(Ui.IsFree(DefinitionFile))
+                   File.WriteAllText(DefinitionFile, String.Join(vbCrLf, "[AutoManualScale]", "False", "[ManualMaxScale]", "", "[radSourceIsFeet]", "False", ""))
+                   sc.ReadScaleAttributes()
+                   units = SourceIsFeetOrMeters
+                   SourceIsFeetOrMeters = "FEET"
+               End Sub)
+        Assert.Equal({True, True, True, True, True}, free.ToArray())
+        Assert.Equal("METERS", units)
     End Sub
 End Class

@@ -73,6 +73,37 @@ Module Ui
 
     Const Hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
 
+    ''' <summary>True when no reader or writer of the program still holds the file open.</summary>
+    Function IsFree(file As String) As Boolean
+        Try
+            Using New FileStream(file, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            End Using
+            Return True
+        Catch ex As IOException
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>Runs the action while another program holds the file open, so it cannot be opened.</summary>
+    Sub WhileLocked(file As String, action As Action)
+        Using New FileStream(file, FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.None)
+            action()
+        End Using
+    End Sub
+
+    ''' <summary>Clicks a browse button and answers its file dialog with the path, or cancels it when the path is Nothing.</summary>
+    Sub Browse(button As Button, dialog As FileDialog, path As String)
+        Later(Sub()
+                  If path Is Nothing Then
+                      CType(GetType(FileDialog).GetField("cancelButton", Hidden).GetValue(dialog), Button).PerformClick()
+                  Else
+                      CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(dialog), ComboBox).Text = path
+                      CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(dialog), Button).PerformClick()
+                  End If
+              End Sub)
+        button.PerformClick()
+    End Sub
+
     ''' <summary>Runs the action once the message loop runs, as a click of the user would.</summary>
     Sub Later(action As Action)
         Dim once As New Windows.Forms.Timer With {.Interval = 100}
