@@ -508,6 +508,10 @@ L0:
                         bs.myCallerBiostrat = Me
                         CurrentHeader = Trim(dgvMainTemplate.Rows.Item(i).Cells(2).Value)
                         DataSourceFile = Trim(dgvMainTemplate.Rows.Item(i).Cells(3).Value)
+                        WellPrefix = Path.GetFileName(DataSourceFile)
+                        IInstr = InStr(WellPrefix, ".")
+                        If IInstr = 0 Then Exit For
+                        WellPrefix = WellPrefix.Substring(0, IInstr - 1)
                         RotateHeader = False
                         bs.ReadBiostratAttributes()
                         bs.txtHeader.Text = CurrentHeader
@@ -727,6 +731,7 @@ L0:
         GridChanged = False
         Exit Sub
 L0:
+        If ut IsNot Nothing Then ut.Close()
         MsgBox("Error saving " & CurrentBCT & ".   " & Err.Number & " - " & ErrorToString(Err.Number))
         GridChanged = False
     End Sub

@@ -82,9 +82,8 @@ Friend Class frmElogs
         Else
 			OpenFileDialog1.InitialDirectory = DataFolder
         End If
-        ' The dialog result is not checked. On Cancel, FileName stays as cleared above, and both
-        ' loaders below return early when DataSourceFile is blank.
-        OpenFileDialog1.ShowDialog() 
+        ' A cancelled dialog keeps the current file.
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 		txtSourceFile.Text = OpenFileDialog1.FileName
 
 		DataSourceFile = OpenFileDialog1.FileName
@@ -356,9 +355,9 @@ ErrHandler:
 		Exit Sub
 ErrHandler:
 		If Err.Number = 53 Or Err.Number = 62 Then 
-			readText.Close() 'lines of field with no data
+			If readText IsNot Nothing Then readText.Close() 'lines of field with no data
 		Else
-			readText.Close()
+			If readText IsNot Nothing Then readText.Close()
 			MsgBox(Err.Number & " - " & ErrorToString())
 		End If
 	End Sub
@@ -531,17 +530,18 @@ ErrorHandler:
         NumSamp = 0
         For i = 0 To NumEdata - 1
 															 
+			' Sample i is read and, when it is in view, stored as point NumSamp.
 			If EDepth(i) >= MinDepth Then 'don't plot curve data if depth above the view
 				If chkLogarithmic.Checked Then
 					' The value becomes 100 times its base-10 log before the scale minimum is
 					' taken off, so the scale limits must be in those units. For example, 10
 					' becomes 100. A value of 0 gives negative infinity, which the lower clamp
 					' then moves to XOffset + 0.01.
-					EData(NumSamp) = System.Math.Log(EData(NumSamp), 10) * 100
+					EData(i) = System.Math.Log(EData(i), 10) * 100
 				End If
 
-				EData(NumSamp) = EData(NumSamp) - MinElogScale
-                ScaleFactor = EData(NumSamp) / MaxMinDiffTotal
+				EData(i) = EData(i) - MinElogScale
+                ScaleFactor = EData(i) / MaxMinDiffTotal
                 ' Example: scale 0 to 100, width 1.5, XOffset 2 and value 40 give 2 + 1.5 × 0.4 =
                 ' 2.6. Results outside the column are clamped to XOffset + ColumnWidth on the
                 ' right and XOffset + 0.01 on the left.
@@ -552,17 +552,17 @@ ErrorHandler:
                 If XPt(NumSamp) < XOffset Then
                     XPt(NumSamp) = XOffset + 0.01
                 End If
-                If EDepth(NumSamp) >= MaxDepth Then
+                If EDepth(i) >= MaxDepth Then
                     ' Example: depth 4500, MinDepth 4000 and MultVert 2 give -10.
-                    YPt(NumSamp) = ((EDepth(NumSamp) - MinDepth) * -0.01 * MultVert)
+                    YPt(NumSamp) = ((EDepth(i) - MinDepth) * -0.01 * MultVert)
                     NumSamp += 1
                     Exit For
                 Else
 
-                    YPt(NumSamp) = ((EDepth(NumSamp) - MinDepth) * -0.01 * MultVert)
+                    YPt(NumSamp) = ((EDepth(i) - MinDepth) * -0.01 * MultVert)
                 End If
+                NumSamp += 1
             End If
-            NumSamp += 1
         Next i
 
         LastX = XOffset
@@ -605,9 +605,9 @@ ErrorHandler:
 		On Error GoTo ErrorHandler
 
 		If chkDrawOnLastCol.CheckState = System.Windows.Forms.CheckState.Checked Then
-			' Each superimposed curve moves the scale label position by 0.35 - ShiftWellValue from
-			' the previous one. A new column resets it.
-			Current_Y_ScalePos += (0.35 - ShiftWellValue)
+			' Each superimposed curve moves the scale label position by 0.35 from the previous one,
+			' which already holds the well shift. A new column resets it.
+			Current_Y_ScalePos += 0.35
 		Else
 			Current_Y_ScalePos = 0.15 - ShiftWellValue
 		End If
@@ -736,6 +736,7 @@ ErrorHandler:
 
                     If Trim(LineFromFile) = "" Then
                         MsgBox("Blank lines not allowed in Log file, please remove them - Getting Curve Names.")
+                        strReader.Close()
                         Exit Sub
                     End If
 
@@ -781,6 +782,7 @@ ErrorHandler:
         Exit Sub 'if the curves are not found then exit the sub
 
 ErrorHandler:
+        If strReader IsNot Nothing Then strReader.Close()
         MsgBox(ErrorToString() & " - Getting Curve Header Names in Elog File: " & DataSourceFile)
         Exit Sub
 
@@ -900,9 +902,9 @@ ErrorHandler:
             If Count2 = SkipDataPoint Then ' variable whether to skip data points
 
                 Count2 = 0 ' counts to the number you want to skip
-                ' Splits on single spaces. Empty fields are skipped below, so a run of spaces
-                ' counts as one delimiter.
-                aryFields = Split(strAryLines(lineIdx), " ")
+                ' Splits on single spaces and commas. Empty fields are skipped below, so a run of
+                ' spaces counts as one delimiter.
+                aryFields = Split(Replace(strAryLines(lineIdx), ",", " "), " ")
 
                 For i As Integer = 0 To UBound(aryFields) ' for the number of fields per current data line
                     If aryFields(i) <> "" Then 'if any of the lines of data have consecutive delimiters, the blank fields are skipped so the depth is not set to zero
@@ -1072,7 +1074,7 @@ ErrorHandler:
             If EDepth(i) >= MinDepth Then 'don't plot curve data if depth above the view
                 If EDepth(i) >= MaxDepth Then Exit For
                 If EData(i) <> 0 Then
-                    ScaleFactor = EData(i) / MaxMinDiffTotal
+                    ScaleFactor = (EData(i) - MinElogScale) / MaxMinDiffTotal
                     ' The 0.1 offset is added before the column clamp. Example: scale 0 to 100,
                     ' width 1.5, XOffset 2 and value 40 give 2.7.
                     TickLineX(0) = ColumnWidth * ScaleFactor + XOffset + 0.1

@@ -5,6 +5,8 @@ Partial Friend Class frmFraming
   ''' at row CurrentRow.
   ''' </summary>
   Public myCallerFraming As FrmBugCAD
+  ''' <summary>Set when writing a frame definition failed, so its button keeps the dialog open.</summary>
+  Dim WriteFailed As Boolean
 
   Public Sub BackGrid()
     Dim CenterXArray(7) As Double
@@ -195,9 +197,9 @@ ErrHand:
       'This applies to both single and 2 or 3 well framing.
     End If
 
-    'Print Date and time in lower left corner of frame
+    'Print Date and time in lower left corner of frame; BottomEdge is a height from TopEdge
     ObjectArray(0) = LeftEdge + .5
-    ObjectArray(1) = BottomEdge - .25 - ShiftWellValue
+    ObjectArray(1) = TopEdge + BottomEdge + .25 - ShiftWellValue
     ' Today and TimeOfDay are formatted by the current culture.
     msg = "Created in BugCAD on " & Today & "  " & TimeOfDay()
     EntityType = "Overall Frame"
@@ -408,10 +410,11 @@ CancelSaveFileNameRequest:
     'Put values from
     'text boxes into big frame attributes file
 
+    WriteFailed = False
     Call WriteIndividualFrameAttribbs()
+    ' A failed write has shown its message; the dialog stays open with the settings.
+    If WriteFailed Then Exit Sub
 
-    ' Runs after the file is written, so the grid label is set even when writing failed and showed
-    ' a message.
     Me.myCallerFraming.dgvMainTemplate.Rows(CurrentRow).Cells(2).Value = "Individual Frame"
     Me.Close()
 
@@ -465,6 +468,7 @@ CancelSaveFileNameRequest:
 
 WriteBigFrameAttribsError:
     If Not myFileS Is Nothing Then myFileS.Close()
+    WriteFailed = True
     MsgBox(ErrorToString(Err.Number))
   End Sub
 
@@ -530,13 +534,16 @@ WriteBigFrameAttribsError:
 
 WriteBigFrameAttribsError:
     If Not myFileS Is Nothing Then myFileS.Close()
+    WriteFailed = True
     MsgBox(ErrorToString(Err.Number))
   End Sub
   Private Sub cmdQuitSaveOverall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdQuitSaveOverall.Click
     'Put values from
     'text boxes into big frame attributes file
 
+    WriteFailed = False
     Call WriteOverallFrameAttribbs()
+    If WriteFailed Then Exit Sub
     Me.myCallerFraming.dgvMainTemplate.Rows(CurrentRow).Cells(2).Value = "Overall Frame"
 
     Me.Close()

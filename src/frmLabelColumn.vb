@@ -38,10 +38,11 @@ Friend Class frmLabelColumn
         Dim LineReadIn, AgeTextUpper, AgeNameUpper As String
         Dim i, ii, NumLegendItems, Isemi As Int16
         Dim IRowCount As Integer
+        Dim MyStreamReader As StreamReader
 
         On Error GoTo AnErrorHasOccured
         If File.Exists(ChronostratFolder & "Age Event Color Lookup.txt") = True Then
-            Dim MyStreamReader As StreamReader = File.OpenText(ChronostratFolder & "Age Event Color Lookup.txt")
+            MyStreamReader = File.OpenText(ChronostratFolder & "Age Event Color Lookup.txt")
             i = 0
             While MyStreamReader.Peek() <> -1
                 LineReadIn = MyStreamReader.ReadLine()
@@ -92,6 +93,7 @@ Friend Class frmLabelColumn
             Exit Sub
         End If
 AnErrorHasOccured:
+        If MyStreamReader IsNot Nothing Then MyStreamReader.Close()
         ' Error 32755 is passed over silently; every other error is shown.
         If Err.Number = 32755 Then
         Else
@@ -117,7 +119,8 @@ AnErrorHasOccured:
         End If
 
 
-        OpenFileDialog1.ShowDialog()
+        ' A cancelled dialog keeps the current source.
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         BW_AgeZoneSource = OpenFileDialog1.FileName
         txtBW_AgeZoneSource.Text = BW_AgeZoneSource
         Exit Sub
@@ -183,7 +186,8 @@ AnErrorHasOccured:
         While MyStreamReader.Peek() <> -1
             FullLine = MyStreamReader.ReadLine()
             ' Padding lets the first-character test work on empty or short outer lines. Lines read
-            ' inside the block are not padded.
+            ' inside the block are not padded; Mid reads their prefixes, so a short or empty line
+            ' simply does not match.
             FullLine = FullLine & "                                      "
             ' A line starting with "@" opens a sample block. Characters 2-6 are taken as that
             ' block's depth, and the block runs until a line starting with ".".
@@ -191,6 +195,7 @@ AnErrorHasOccured:
                 LineReadIn = Mid(FullLine, 2, 5)
                 Do
                     FullLine = MyStreamReader.ReadLine()
+                    If FullLine Is Nothing Then Exit Do 'End of file without a closing "." line
                     ' With a header set, every "KEY: value" line whose key equals the header,
                     ' ignoring case, is collected, including several from one block. Clicking an
                     ' option copies its text into the header, so "Stage" matches "STAGE:" here.
@@ -207,49 +212,49 @@ AnErrorHasOccured:
                     Else
                         ' Only with an empty header do the option prefixes apply, and each takes
                         ' just the first matching line of a block before leaving it.
-                        If optStage.Checked = True And UCase(FullLine.Substring(0, 6)) = "STAGE:" Then
+                        If optStage.Checked = True And UCase(Mid(FullLine, 1, 6)) = "STAGE:" Then
                             BWLabelData(i) = Trim(Mid(FullLine, 7))
                             DepthData(i) = BWLabelData(i)
                             ColorData(i) = LineReadIn
                             i = i + 1
                             Exit Do
                         End If
-                        If optLoadAge.Checked = True And UCase(FullLine.Substring(0, 4)) = "AGE:" Then
+                        If optLoadAge.Checked = True And UCase(Mid(FullLine, 1, 4)) = "AGE:" Then
                             BWLabelData(i) = Trim(Mid(FullLine, 5))
                             DepthData(i) = BWLabelData(i)
                             ColorData(i) = LineReadIn
                             i = i + 1
                             Exit Do
                         End If
-                        If optLoadZone.Checked = True And UCase(FullLine.Substring(0, 5)) = "ZONE:" Then
+                        If optLoadZone.Checked = True And UCase(Mid(FullLine, 1, 5)) = "ZONE:" Then
                             BWLabelData(i) = Trim(Mid(FullLine, 6))
                             DepthData(i) = BWLabelData(i)
                             ColorData(i) = LineReadIn
                             i = i + 1
                             Exit Do
                         End If
-                        If optPeriod.Checked = True And UCase(FullLine.Substring(0, 7)) = "PERIOD:" Then
+                        If optPeriod.Checked = True And UCase(Mid(FullLine, 1, 7)) = "PERIOD:" Then
                             BWLabelData(i) = Trim(Mid(FullLine, 8))
                             DepthData(i) = BWLabelData(i)
                             ColorData(i) = LineReadIn
                             i = i + 1
                             Exit Do
                         End If
-                        If optFormation.Checked = True And UCase(FullLine.Substring(0, 10)) = "FORMATION:" Then
+                        If optFormation.Checked = True And UCase(Mid(FullLine, 1, 10)) = "FORMATION:" Then
                             BWLabelData(i) = Trim(Mid(FullLine, 11))
                             DepthData(i) = BWLabelData(i)
                             ColorData(i) = LineReadIn
                             i = i + 1
                             Exit Do
                         End If
-                        If optSubzone.Checked = True And UCase(FullLine.Substring(0, 8)) = "SUBZONE:" Then
+                        If optSubzone.Checked = True And UCase(Mid(FullLine, 1, 8)) = "SUBZONE:" Then
                             BWLabelData(i) = Trim(Mid(FullLine, 9))
                             DepthData(i) = BWLabelData(i)
                             ColorData(i) = LineReadIn
                             i = i + 1
                             Exit Do
                         End If
-                        If optMa.Checked = True And UCase(FullLine.Substring(0, 3)) = "MA:" Then
+                        If optMa.Checked = True And UCase(Mid(FullLine, 1, 3)) = "MA:" Then
                             BWLabelData(i) = Trim(Mid(FullLine, 4))
                             DepthData(i) = BWLabelData(i)
                             ColorData(i) = LineReadIn
@@ -257,7 +262,7 @@ AnErrorHasOccured:
                             Exit Do
                         End If
                     End If
-                Loop While FullLine.Substring(0, 1) <> "."
+                Loop While Mid(FullLine, 1, 1) <> "."
             End If
         End While
         ' Filling stops at the first slot with no depth and never goes past the grid's row count.
@@ -270,8 +275,9 @@ AnErrorHasOccured:
                 ' at 100, 150 and 200 give rows 100-150 and 150-200.
                 dgvLabelGrid.Rows.Item(i).Cells(1).Value = Val(ColorData(i + 1))
                 ' For the last row there is no next depth, so the depth of the last "@" block read
-                ' is used. That equals the row's own top when that block held the label.
-                If Val(ColorData(i + 1)) = 0 Then dgvLabelGrid.Rows.Item(i).Cells(1).Value = Val(LineReadIn)
+                ' is used. When that block held the label itself, the base stays 0 and the box runs
+                ' to the scale bottom when drawn.
+                If Val(ColorData(i + 1)) = 0 And Val(LineReadIn) > Val(ColorData(i)) Then dgvLabelGrid.Rows.Item(i).Cells(1).Value = Val(LineReadIn)
             Else
                 dgvLabelGrid.Rows.Item(i).Cells(1).Value = ""
             End If
@@ -290,7 +296,7 @@ AnErrorHasOccured:
 
 AnErrorHasOccured:
 
-        MyStreamReader.Close()
+        If MyStreamReader IsNot Nothing Then MyStreamReader.Close()
 
         MsgBox("Error Loading BugWare labels in cmdLoadBWfile sub:  " & Err.Number & " _ " & ErrorToString())
         Exit Sub
@@ -303,10 +309,11 @@ AnErrorHasOccured:
             MsgBox("No Column Header defined. Fill in the text box with a header.")
             Exit Sub
         End If
-        ' The file name must contain a dot; everything from the first dot on is dropped. "W12.bwd"
-        ' with header "Stage" gives "C:\BugCAD\Definitions\W12 Stage.CRV".
+        ' The file name must contain a dot, or nothing is saved; everything from the first dot on is
+        ' dropped. "W12.bwd" with header "Stage" gives "C:\BugCAD\Definitions\W12 Stage.CRV".
         WellPrefix = System.IO.Path.GetFileName(DataSourceFile)
         IInstr = InStr(WellPrefix, ".")
+        If IInstr = 0 Then Exit Sub
         WellPrefix = WellPrefix.Substring(0, IInstr - 1)
         DefinitionFile = DefinitionsFolder & WellPrefix & " " & CurrentHeader & ".CRV"
         ' The main template row is updated before the file is written, so it changes even if the
@@ -728,7 +735,7 @@ comma_format:
                 Case "[User Line Weight]"
                     CurrentColDepth = MyStreamReader4.ReadLine()
                     UserLineWeight = Val(CurrentColDepth)
-                    If Trim(UserLineWeight) = "" Then UserLineWeight = "20"
+                    If Trim(CurrentColDepth) = "" Then UserLineWeight = "20"
                     cmbLineWeights.Text = UserLineWeight
             End Select
 exitnow:
@@ -737,7 +744,7 @@ exitnow:
         Exit Sub
 
 AnErrorHasOccured:
-        MyStreamReader4.Close()
+        If MyStreamReader4 IsNot Nothing Then MyStreamReader4.Close()
         ' Error 53 is file not found, reported as attributes never having been saved.
         If Err.Number = 53 Then
             MsgBox("Attributes have not been saved for the Label Boxes Column.  ")
@@ -799,6 +806,7 @@ exitheremson:
 
         ColumnWidth = Val(txtLabelColumnWidth.Text)
         If ColumnWidth = 0 Then ColumnWidth = 0.5
+        LabelColumnWidth = ColumnWidth
         If txtLabelColumnHeader.Text = "" Then
             MsgBox("Please enter Header text for this column.")
             Exit Sub
@@ -868,8 +876,8 @@ exitheremson:
                 Corner1Y = (FromDepth * MultSamp - MinDepth) * -0.01 * MultVert - ShiftWellValue
                 Corner2X = XOffset
                 Corner2Y = Corner1Y + RectHeight
-                ' Corner 3 uses LabelColumnWidth, kept current by the width box's TextChanged
-                ' handler. The 0.5 fallback above goes only into ColumnWidth.
+                ' Corner 3 uses LabelColumnWidth, set above with the same 0.5 fallback as
+                ' ColumnWidth.
                 Corner3X = XOffset + LabelColumnWidth
                 Corner3Y = Corner2Y
                 Corner4X = Corner3X

@@ -99,4 +99,45 @@ Public Class DrawChartTests
                End Sub)
         Assert.Equal({"Overall Frame|Example chart|-2", "Scale", "Overall Frame|Example chart|-2"}, handed.Select(Function(h) If(h.StartsWith("Scale"), "Scale", h)).ToArray())
     End Sub
+
+    <Fact>
+    Sub BiostratRowReadsItsOwnWellsDefinitionAfterAnotherWellsColumn()
+        Dim w5 = Ui.DataFile("D5.BWD", "@4250-4260", "!Top C", ".", "...")
+        Dim x As New List(Of Double)
+        Ui.Run(Sub()
+                   Define("W1 Tops.CRV", "[X coordinate]", "2")
+                   Define("D5 Tops.CRV", "[X coordinate]", "6")
+                   Dim main = Ui.Forms.FrmBugCAD
+                   main.Show()
+                   main.NewTemplateToolStripMenuItem.PerformClick()
+                   main.doSmth1 = Sub() If EntityType = "Biostrat" Then x.Add(XOffset)
+                   TemplateTests.SetRow(main.dgvMainTemplate, 0, 1, "Scale", "Scale", Path.Combine(Ui.Folder, "Data", "W1.BWD"))
+                   TemplateTests.SetRow(main.dgvMainTemplate, 1, 1, "Biostrat", "Tops", w5)
+                   main.CurrentBCT = DefinitionsFolder & "OtherWell.BCT"
+                   main.CmdDrawChart.PerformClick()
+               End Sub)
+        Assert.Equal({6.0}, x.ToArray())
+    End Sub
+
+    <Fact>
+    Sub FrameThatCannotBeSavedKeepsItsDialogOpenAndTheRowUnlabelled()
+        Dim kept As New List(Of String)
+        Ui.Run(Sub()
+                   Dim main = Ui.Forms.FrmBugCAD
+                   main.Show()
+                   main.NewTemplateToolStripMenuItem.PerformClick()
+                   CurrentRow = 1
+                   Dim fr As New frmFraming With {.myCallerFraming = main}
+                   fr.Show()
+                   Dim definitions = DefinitionsFolder
+                   DefinitionsFolder = Ui.Folder & "Gone" & Path.DirectorySeparatorChar
+                   WellPrefix = "W1"
+                   fr.cmdQuitSaveIndividual.PerformClick()
+                   main.CurrentBCT = DefinitionsFolder & "Lost.BCT"
+                   fr.cmdQuitSaveOverall.PerformClick()
+                   DefinitionsFolder = definitions
+                   kept.Add(fr.Visible & " " & CStr(main.dgvMainTemplate.Rows(1).Cells(2).Value))
+               End Sub)
+        Assert.Equal({"True "}, kept.ToArray())
+    End Sub
 End Class
