@@ -91,7 +91,7 @@ Partial Friend Class frmStandardCurve
                                     CurveType = optTotalArenaceous.Text
                                 Case optTotalCalcBenthic.Text
                                     optTotalCalcBenthic.Checked = True
-                                    CurveType = optTotalArenaceous.Text
+                                    CurveType = optTotalCalcBenthic.Text
                                 Case optShelfRestricted.Text
                                     optShelfRestricted.Checked = True
                                     CurveType = optShelfRestricted.Text
@@ -283,7 +283,7 @@ Partial Friend Class frmStandardCurve
 
 ' Settings read before the failing line stay in the form. Later ones keep their previous values.
 BugErrorHandler:
-        objReader.Close()
+        If objReader IsNot Nothing Then objReader.Close()
         MsgBox("Error reading Standard Curve attributes for: " & CurveHeader & ". " & Err.Number & " - " & ErrorToString(Err.Number))
 
     End Sub
@@ -312,8 +312,6 @@ BugErrorHandler:
         On Error GoTo BugErrorHandler
         OpenFileDialog1.DefaultExt = CurrentBrowserExtension
         OpenFileDialog1.Filter = "ElnoNia Data Files (*.BWD)|*.bwd|ElnoNia DEF Files (*.DEF)|*.def|ElnoNia DEN Files (*.DEN)|*.den"
-        ' With FileName cleared, cancelling the dialog leaves an empty string. The source file box
-        ' and DataSourceFile are then both emptied, and CaptureData stops on that.
         OpenFileDialog1.FileName = Nothing
         If DefaultDataFolder <> "" Then
             OpenFileDialog1.InitialDirectory = DefaultDataFolder
@@ -321,7 +319,8 @@ BugErrorHandler:
             OpenFileDialog1.InitialDirectory = DataFolder
         End If
 
-        OpenFileDialog1.ShowDialog()
+        ' A cancelled dialog keeps the current file.
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         txtSourceFile.Text = OpenFileDialog1.FileName
         'added 11/12/2012
         'set the input file variable so the standard curve capture subroutine has it!

@@ -102,7 +102,7 @@ Partial Friend Class frmStandardCurve
                     If DoTVD = True Then
                         ' Reads MDSrv(IntCursor + 1), so MDSrv and TVDSrv need entries up to index
                         ' NumTVD + 2. Only the first interval that holds the depth is used. A
-                        ' depth outside every interval gets no new sample index.
+                        ' depth outside every interval is skipped like a depth above the view.
                         For IntCursor = 1 To NumTVD + 1
                             If Val(ImportCursor) >= MDSrv(IntCursor) And Val(ImportCursor) <= MDSrv(IntCursor + 1) Then
                                 NumSamp = NumSamp + 1
@@ -128,6 +128,7 @@ Partial Friend Class frmStandardCurve
                                 Exit For
                             End If
                         Next IntCursor
+                        If IntCursor > NumTVD + 1 Then GoTo nextdepth5
                     Else
                         ' Exits the whole file, so depths must be in ascending order. Any record
                         ' after the first depth beyond MaxDepth is ignored.
@@ -147,11 +148,12 @@ Partial Friend Class frmStandardCurve
 
                     'Get number and position on x axis
                     Do While Line.Length = 0 OrElse Line.Substring(0, 1) <> "."
-                        ' Each depth record must be closed by a line starting with ".". Otherwise
-                        ' this loop keeps reading into the next record or past the end of the
-                        ' file. A blank line is passed over.
+                        ' Each depth record must be closed by a line starting with "." or by the end
+                        ' of the file. Otherwise this loop keeps reading into the next record. A
+                        ' blank line is passed over.
                         Line = SR.ReadLine()
                         'Read another line from the data source text file
+                        If Line Is Nothing Then Exit Do 'End of file closes the last record
 
                         If Trim(Line) <> "" Then
                             If Line.Substring(0, 1) = "." Then Exit Do

@@ -50,17 +50,17 @@ Partial Friend Class frmStandardCurve
     XPt(0) = XOffset
     Do While InFile.Peek <> -1
       NumStr = InFile.ReadLine
-      ' An empty line throws here and ends the read through ErrorHandler, keeping the samples read
-      ' so far.
-      If NumStr.Substring(0, 1) = "@" Then
+      ' Mid gives an empty text for an empty line, which is passed over.
+      If Mid(NumStr, 1, 1) = "@" Then
         NumSamp = NumSamp + 1
         CStartVal = Val(Trim(Mid(NumStr, 2))) 'separate depth value
         NUnits = 0
-        ' Lines up to the one starting with "." belong to this sample, and only "=" lines are
-        ' used. If the file ends first, the read throws.
-        Do While (NumStr.Substring(0, 1) <> ".")
+        ' Lines up to the one starting with "." or the end of the file belong to this sample, and
+        ' only "=" lines are used.
+        Do While (Mid(NumStr, 1, 1) <> ".")
           NumStr = InFile.ReadLine
-          If NumStr.Substring(0, 1) = "=" Then
+          If NumStr Is Nothing Then Exit Do
+          If Mid(NumStr, 1, 1) = "=" Then
             UnitsString = Mid(NumStr, 2, 32)
             NumNum = 0
             For NumIndex = 0 To UnitsIndex - 1 Step 1
@@ -87,7 +87,7 @@ Partial Friend Class frmStandardCurve
         If DoTVD = True Then
           ' Linear interpolation between survey stations. Example: MD 1000 and 1100 with TVD 950
           ' and 1040, at depth 1050, gives 50% of 90, so TVD is 995. A depth outside every
-          ' interval leaves YPt for this sample unchanged.
+          ' interval is left out, and the next sample takes its index.
           For NumIndex = 1 To NumTVD + 1 Step 1
             If Val(CStartVal) >= Val(MDSrv(NumIndex)) And _
                 Val(CStartVal) <= Val(MDSrv(NumIndex + 1)) Then
@@ -102,6 +102,7 @@ Partial Friend Class frmStandardCurve
               Exit For
             End If
           Next
+          If NumIndex > NumTVD + 1 Then NumSamp = NumSamp - 1 : Continue Do
 
         Else
 
@@ -123,6 +124,7 @@ Partial Friend Class frmStandardCurve
     Exit Sub
 
 ErrorHandler:
+    If InFile IsNot Nothing Then InFile.Close()
     MsgBox(Err.Number & " " & ErrorToString(Err.Number) & "  Getting New Tops data.")
 
   End Sub
@@ -170,6 +172,11 @@ ErrorHandler:
     ' anchors its top at y 160, so both must change together.
     rectangle1 = New Rectangle(BoxXposition, 160, BoxWidth, BoxHeight)
     formGraphics.FillRectangle(myBrush, rectangle1)
+    formGraphics.Dispose()
+    myBrush.Dispose()
+    blackPen.Dispose()
+    redPen.Dispose()
+    aPen.Dispose()
 
   End Sub
 
@@ -188,10 +195,10 @@ ErrorHandler:
 		Dim TotalX As Single = Val(txtMaxHorizScale.Text)
 		' TotalX and TotalY are divisors below. Zero exits without drawing, as does a run whose
 		' first and last samples share a depth.
-		If TotalX = 0 Then Exit Sub
+		If TotalX = 0 Then GoTo ReleaseGraphics
 		'-----------------------
     TotalY = PreviewY(NumSamp + 1) - PreviewY(0)
-		If TotalY = 0 Then Exit Sub
+		If TotalY = 0 Then GoTo ReleaseGraphics
 		YScale = BoxHeight / TotalY
 		' Example: a maximum of 50 in a 170 pixel box gives 3.4 pixels per unit, so a value of 20
 		' sits 68 pixels right of the left edge.
@@ -219,11 +226,18 @@ ErrorHandler:
 
     ' The bottom-left corner follows the last sample, closing the polygon along the left edge.
     B(NumSamp + 1) = New Point(CInt(LastX), CInt(LastY + BoxHeight))
-    FormGraphicsLoc.DrawPolygon(New Pen(Color.White, 2), B)
+    Dim OutlinePen As New Pen(Color.White, 2)
+    FormGraphicsLoc.DrawPolygon(OutlinePen, B)
+    OutlinePen.Dispose()
 
+ReleaseGraphics:
+    FormGraphicsLoc.Dispose()
+    aPen.Dispose()
     Exit Sub
 
 ErrorHandler:
+    If FormGraphicsLoc IsNot Nothing Then FormGraphicsLoc.Dispose()
+    aPen.Dispose()
     MsgBox(Err.Number & " " & ErrorToString(Err.Number) & "  Drawing Preview curve.")
 
   End Sub
@@ -600,8 +614,8 @@ ErrorHandler:
       BugCAD_Color = ColorDialog1.Color
     End If
 
-    ' ColorDialog1.Color is read whether or not the dialog was cancelled.
-    BugCAD_Color_Saved_To_Txt = conv.ConvertToString(ColorDialog1.Color)
+    ' The saved text is the colour kept, the chosen one or, after Cancel, the one before.
+    BugCAD_Color_Saved_To_Txt = conv.ConvertToString(BugCAD_Color)
     ' Commas become underscores, so the saved text holds no comma. Example: "255, 128, 0" becomes
     ' "255_ 128_ 0".
     BugCAD_Color_Saved_To_Txt = BugCAD_Color_Saved_To_Txt.Replace(",", "_")

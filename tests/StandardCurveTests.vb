@@ -77,8 +77,13 @@ Public Class StandardCurveTests
                        selected.AddRange({again.optShelfRestricted.Checked, again.optPELBENEX_TotPlank.Checked, again.optTotalPlanktic.Checked})
                    Next
                    DefaultUser = ""
+                   File.WriteAllText(DefinitionsFolder & "Total Calc Benthic.crv", "[Curve Header]" & vbCrLf & "Total Calc Benthic" & vbCrLf)
+                   Dim calc As New frmStandardCurve
+                   calc.txtHeader.Text = "Total Calc Benthic"
+                   calc.ReadCurveAttributes()
+                   selected.Add(CurveType = calc.optTotalCalcBenthic.Text)
                End Sub)
-        Assert.Equal({True, False, False, False, True, False}, selected.ToArray())
+        Assert.Equal({True, False, False, False, True, False, True}, selected.ToArray())
     End Sub
 
     <Fact>
@@ -131,16 +136,19 @@ Public Class StandardCurveTests
     End Sub
 
     <Fact>
-    Sub BlankLineInsideASampleIsPassedOver()
+    Sub BlankLinesAndAnUnclosedLastSampleAreReadForEveryCurve()
         Dim shown As List(Of String) = Nothing
-        Dim values As String = Nothing
+        Dim values As New List(Of String)
         shown = Ui.Run(Sub()
-                           Dim st = Dialog("@4150", Species("=", "Calc A", 10, "01"), "", Species("=", "Plank B", 20, "02"), ".", "@4250", Species("=", "Calc A", 4, "01"), ".")
-                           st.txtHeader.Text = "Total Abundance"
-                           st.CaptureData()
-                           values = NumSamp & ":" & PreviewX(1) & "/" & PreviewX(2)
+                           Dim st = Dialog("@4150", Species("=", "Calc A", 10, "01"), "", Species("=", "Plank B", 20, "02"), ".", "", "@4250", Species("=", "Calc A", 4, "01"), Species("=", "New E", 7, "02"))
+                           For Each header In {"Total Abundance", "New Tops"}
+                               st.txtHeader.Text = header
+                               st.CaptureData()
+                               values.Add(NumSamp & ":" & PreviewX(1) & "/" & PreviewX(2))
+                           Next
+                           values.Add(Ui.IsFree(DataSourceFile).ToString())
                        End Sub)
-        Assert.Equal("2:30/4", values)
+        Assert.Equal({"2:30/11", "2:2/1", "True"}, values.ToArray())
         Assert.Empty(shown)
     End Sub
 
@@ -157,5 +165,46 @@ Public Class StandardCurveTests
                    visible.AddRange({forPelbenex.optPELBENEX_Shelf.CanSelect, forPelbenex.optTotalAbundance.Visible, forOthers.optPELBENEX_Shelf.Visible, forOthers.optTotalAbundance.CanSelect})
                End Sub)
         Assert.Equal({True, False, False, True}, visible.ToArray())
+    End Sub
+
+    <Fact>
+    Sub DirectionalWellLeavesOutSamplesOutsideTheSurvey()
+        Dim values As New List(Of String)
+        Ui.Run(Sub()
+                   Dim st = Dialog("@4150", Species("=", "Calc A", 10, "01"), ".", "@4250", Species("=", "New E", 4, "02"), ".", "@5100", Species("=", "Plank Z", 9, "02"), ".")
+                   TVDFile = ScaleSamplesBiostratTests.Survey()
+                   Call New frmScale().LoadTVD()
+                   DoTVD = True
+                   For Each header In {"Total Abundance", "New Tops"}
+                       st.txtHeader.Text = header
+                       st.CaptureData()
+                       values.Add(NumSamp & ":" & PreviewX(1) & "@" & PreviewY(1) & "/" & PreviewX(2) & "@" & PreviewY(2))
+                   Next
+                   DoTVD = False
+               End Sub)
+        Assert.Equal({"2:10@3735/4@3825", "2:1@3735/1@3825"}, values.ToArray())
+    End Sub
+
+    <Fact>
+    Sub FilesThatCannotBeReadAndACancelledColourLeaveTheCurveSettings()
+        Dim kept As New List(Of String)
+        Dim shown = Ui.Run(Sub()
+                               Dim st = Dialog(Enumerable.Range(0, 801).Select(Function(k) Species("=", "Taxon " & k, 1, "01")).Prepend("@4150").ToArray())
+                               st.txtHeader.Text = "New Tops"
+                               st.CaptureData()
+                               kept.Add(Ui.IsFree(DataSourceFile).ToString())
+                               File.WriteAllText(DefinitionsFolder & "Locked.crv", "[txtHatchColorIndex]" & vbCrLf & "255_0_0" & vbCrLf)
+                               st.txtHeader.Text = "Locked"
+                               Ui.WhileLocked(DefinitionsFolder & "Locked.crv", Sub() st.ReadCurveAttributes())
+                               st.ReadCurveAttributes()
+                               Ui.Later(Sub() CType(GetType(ColorDialog).GetField("cancelButton", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(st.ColorDialog1), Button).PerformClick())
+                               st.cmdPickCurveFillColor.PerformClick()
+                               kept.Add(st.txtCurveFillColor.Text)
+                               Ui.Browse(st.cmdBrowse, st.OpenFileDialog1, Nothing)
+                               kept.Add(Path.GetFileName(st.txtSourceFile.Text) & " " & Path.GetFileName(DataSourceFile))
+                           End Sub)
+        Assert.Equal({"True", "Red", "Std.BWD Std.BWD"}, kept.ToArray())
+        Assert.Equal(2, shown.Count)
+        Assert.StartsWith("Error reading Standard Curve attributes", shown(1))
     End Sub
 End Class
