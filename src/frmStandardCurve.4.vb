@@ -143,7 +143,8 @@ ErrorHandler:
 		txtScaleNum3.Text = CStr(Int(bx))
 		' Only the integer part is kept. Writing it back raises this handler again when the text
 		' differs, so 37.5 becomes 37 and the factor is recomputed from 37; a whole number stays.
-		txtMaxHorizScale.Text = CStr(Int(bx))
+		' A value below 1 stays as typed, since its integer part would be 0.
+		If bx >= 1 Then txtMaxHorizScale.Text = CStr(Int(bx))
 		If Trim(txtSourceFile.Text) <> "" Then
 			CaptureData()
 			' DrawBox must run before DrawPreviewCurve because it sets BoxHeight, BoxWidth and

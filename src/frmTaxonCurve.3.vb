@@ -12,12 +12,15 @@ Partial Class frmTaxonCurve
     ''' </summary>
     Public Sub ReadDefaultCurveAttribs()
         Dim TxtLine As String
+        Dim FileIn As StreamReader
+        On Error GoTo ReadError
         ' If the file is absent, every control keeps its current value.
         If File.Exists(TaxonDefinitionsFolder & "Default Taxon.crv") Then
-            Dim FileIn As New StreamReader(TaxonDefinitionsFolder & "Default Taxon.crv")
+            FileIn = New StreamReader(TaxonDefinitionsFolder & "Default Taxon.crv")
             ' Peek returns -1 at end of file, which ends the scan after the last line.
             Do While FileIn.Peek <> -1
                 TxtLine = FileIn.ReadLine
+NextHeader:
                 Select Case TxtLine
                     Case "[X coordinate]"  'X coordinate of left edge of taxon curve date.
                         TxtLine = FileIn.ReadLine
@@ -30,13 +33,14 @@ Partial Class frmTaxonCurve
                     Case "[chkOverRideGlobal]"
                     Case "[Group Taxa]"  'Group taxa.
                         ' The list is cleared first, so the file replaces the group rather than
-                        ' adding to it. Names follow one per line until a line starting with "[".
+                        ' adding to it. Names follow one per line until a line starting with "[",
+                        ' which is then read as the next header. Empty lines are passed over.
                         lstTaxaInGroup.Items.Clear()
                         Do While FileIn.Peek <> -1
                             TxtLine = FileIn.ReadLine
-                            If TxtLine.Substring(0, 1) = "[" Then
-                                Exit Do
-                            Else
+                            If Mid(TxtLine, 1, 1) = "[" Then
+                                GoTo NextHeader
+                            ElseIf Trim(TxtLine) <> "" Then
                                 lstTaxaInGroup.Items.Add(TxtLine)
                             End If
                         Loop
@@ -203,5 +207,11 @@ Partial Class frmTaxonCurve
             Loop
             FileIn.Close()
         End If
+        Exit Sub
+
+ReadError:
+        ' A value that cannot be converted ends the read; the file is closed all the same.
+        If FileIn IsNot Nothing Then FileIn.Close()
+        MsgBox(Err.Number & " - " & ErrorToString(Err.Number) & " Reading Default Taxon.crv")
     End Sub
 End Class

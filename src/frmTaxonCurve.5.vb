@@ -44,7 +44,8 @@ Partial Friend Class frmTaxonCurve
 
         'Now Update taxon Definitions by searching existing definitions for a match 
         'in the this Taxon Definitions and insert according to input or add a new definition at the end 
-        For ArrayCol = 1 To NumExistingTaxa
+        ' With only the title row the loop starts at it, so the new row is still appended.
+        For ArrayCol = If(NumExistingTaxa = 0, 0, 1) To NumExistingTaxa
             If Trim(CurrentHeader) = Trim(DataMatrix(ArrayCol, 0)) Then
                 DataMatrix(ArrayCol, 0) = Trim(CurrentHeader)
                 DataMatrix(ArrayCol, 1) = txtColumnWidth.Text
@@ -127,6 +128,7 @@ Partial Friend Class frmTaxonCurve
         Exit Sub
 
 ErrCSVwrite:
+		SaveFailed = True
 		MsgBox("Error in WriteDefinitionsCSV: " & VB.Err.Number & " - " & ErrorToString(VB.Err.Number))
 
 	End Sub
@@ -237,7 +239,8 @@ ErrReadCSVdefinition: MsgBox(Err.Number & " - In Read CSV Definitions row: " & N
 		OpenFileDialog1.Filter = "ElnoNia Data (*.BWD)|*.bwd|ElnoNia Data (*.DEN)|*.den|ElnoNia Data (*.DEF)|*.def|Comma Delimited (*.CSV)|*.csv"
 		OpenFileDialog1.FileName = vbNullString
 		If DefaultDataFolder <> "" Then OpenFileDialog1.InitialDirectory = DefaultDataFolder Else OpenFileDialog1.InitialDirectory = DataFolder
-		OpenFileDialog1.ShowDialog()
+		' A cancelled dialog keeps the current file.
+		If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 		txtSourceFile.Text = OpenFileDialog1.FileName
 		DataSourceFile = OpenFileDialog1.FileName
 		CurrentExtension = System.IO.Path.GetExtension(DataSourceFile)
@@ -270,8 +273,8 @@ ComDlgError1:
 				SourceFile = New StreamReader(FName)
 				Do While SourceFile.Peek <> -1
 					LineRead = SourceFile.ReadLine()
-					' Only acquires the first 32 characters (taxon name) 
-					cmbAddGroupBug.Items.Add(LineRead.Substring(0, 32))
+					' Only acquires the first 32 characters (taxon name), or a shorter line whole
+					cmbAddGroupBug.Items.Add(Mid(LineRead, 1, 32))
 				Loop 
 				SourceFile.Close()		
 			Case ".DEF"
@@ -291,6 +294,7 @@ ComDlgError1:
 		End Select
 		Exit Sub
 ComDlgError: 
+		If SourceFile IsNot Nothing Then SourceFile.Close()
 		If Err.Number <> 32755 Then
 			MsgBox("Error opening or reading " & DataSourceFile & ". " & Err.Number & " - " & ErrorToString(Err.Number))
 		End If
@@ -327,6 +331,7 @@ ComDlgError:
         'Reads an entire file into a string and splits it into an array of lines
         reader = New StreamReader(DataSourceFile)
         strAryLine = reader.ReadToEnd
+        reader.Close()
         strAryLines = Split(strAryLine, vbNewLine)
 
         'Reads each header and populates list of headers
@@ -342,6 +347,8 @@ ComDlgError:
         Exit Sub
 
 ErrChkCSV: MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
+        ' No lines from an earlier file are left for GetCSVdata.
+        strAryLines = Nothing
     End Sub
 
     ''' <summary>
@@ -373,6 +380,7 @@ ErrChkCSV: MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
         'Get Array of All values in CSV file 
         NumSamp = 0
         GetCSVarray()
+        If strAryLines Is Nothing Then Exit Sub
 
         'Sets Number of Samples to total number of lines in file
         NumSamp = UBound(strAryLines)
@@ -391,9 +399,10 @@ ErrChkCSV: MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
         Exit Sub
 
 GotHeadCol:
-        ' The last element of strAryLines is not read; a file ending in a newline leaves an empty
-        ' string there.
-        For lItem = 1 To UBound(strAryLines) - 1
+        ' A file ending in a newline leaves an empty string as the last element, which ends the
+        ' samples, as any empty line does.
+        For lItem = 1 To UBound(strAryLines)
+            If Trim(strAryLines(lItem)) = "" Then NumSamp = lItem - 1 : Exit For
             NumSamp = lItem
             strAryWords = Split(strAryLines(lItem), ",")
             'Sets depth value as first value in column one.
@@ -466,7 +475,7 @@ ErrCSVGetData: MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 		Dim A As Short
 		For A = 0 To lstTaxaInGroup.Items.Count - 1
 			If lstTaxaInGroup.GetSelected(A) = True Then
-				lstTaxaInGroup.Items(A) = ""
+				lstTaxaInGroup.Items.RemoveAt(A)
 				Exit For
 			End If
 		Next A		
@@ -487,8 +496,8 @@ ErrCSVGetData: MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 	    Dim strAryWords() As String
 	    Dim AllTaxaFromDefs As StreamReader
 	    'Set up existing definitions array
-	    AllTaxaFromDefs = New StreamReader(TaxonDefinitionsFolder & "Taxon Definitions.CSV")
 	    On Error GoTo ErrLoadExistingCurvList
+	    AllTaxaFromDefs = New StreamReader(TaxonDefinitionsFolder & "Taxon Definitions.CSV")
 	    cmbExistingCurves.Items.Clear()
 	    ' The title row is passed over, as WriteDefinitionInCSV does.
 	    LineRead = AllTaxaFromDefs.ReadLine()
@@ -517,11 +526,14 @@ ErrLoadExistingCurvList: MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 			MsgBox("You must define a Source File to Exit and Save. Hit Cancel if you don't want to do this.")
 			Exit Sub
 		End If
+		SaveFailed = False
 		Call WriteDefinitionInCSV()
+		' A failed save has shown its message; the form stays open with the settings.
+		If SaveFailed Then Exit Sub
 		Call WriteCurveAttributes()
 		If chkSaveAsDefault.Checked Then Call WriteDefaultCurveAttributes
-		' Hidden rather than closed so the form can be shown again. It is reached only after a
-		' successful save; an error leaves the form open.
+		' Hidden rather than closed. It is reached only after a successful save; an error leaves
+		' the form open.
 		Me.Hide()
 		Exit Sub
 				
@@ -531,7 +543,11 @@ ErrSaveTaxaDefinitions:
 	Private Sub cmdViewDataFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdViewDataFile.Click
 		Dim retval As Double
 		DataSourceFile = txtSourceFile.Text
+		' WordPad opens the file; Notepad only when WordPad cannot be started.
+		On Error GoTo UseNotepad
 		retval = Shell("Write """ & DataSourceFile & """", AppWinStyle.NormalFocus)
+		Exit Sub
+UseNotepad:
 		Call Process.Start("notepad.exe", DataSourceFile)
 	End Sub
 	Private Sub lstCSV_HeaderList_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstCSV_HeaderList.SelectedIndexChanged

@@ -37,8 +37,9 @@ Partial Friend Class frmTaxonCurve
         End If
         ' A zero multiplier would collapse every depth to MinDepth, so 1 is used instead.
         If MultSamp = 0 Then MultSamp = 1
+        ' The same width DrawCurveNow gives the column, so the points fit it.
         ColumnWidthFactor = Val(txtColumnWidth.Text)
-        If ColumnWidthFactor = 0 Then ColumnWidthFactor = 1
+        If ColumnWidthFactor < 0.2 Or ColumnWidthFactor > 5 Then ColumnWidthFactor = 1.1
 
         'Clear previous data in the array
         Array.Clear(YPt, 0, YPt.Length)
@@ -84,7 +85,7 @@ Partial Friend Class frmTaxonCurve
                     ' A measured depth is turned into true vertical depth by linear interpolation
                     ' between the survey points that bracket it. Example: MD 1050 between MD
                     ' 1000/1100 with TVD 950/1040 gives fraction 0.5 and TVD 995. A sample is
-                    ' counted only when such a bracket is found.
+                    ' counted only when such a bracket is found; otherwise it is skipped.
                     For i = 1 To NumTVD + 1
                         If Val(SpDataLine) >= MDSrv(i) And Val(SpDataLine) <= MDSrv(i + 1) Then
                             NumSamp = NumSamp + 1
@@ -102,6 +103,7 @@ Partial Friend Class frmTaxonCurve
                             Exit For
                         End If
                     Next i
+                    If i > NumTVD + 1 Then GoTo GoGetNext
                 Else
                     ' Reading stops at the first sample deeper than MaxScale. Samples later in the
                     ' file are never read, so the file is expected in ascending depth.
@@ -116,11 +118,13 @@ Partial Friend Class frmTaxonCurve
                 End If
                 'search down for the line starting with "."
                 TextLine = TextLine & "       "
-                ' This reads the taxon lines of one sample until a line starting with "." ends it.
+                ' This reads the taxon lines of one sample until a line starting with "." or the end
+                ' of the file ends it.
                 ' Lines starting with "=" or "-" carry a name in columns 2 to 33 and a count after
                 ' "[". Any other line is skipped.
                 Do While TextLine.Substring(0, 1) <> "."
                     TextLine = srcFile.ReadLine()
+                    If TextLine Is Nothing Then Exit Do 'End of file closes the last sample
                     TextLine = TextLine & "       "
                     If TextLine.Substring(0, 1) = "=" Or TextLine.Substring(0, 1) = "-" Then
                         MDval = Mid(TextLine, 2, 32)
@@ -228,7 +232,7 @@ Partial Friend Class frmTaxonCurve
                     XPt(NumSamp) = (XOffset + ColumnOffset) + ColumnWidthFactor
                     ActualXValue(NumSamp) = SampleValue
                 End If
-' A sample shallower than MinScale jumps here. Its taxon lines are then read by the outer loop,
+' A sample shallower than MinScale, or outside the survey, jumps here. Its taxon lines are then read by the outer loop,
 ' which ignores every line not starting with "@".
 GoGetNext:
             End If                ' end of line beginning with "@"
@@ -421,8 +425,9 @@ DrawTCurve:
         TempDouble = Val(txtMaxHorizScale.Text)
         txtScaleNum3.Text = CStr(Int(TempDouble))
         ' Writing the text back raises this handler again. It stops once the integer equals the
-        ' text already shown, so a typed whole number stays as it is.
-        txtMaxHorizScale.Text = CStr(Int(TempDouble))
+        ' text already shown, so a typed whole number stays as it is. A value below 1 stays as
+        ' typed, since its integer part would be 0.
+        If TempDouble >= 1 Then txtMaxHorizScale.Text = CStr(Int(TempDouble))
         If Trim(txtSourceFile.Text) <> "" Then
             CaptureData()
             DrawBox()
@@ -513,6 +518,11 @@ GetSpecAdvise:
         BoxWidth = 170
         Dim bounds As Rectangle = New Rectangle(932, 165, BoxWidth, BoxHeight)
         g.FillRectangle(Sol, bounds)
+        g.Dispose()
+        Sol.Dispose()
+        pred.Dispose()
+        penred.Dispose()
+        penBlack.Dispose()
         Exit Sub
 L0:
         MsgBox("Error in DrawBox.  " & Err.Number & " - " & ErrorToString(Err.Number))
@@ -536,11 +546,11 @@ L0:
         MaxHorizScale = (Val(txtMaxHorizScale.Text))
         If NumSamp = 0 Then
             MsgBox("There are no samples in the depth range. Adjust your Scale to match this project.")
-            Exit Sub
+            GoTo ReleaseGraphics
         End If
         ' The vertical scale spans from the first preview depth to the closing point.
         YPointLength = PreviewY(NumSamp + 1) - PreviewY(0)
-        If YPointLength = 0 Then Exit Sub
+        If YPointLength = 0 Then GoTo ReleaseGraphics
         NormalizeY = BoxHeight / YPointLength
         NormalizeX = BoxWidth / MaxHorizScale
         x = 932
@@ -561,8 +571,14 @@ L0:
         Points(NumSamp + 1) = New Point(x, (y + BoxHeight))
         Dim pen2 As Pen = New Pen(Color.White, 2)
         g.DrawPolygon(pen2, Points)
+        pen2.Dispose()
+ReleaseGraphics:
+        g.Dispose()
+        pen.Dispose()
         Exit Sub
 L0:
+        If g IsNot Nothing Then g.Dispose()
+        pen.Dispose()
         MsgBox("Error in DrawPreviewCurve.  " & Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 

@@ -65,6 +65,8 @@ Partial Friend Class frmTaxonCurve
     Dim BoxHeight As Single
     Dim BoxWidth As Single
     Dim NumDefinitionRows As Integer
+    ''' <summary>Set when the definitions file could not be written, so OK keeps the form open.</summary>
+    Dim SaveFailed As Boolean
 
     ''' <summary>
     ''' Visual Basic bounds are upper indexes, so this is 1001 rows (0 to 1000) by 14 columns (0 to

@@ -27,7 +27,7 @@ Public Class TaxonCurveTests
                    tx.CaptureData()
                    captured = String.Join(",", tx.lstTaxaInGroup.Items.Cast(Of String)) & " " & Points()
                End Sub)
-        Assert.Equal("Globigerina bulloides            0/0 0.75/75 0.8/80 0.5/50 0/0", captured)
+        Assert.Equal("Globigerina bulloides            0/0 0.825/75 0.88/80 0.55/50 0/0", captured)
     End Sub
 
     <Fact>
@@ -107,5 +107,122 @@ Public Class TaxonCurveTests
                        End Sub)
         Assert.Equal("11", kept)
         Assert.Empty(shown)
+    End Sub
+End Class
+
+Public Class TaxonCurveFileTests
+    Shared ReadOnly Sep As String = Path.DirectorySeparatorChar
+
+    <Fact>
+    Sub DefaultsAndDefinitionsReadPastBlankLinesAndGroupListsAndSaveIntoAFreshList()
+        Dim seen As New List(Of String)
+        Dim shown = Ui.Run(Sub()
+                               Dim folder = TaxonDefinitionsFolder
+                               TaxonDefinitionsFolder = Ui.Folder & "Fresh" & Sep
+                               Directory.CreateDirectory(TaxonDefinitionsFolder)
+                               Dim tx = TaxonCurveTests.Dialog("")
+                               tx.LoadExistingCurves()
+                               Dim defaults = TaxonDefinitionsFolder & "Default Taxon.crv"
+                               File.WriteAllLines(defaults, {"[Group Taxa]", "Uvigerina peregrina", "", "Globigerina bulloides", "[txtMaxHorizScale]", "40"})
+                               tx.ReadDefaultCurveAttribs()
+                               seen.Add(String.Join(",", tx.lstTaxaInGroup.Items.Cast(Of String)) & " " & tx.txtMaxHorizScale.Text)
+                               File.WriteAllLines(defaults, {"[chkPicture]", "maybe"})
+                               tx.ReadDefaultCurveAttribs()
+                               seen.Add(Ui.IsFree(defaults).ToString())
+                               File.WriteAllLines(TaxonDefinitionsFolder & "Taxon Definitions.CSV", {"Header,Column Width"})
+                               tx = TaxonCurveTests.Dialog("Uvigerina")
+                               tx.Show()
+                               tx.lstTaxaInGroup.Items.Add("Uvigerina peregrina")
+                               tx.cmdOK.PerformClick()
+                               seen.Add(File.ReadAllLines(TaxonDefinitionsFolder & "Taxon Definitions.CSV").Last().Split(","c)(0))
+                               TaxonDefinitionsFolder = folder
+                           End Sub)
+        Assert.Equal({"Globigerina bulloides,Uvigerina peregrina 40", "True", "Uvigerina"}, seen.ToArray())
+        Assert.Equal(2, shown.Count)
+    End Sub
+
+    <Fact>
+    Sub SourcesEndingWithoutACloseOrOutsideTheSurveyGiveEachSampleOnce()
+        Dim seen As New List(Of String)
+        Ui.Run(Sub()
+                   Dim tx = TaxonCurveTests.Dialog("Globigerina bulloides")
+                   tx.lstTaxaInGroup.Items.Add("Globigerina bulloides")
+                   Dim name = "=Globigerina bulloides           ["
+                   For Each lines In {({"@4150-4160", name & "12", ".", "@4250-4260", name & "20"}), ({"@4150", name & "12", ".", "@5100", name & "30", "."})}
+                       DoTVD = lines(3) = "@5100"
+                       If DoTVD Then
+                           TVDFile = ScaleSamplesBiostratTests.Survey()
+                           Call New frmScale().LoadTVD()
+                       End If
+                       DataSourceFile = Ui.DataFile("Open.BWD", lines)
+                       tx.CaptureData()
+                       seen.Add(NumSamp & ":" & String.Join(",", Enumerable.Range(1, NumSamp).Select(Function(i) PreviewX(i))))
+                   Next
+                   DoTVD = False
+                   DataSourceFile = Ui.DataFile("Last.csv", "Depth,Globigerina bulloides", "4200,10", "4300,40")
+                   File.WriteAllText(DataSourceFile, File.ReadAllText(DataSourceFile).TrimEnd())
+                   tx.CaptureData()
+                   seen.Add(NumSamp & ":" & PreviewX(NumSamp) & " " & Ui.IsFree(DataSourceFile))
+                   Ui.WhileLocked(DataSourceFile, Sub() tx.CaptureData())
+                   seen.Add(CStr(NumSamp))
+               End Sub)
+        Assert.Equal({"2:12,20", "1:12", "2:40 True", "0"}, seen.ToArray())
+    End Sub
+
+    <Fact>
+    Sub DialogEditsKeepWhatTheUserMeant()
+        Dim seen As New List(Of String)
+        Dim shown = Ui.Run(Sub()
+                               Dim tx = TaxonCurveTests.Dialog("Globigerina bulloides")
+                               CurrentExtension = ".BWD"
+                               tx.BWorCSVframe()
+                               tx.Show()
+                               Ui.Browse(tx.cmdBrowse, tx.OpenFileDialog1, Nothing)
+                               seen.Add(Path.GetFileName(tx.txtSourceFile.Text))
+                               tx.lstTaxaInGroup.Items.Clear()
+                               tx.lstTaxaInGroup.Items.AddRange({"Uvigerina peregrina", "Globigerina bulloides"})
+                               tx.lstTaxaInGroup.SetSelected(0, True)
+                               tx.cmdDelete.PerformClick()
+                               seen.Add(String.Join(",", tx.lstTaxaInGroup.Items.Cast(Of String)))
+                               Dim stc As New frmStandardCurve
+                               tx.txtMaxHorizScale.Text = "0.5"
+                               stc.txtMaxHorizScale.Text = "0.5"
+                               seen.Add(tx.txtMaxHorizScale.Text & " " & stc.txtMaxHorizScale.Text)
+                               tx.txtMaxHorizScale.Text = "10"
+                               tx.txtColumnWidth.Text = "8"
+                               tx.DrawCurveNow()
+                               seen.Add(Enumerable.Range(1, NumSamp).Max(Function(i) XPt(i)) & " " & RectWidth)
+                               Dim mas = Ui.DataFile("Taxa.MAS", "Globigerina bulloides".PadRight(40) & "01", "", "Orbulina")
+                               Ui.Browse(tx.cmdBrowseGroupBug, tx.OpenFileDialog1, mas)
+                               seen.Add(tx.cmbAddGroupBug.Items.Count & " " & Ui.IsFree(mas))
+                               Ui.WhileLocked(TaxonDefinitionsFolder & "Taxon Definitions.CSV", Sub() tx.cmdOK.PerformClick())
+                               seen.Add(tx.Visible.ToString())
+                           End Sub)
+        Assert.Equal({"W1.BWD", "Uvigerina peregrina", "0.5 0.5", "0.88 1.1", "3 True", "True"}, seen.ToArray())
+        Assert.StartsWith("Error in WriteDefinitionsCSV", shown.Single())
+    End Sub
+
+    <Fact>
+    Sub ViewingTheDataFileOpensOneEditor()
+        Dim editors = Path.Combine(Ui.Folder, "Editors")
+        Directory.CreateDirectory(editors)
+        Dim log = Path.Combine(editors, "opened")
+        For Each editor In {"Write", "notepad.exe"}
+            File.WriteAllText(Path.Combine(editors, editor), "#!/bin/sh" & vbLf & "echo " & editor & " >> '" & log & "'" & vbLf)
+            Process.Start("chmod", "+x '" & Path.Combine(editors, editor) & "'").WaitForExit()
+        Next
+        Dim path0 = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", editors & IO.Path.PathSeparator & path0)
+        Try
+            Ui.Run(Sub()
+                       Dim tx = TaxonCurveTests.Dialog("Globigerina bulloides")
+                       tx.Show()
+                       tx.cmdViewDataFile.PerformClick()
+                   End Sub)
+            Threading.Thread.Sleep(1500)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path0)
+        End Try
+        Assert.Equal({"Write"}, File.ReadAllLines(log))
     End Sub
 End Class
