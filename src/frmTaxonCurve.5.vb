@@ -374,8 +374,7 @@ ErrChkCSV: MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
         PreviewY(0) = MinDepth
         XPt(0) = XOffset + ColumnOffset
         YPt(0) = 0
-        ColumnWidthFactor = Val(txtColumnWidth.Text)
-        If ColumnWidthFactor = 0 Then ColumnWidthFactor = 1
+        ColumnWidthFactor = DrawnColumnWidth()
 
         'Get Array of All values in CSV file 
         NumSamp = 0

@@ -38,8 +38,7 @@ Partial Friend Class frmTaxonCurve
         ' A zero multiplier would collapse every depth to MinDepth, so 1 is used instead.
         If MultSamp = 0 Then MultSamp = 1
         ' The same width DrawCurveNow gives the column, so the points fit it.
-        ColumnWidthFactor = Val(txtColumnWidth.Text)
-        If ColumnWidthFactor < 0.2 Or ColumnWidthFactor > 5 Then ColumnWidthFactor = 1.1
+        ColumnWidthFactor = DrawnColumnWidth()
 
         'Clear previous data in the array
         Array.Clear(YPt, 0, YPt.Length)
@@ -266,6 +265,15 @@ L0:
         MsgBox(CurveHeader & "  " & Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 
+    ''' <summary>
+    ''' The width typed in the column width box. A width outside 0.2 to 5 falls back to the nominal
+    ''' 1.1. The curve readers and DrawCurveNow share it, so the points fit the column drawn.
+    ''' </summary>
+    Private Function DrawnColumnWidth() As Double
+        DrawnColumnWidth = Val(txtColumnWidth.Text)
+        If DrawnColumnWidth < 0.2 Or DrawnColumnWidth > 5 Then DrawnColumnWidth = 1.1
+    End Function
+
     Public Sub DrawCurveNow()
         Dim k As Short
         Dim RectPts(3) As Double
@@ -338,9 +346,7 @@ L0:
             GetBWCurveData()
         End If
 
-        ColumnWidth = Val(txtColumnWidth.Text)
-        ' A width outside 0.2 to 5 falls back to 1.1.
-        If ColumnWidth < 0.2 Or ColumnWidth > 5 Then ColumnWidth = 1.1        ' 1.1 is the nominal
+        ColumnWidth = DrawnColumnWidth()
 
         ColumnWidthFactor = Val(CObj(ColumnWidth))
         If ColumnWidthFactor = 0 Then ColumnWidthFactor = 1

@@ -192,13 +192,17 @@ Public Class TaxonCurveFileTests
                                tx.txtColumnWidth.Text = "8"
                                tx.DrawCurveNow()
                                seen.Add(Enumerable.Range(1, NumSamp).Max(Function(i) XPt(i)) & " " & RectWidth)
+                               tx.txtSourceFile.Text = Ui.DataFile("Wide.csv", "Depth,Globigerina bulloides", "4200,8")
+                               tx.DrawCurveNow()
+                               seen.Add(XPt(1) & " " & RectWidth)
+                               tx.txtSourceFile.Text = Path.Combine(Ui.Folder, "Data", "W1.BWD")
                                Dim mas = Ui.DataFile("Taxa.MAS", "Globigerina bulloides".PadRight(40) & "01", "", "Orbulina")
                                Ui.Browse(tx.cmdBrowseGroupBug, tx.OpenFileDialog1, mas)
                                seen.Add(tx.cmbAddGroupBug.Items.Count & " " & Ui.IsFree(mas))
                                Ui.WhileLocked(TaxonDefinitionsFolder & "Taxon Definitions.CSV", Sub() tx.cmdOK.PerformClick())
                                seen.Add(tx.Visible.ToString())
                            End Sub)
-        Assert.Equal({"W1.BWD", "Uvigerina peregrina", "0.5 0.5", "0.88 1.1", "3 True", "True"}, seen.ToArray())
+        Assert.Equal({"W1.BWD", "Uvigerina peregrina", "0.5 0.5", "0.88 1.1", "0.88 1.1", "3 True", "True"}, seen.ToArray())
         Assert.StartsWith("Error in WriteDefinitionsCSV", shown.Single())
     End Sub
 
