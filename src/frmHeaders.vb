@@ -29,8 +29,7 @@ Friend Class frmHeaders
 		IInstr = InStrRev(DataSourceFile, ".")
 		CurrentExtension = Mid(DataSourceFile, IInstr + 1, 3)
 
-		Dim argFullFileName As String = OpenFileDialog1.FileName
-		Dim tempFile As New System.IO.FileInfo(argFullFileName)
+		Dim tempFile As New System.IO.FileInfo(OpenFileDialog1.FileName)
 		MainWellHeaderCaption = tempFile.Name
 
 		' The caption is the file name up to its first dot, e.g. "W1.A.bwd" gives "W1".
@@ -213,9 +212,9 @@ PROC_ERR:
 		objWriter.WriteLine("[chkIncludeLogo]")
         ' CheckState is written as its integer value. On reading, only "1" counts as checked for
         ' the logo.
-        objWriter.WriteLine(CInt(chkIncludeLogo.CheckState))
+        objWriter.WriteLine(chkIncludeLogo.CheckState)
         objWriter.WriteLine("[chkSaveAsDefaultHeader]")
-        objWriter.WriteLine(CInt(chkSaveAsDefaultHeader.CheckState))
+        objWriter.WriteLine(chkSaveAsDefaultHeader.CheckState)
         objWriter.Close()
 
 		' The copy runs after Close so the file is complete, and it replaces any existing default.

@@ -136,8 +136,7 @@ AnErrorHasOccured:
     End Sub
     Private Sub cmdClearGrid_Click(sender As System.Object, e As System.EventArgs) Handles cmdClearGrid.Click
 
-        ' 2 is MsgBoxResult.Cancel; any other answer resets the grid.
-        If MsgBox("Are you sure that you want to clear the entire grid?", MsgBoxStyle.OkCancel, "Clear Grid?") <> 2 Then FormatGrid()
+        If MsgBox("Are you sure that you want to clear the entire grid?", MsgBoxStyle.OkCancel, "Clear Grid?") <> MsgBoxResult.Cancel Then FormatGrid()
 
     End Sub
     Private Sub cmdDeleteRow_Click(sender As System.Object, e As System.EventArgs) Handles cmdDeleteRow.Click

@@ -37,9 +37,7 @@ Friend Class frmSamples
             ' Reading stops at the first row whose first field is blank, such as the empty element
             ' after a final line break.
             ZLines = Split(Buffer, vbCrLf)
-            Dim myU As Short
-            myU = UBound(ZLines)
-            For IInstr = 1 To myU
+            For IInstr = 1 To UBound(ZLines)
                 Zline = Split(ZLines(IInstr), ",")
                 If Trim(Zline(0)) = "" Then Exit For
                 ' CSV depths go into the array that SourceIsFeetOrMeters names.

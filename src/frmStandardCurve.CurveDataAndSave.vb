@@ -268,8 +268,7 @@ Partial Friend Class frmStandardCurve
                         End If 'If Trim$(Line) <> "" Then
                     Loop
 
-                    ' A CheckState of 1 means Checked.
-                    If chkPercentToTotal.CheckState = 1 Then
+                    If chkPercentToTotal.CheckState = CheckState.Checked Then
                         If PointValue > 0 And TotalValue > 0 Then
                             ' PointValue is an Integer, so the percentage is rounded. For example,
                             ' 7 of 30 gives 23.33, stored as 23.
@@ -329,7 +328,7 @@ closecurve:
         XPt(LastArray) = XOffset + ColumnOffset
         YPt(LastArray) = MaxYCoord
 
-        If chkAutoMaxScale.CheckState = 1 Then txtMaxHorizScale.Text = AutoMaxScale 'This loop assumes all curves are regular x-axis. Just an interim step, unfortunately.
+        If chkAutoMaxScale.CheckState = CheckState.Checked Then txtMaxHorizScale.Text = AutoMaxScale 'This loop assumes all curves are regular x-axis. Just an interim step, unfortunately.
 
         Exit Sub
 
@@ -471,7 +470,7 @@ DataFileErr:
         tw.WriteLine(chkAutoMaxScale.CheckState)
         ' With auto scaling on, a blank maximum is saved, and the form's text box is cleared as
         ' well.
-        If chkAutoMaxScale.CheckState = 1 Then txtMaxHorizScale.Text = ""
+        If chkAutoMaxScale.CheckState = CheckState.Checked Then txtMaxHorizScale.Text = ""
         tw.WriteLine("[txtMaxHorizScale]")
         tw.WriteLine(txtMaxHorizScale.Text)
 

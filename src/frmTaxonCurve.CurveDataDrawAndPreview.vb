@@ -348,7 +348,7 @@ L0:
 
         ColumnWidth = DrawnColumnWidth()
 
-        ColumnWidthFactor = Val(CObj(ColumnWidth))
+        ColumnWidthFactor = Val(ColumnWidth)
         If ColumnWidthFactor = 0 Then ColumnWidthFactor = 1
         ColumnOffset = 0
 
@@ -465,7 +465,7 @@ DrawTCurve:
             CurrentData = GPSFile.ReadLine()
             If Trim(CurrentData) <> "" Then
                 If CurrentData.Substring(0, 1) = "=" Or CurrentData.Substring(0, 1) = "-" Then
-                    MDval = Mid(CType(CurrentData, String), 2, 32)
+                    MDval = Mid(CurrentData, 2, 32)
                     ' The scan appends a name only when j reaches x without a match, so each name
                     ' appears once. TaxonList holds at most 1001 names.
                     For j = 0 To x

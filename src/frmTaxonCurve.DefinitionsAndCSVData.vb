@@ -194,7 +194,7 @@ ErrCSVwrite:
                 HeaderFontSize = strAryWords(8)
                 chkRotateHeader.CheckState = Val(strAryWords(9))
                 ' Only Checked (1) turns rotation on; Indeterminate counts as off.
-                If chkRotateHeader.CheckState = 1 Then
+                If chkRotateHeader.CheckState = CheckState.Checked Then
                     RotateHeader = True
                 Else
                     RotateHeader = False

@@ -137,7 +137,7 @@ NextHeader:
                         ' AutoMaxScaleMode is True only while GetBWCurveData runs. This needs
                         ' chkAutoMaxScale already set from the file, so every other call sees the
                         ' flag as False.
-                        If chkAutoMaxScale.CheckState = 1 Then
+                        If chkAutoMaxScale.CheckState = CheckState.Checked Then
                             AutoMaxScaleMode = True
                             GetBWCurveData()
                             AutoMaxScaleMode = False
@@ -169,7 +169,7 @@ NextHeader:
                     Case "[chkRotateHeader]"
                         TxtLine = FileIn.ReadLine
                         chkRotateHeader.CheckState = Val(TxtLine)
-                        If chkRotateHeader.CheckState = 1 Then
+                        If chkRotateHeader.CheckState = CheckState.Checked Then
                             RotateHeader = True
                         Else
                             RotateHeader = False
