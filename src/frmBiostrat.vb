@@ -300,46 +300,46 @@ ErrHandler:
 			End If
 		End If
 
-		Dim GetBM As New System.IO.StreamReader(DefinitionFile)
+		Dim DefinitionReader As New System.IO.StreamReader(DefinitionFile)
 
-		Do While GetBM.Peek <> -1 'Read defaults file
-			TextLine = GetBM.ReadLine
+		Do While DefinitionReader.Peek <> -1 'Read defaults file
+			TextLine = DefinitionReader.ReadLine
 			Select Case TextLine
 				Case "[X coordinate]"
-					TextLine = GetBM.ReadLine
+					TextLine = DefinitionReader.ReadLine
 					' A zero or non-numeric X keeps the current XOffset.
 					If VB.Val(TextLine) = 0 Then Continue Do
 					XOffset = VB.Val(TextLine) 'Read default x coordinate
 					txtXCoord.Text = TextLine
 				Case "[txtBiostratColumnWidth]"
-					TextLine = GetBM.ReadLine
+					TextLine = DefinitionReader.ReadLine
 					If VB.Val(TextLine) <> 0 Then ColumnWidth = VB.Val(TextLine) 'Apply width only if a value is given
 					' The box shows the parsed number, so trailing non-numeric text is dropped.
 					txtBiostratColumnWidth.Text = CStr(VB.Val(TextLine))
 				Case "[txtTextSize]"
-					TextLine = GetBM.ReadLine
+					TextLine = DefinitionReader.ReadLine
 					If VB.Val(TextLine) <> 0 Then CurrentTextHeight = VB.Val(TextLine) 'Apply text size only if a value is given
 					txtTextSize.Text = TextLine
 				Case "[txtBiostratTextColor]"
-					TextLine = GetBM.ReadLine
+					TextLine = DefinitionReader.ReadLine
 					txtBiostratTextColor.Text = TextLine
 				Case "[txtHeader]"
-					TextLine = GetBM.ReadLine
+					TextLine = DefinitionReader.ReadLine
 					txtHeader.Text = TextLine 'Read Biostrat header
 				Case "[optPrimaryTops]"
-					TextLine = GetBM.ReadLine
+					TextLine = DefinitionReader.ReadLine
 					' Any value other than "True" selects secondary comments. Both statements
 					' after Else belong to the Else branch.
 					If TextLine = "True" Then optPrimaryTops.Checked = True Else optPrimaryTops.Checked = False : optSecondaryComments.Checked = True
 				Case "[txtHeaderTextSize]"
-					TextLine = GetBM.ReadLine
+					TextLine = DefinitionReader.ReadLine
 					txtHeaderTextSize.Text = TextLine 'Read header text size
 				Case "[chkSaveAsDefaultBiostrat]"
-					TextLine = GetBM.ReadLine
+					TextLine = DefinitionReader.ReadLine
 					chkSaveAsDefaultBiostrat.CheckState = CInt(VB.Val(TextLine))
 			End Select
 		Loop
-		GetBM.Close()
+		DefinitionReader.Close()
 		Exit Sub
 
 ErrHandler:

@@ -59,20 +59,20 @@ Public Class FrmBugCAD
             ' The file alternates a bracketed label line with a value line, and only the values
             ' are kept. The labels are not checked, so the line order must match what FormClosed
             ' writes.
-            Dim ut As New StreamReader(DefinitionsFolder & "UserDefaults.fil")
-            dummy = ut.ReadLine() '[User]
-            DefaultUser = ut.ReadLine()
-            dummy = ut.ReadLine() '[Current Project]
-            CurrentBCT = ut.ReadLine()
+            Dim DefaultsReader As New StreamReader(DefinitionsFolder & "UserDefaults.fil")
+            dummy = DefaultsReader.ReadLine() '[User]
+            DefaultUser = DefaultsReader.ReadLine()
+            dummy = DefaultsReader.ReadLine() '[Current Project]
+            CurrentBCT = DefaultsReader.ReadLine()
             cmbCurrentProject.Text = CurrentBCT
-            dummy = ut.ReadLine() '[Form Width]
-            LastWindowWidth = (ut.ReadLine())
+            dummy = DefaultsReader.ReadLine() '[Form Width]
+            LastWindowWidth = (DefaultsReader.ReadLine())
             Me.Width = LastWindowWidth
-            dummy = ut.ReadLine() '[Form Height]
-            LastWindowHeight = (ut.ReadLine())
+            dummy = DefaultsReader.ReadLine() '[Form Height]
+            LastWindowHeight = (DefaultsReader.ReadLine())
             Me.Height = LastWindowHeight
-            dummy = ut.ReadLine() '[Tracers]
-            ut.Close()
+            dummy = DefaultsReader.ReadLine() '[Tracers]
+            DefaultsReader.Close()
         End If
         Exit Sub
 L0:
@@ -688,7 +688,7 @@ L0:
         Dim j As Short
         Dim c0, c1, c2, c3 As String
 
-        Dim ut As New StreamWriter(CurrentBCT)
+        Dim TemplateWriter As New StreamWriter(CurrentBCT)
         For j = 0 To dgvMainTemplate.RowCount - 1   ' For loop through all rows of the grid
             If dgvMainTemplate.Rows.Item(j).Cells(1).Value = Nothing Then Exit For
             'Format each cell's contents, then print to a text file.
@@ -704,9 +704,9 @@ L0:
             ' it fills columns 3 to 32, which LoadTemplate reads back with Mid(c0, 3, 30).
             c1 = c1.Substring(0, 30)
             If Trim(c1) = "" Then
-                ut.WriteLine(" ")
-                ut.WriteLine(" ")
-                ut.Close()
+                TemplateWriter.WriteLine(" ")
+                TemplateWriter.WriteLine(" ")
+                TemplateWriter.Close()
                 GridChanged = False
                 Exit Sub
             End If
@@ -721,17 +721,17 @@ L0:
             ' only 150 characters from there, so any longer path is shortened on reload.
             c3 = c3 & "                                                                                                                                               "
             'CREATE A Line IN THE TEXT FILE
-            ut.WriteLine(c0 & c1 & c2 & c3)
+            TemplateWriter.WriteLine(c0 & c1 & c2 & c3)
         Next j
         ' LoadTemplate stops at a line starting with "Curr" and reads the number after the
         ' 13-character "Current Row: " prefix. For example, "Current Row: 7" restores row 7.
-        ut.WriteLine("Current Row: " & LastUserSelectedRow)
-        ut.WriteLine("   ")
-        ut.Close()
+        TemplateWriter.WriteLine("Current Row: " & LastUserSelectedRow)
+        TemplateWriter.WriteLine("   ")
+        TemplateWriter.Close()
         GridChanged = False
         Exit Sub
 L0:
-        If ut IsNot Nothing Then ut.Close()
+        If TemplateWriter IsNot Nothing Then TemplateWriter.Close()
         MsgBox("Error saving " & CurrentBCT & ".   " & Err.Number & " - " & ErrorToString(Err.Number))
         GridChanged = False
     End Sub
@@ -838,10 +838,10 @@ L0:
         If CurrentBCT = "" Then Exit Sub
         If Not File.Exists(CurrentBCT) Then Exit Sub
         dgvMainTemplate.Rows.Clear()
-        Dim it As New StreamReader(CurrentBCT)
+        Dim TemplateReader As New StreamReader(CurrentBCT)
         dgvMainTemplate.RowCount = 10
-        Do While it.Peek() <> -1
-            c0 = it.ReadLine()
+        Do While TemplateReader.Peek() <> -1
+            c0 = TemplateReader.ReadLine()
             ' The padding lets Substring(0, 4) and Substring(0, 2) run on short lines without
             ' throwing.
             c0 = c0 & "                                                      "
@@ -867,7 +867,7 @@ L0:
             ' for the next line. The first line fits in the initial 10 rows.
             dgvMainTemplate.RowCount = cnt + 2
         Loop
-        it.Close()
+        TemplateReader.Close()
 
         ' Stops after the first Scale row, so later Scale rows in the template do not affect what
         ' is read here.
@@ -936,26 +936,25 @@ L0:
         'Save the current displayed template in a text file to be loaded when program starts.
         If File.Exists(DefinitionsFolder & "UserDefaults.fil") Then
             'Save the current project name in the User Defaults file.
-            Dim ut As New StreamReader(DefinitionsFolder & "UserDefaults.fil")
-            dummy = ut.ReadLine() 'User ID
-            DefaultUser = ut.ReadLine()
-            ut.Close()
-            Dim uq As New StreamWriter(DefinitionsFolder & "UserDefaults.fil")
-            uq.WriteLine("[User]")
-            uq.WriteLine(DefaultUser)
-            uq.WriteLine("[Current Project]")
+            Dim DefaultsReader As New StreamReader(DefinitionsFolder & "UserDefaults.fil")
+            dummy = DefaultsReader.ReadLine() 'User ID
+            DefaultUser = DefaultsReader.ReadLine()
+            DefaultsReader.Close()
+            Dim DefaultsWriter As New StreamWriter(DefinitionsFolder & "UserDefaults.fil")
+            DefaultsWriter.WriteLine("[User]")
+            DefaultsWriter.WriteLine(DefaultUser)
+            DefaultsWriter.WriteLine("[Current Project]")
             ' Only the file name is stored, matching the bare names held in cmbCurrentProject.
-            Dim ListItem As String = Path.GetFileName(CurrentBCT)
-            uq.WriteLine(ListItem)
-            uq.WriteLine("[Form Width]")
-            uq.WriteLine(Me.Width)
-            uq.WriteLine("[Form Height]")
-            uq.WriteLine(Me.Height)
-            uq.WriteLine("[Tracers]")
-            uq.WriteLine(mnuTracers.CheckState)
-            uq.WriteLine("[Tracers Color]")
-            uq.WriteLine(mnuTracerColor.Text)
-            uq.Close()
+            DefaultsWriter.WriteLine(Path.GetFileName(CurrentBCT))
+            DefaultsWriter.WriteLine("[Form Width]")
+            DefaultsWriter.WriteLine(Me.Width)
+            DefaultsWriter.WriteLine("[Form Height]")
+            DefaultsWriter.WriteLine(Me.Height)
+            DefaultsWriter.WriteLine("[Tracers]")
+            DefaultsWriter.WriteLine(mnuTracers.CheckState)
+            DefaultsWriter.WriteLine("[Tracers Color]")
+            DefaultsWriter.WriteLine(mnuTracerColor.Text)
+            DefaultsWriter.Close()
         End If
 
     End Sub

@@ -10,12 +10,12 @@ Partial Friend Class frmFraming
 
   Public Sub BackGrid()
     Dim CenterXArray(7) As Double
-    Dim tmp As Single
-    Dim tmpColor As Int32
+    Dim GridSpacing As Single
+    Dim GridColor As Int32
 
     If chkIncludeBackGrid.Checked = True Then
-      tmp = Val(txtGridSpacing.Text) 'Spacing
-      tmpColor = Val(txtGridColor.Text) 'Color
+      GridSpacing = Val(txtGridSpacing.Text)
+      GridColor = Val(txtGridColor.Text)
       On Error GoTo ErrHand
 
       'Grid to cover plot area

@@ -164,13 +164,13 @@ AnErrorHasOccured:
 
         ' Each array holds 101 entries. A 102nd label raises an index error that ends the load
         ' through the handler.
-        Dim DepthData(100), ColorData(100) As String
-        Dim LineReadIn, FullLine As String
+        Dim DepthData(100), LabelTextCopy(100) As String
+        Dim BlockDepth, FullLine As String
         Dim i, ii As Int16
         Dim BWLabelData(100) As String
 
         On Error GoTo AnErrorHasOccured
-        LineReadIn = ""
+        BlockDepth = ""
 
         FormatGrid()
         BW_AgeZoneSource = txtBW_AgeZoneSource.Text
@@ -191,7 +191,7 @@ AnErrorHasOccured:
             ' A line starting with "@" opens a sample block. Characters 2-6 are taken as that
             ' block's depth, and the block runs until a line starting with ".".
             If FullLine.Substring(0, 1) = "@" Then
-                LineReadIn = Mid(FullLine, 2, 5)
+                BlockDepth = Mid(FullLine, 2, 5)
                 Do
                     FullLine = MyStreamReader.ReadLine()
                     If FullLine Is Nothing Then Exit Do 'End of file without a closing "." line
@@ -203,8 +203,8 @@ AnErrorHasOccured:
                         If ii > 1 Then
                             If Trim(UCase(FullLine.Substring(0, ii - 1))) = Trim(UCase(txtLabelColumnHeader.Text)) Then
                                 BWLabelData(i) = Trim(Mid(FullLine, ii + 1))
-                                DepthData(i) = BWLabelData(i)
-                                ColorData(i) = LineReadIn
+                                LabelTextCopy(i) = BWLabelData(i)
+                                DepthData(i) = BlockDepth
                                 i = i + 1
                             End If
                         End If
@@ -213,50 +213,50 @@ AnErrorHasOccured:
                         ' just the first matching line of a block before leaving it.
                         If optStage.Checked = True And UCase(Mid(FullLine, 1, 6)) = "STAGE:" Then
                             BWLabelData(i) = Trim(Mid(FullLine, 7))
-                            DepthData(i) = BWLabelData(i)
-                            ColorData(i) = LineReadIn
+                            LabelTextCopy(i) = BWLabelData(i)
+                            DepthData(i) = BlockDepth
                             i = i + 1
                             Exit Do
                         End If
                         If optLoadAge.Checked = True And UCase(Mid(FullLine, 1, 4)) = "AGE:" Then
                             BWLabelData(i) = Trim(Mid(FullLine, 5))
-                            DepthData(i) = BWLabelData(i)
-                            ColorData(i) = LineReadIn
+                            LabelTextCopy(i) = BWLabelData(i)
+                            DepthData(i) = BlockDepth
                             i = i + 1
                             Exit Do
                         End If
                         If optLoadZone.Checked = True And UCase(Mid(FullLine, 1, 5)) = "ZONE:" Then
                             BWLabelData(i) = Trim(Mid(FullLine, 6))
-                            DepthData(i) = BWLabelData(i)
-                            ColorData(i) = LineReadIn
+                            LabelTextCopy(i) = BWLabelData(i)
+                            DepthData(i) = BlockDepth
                             i = i + 1
                             Exit Do
                         End If
                         If optPeriod.Checked = True And UCase(Mid(FullLine, 1, 7)) = "PERIOD:" Then
                             BWLabelData(i) = Trim(Mid(FullLine, 8))
-                            DepthData(i) = BWLabelData(i)
-                            ColorData(i) = LineReadIn
+                            LabelTextCopy(i) = BWLabelData(i)
+                            DepthData(i) = BlockDepth
                             i = i + 1
                             Exit Do
                         End If
                         If optFormation.Checked = True And UCase(Mid(FullLine, 1, 10)) = "FORMATION:" Then
                             BWLabelData(i) = Trim(Mid(FullLine, 11))
-                            DepthData(i) = BWLabelData(i)
-                            ColorData(i) = LineReadIn
+                            LabelTextCopy(i) = BWLabelData(i)
+                            DepthData(i) = BlockDepth
                             i = i + 1
                             Exit Do
                         End If
                         If optSubzone.Checked = True And UCase(Mid(FullLine, 1, 8)) = "SUBZONE:" Then
                             BWLabelData(i) = Trim(Mid(FullLine, 9))
-                            DepthData(i) = BWLabelData(i)
-                            ColorData(i) = LineReadIn
+                            LabelTextCopy(i) = BWLabelData(i)
+                            DepthData(i) = BlockDepth
                             i = i + 1
                             Exit Do
                         End If
                         If optMa.Checked = True And UCase(Mid(FullLine, 1, 3)) = "MA:" Then
                             BWLabelData(i) = Trim(Mid(FullLine, 4))
-                            DepthData(i) = BWLabelData(i)
-                            ColorData(i) = LineReadIn
+                            LabelTextCopy(i) = BWLabelData(i)
+                            DepthData(i) = BlockDepth
                             i = i + 1
                             Exit Do
                         End If
@@ -266,17 +266,16 @@ AnErrorHasOccured:
         End While
         ' Filling stops at the first slot with no depth and never goes past the grid's row count.
         For i = 0 To dgvLabelGrid.RowCount - 1
-            If ColorData(i) = "" Then Exit For
-            ' ColorData holds the block depth text from the "@" line, not a color.
-            dgvLabelGrid.Rows.Item(i).Cells(0).Value = Val(ColorData(i))
+            If DepthData(i) = "" Then Exit For
+            dgvLabelGrid.Rows.Item(i).Cells(0).Value = Val(DepthData(i))
             If chkBoxes.Checked = True Then
                 ' With boxes on, a row's base is the next label's top depth. For example, labels
                 ' at 100, 150 and 200 give rows 100-150 and 150-200.
-                dgvLabelGrid.Rows.Item(i).Cells(1).Value = Val(ColorData(i + 1))
+                dgvLabelGrid.Rows.Item(i).Cells(1).Value = Val(DepthData(i + 1))
                 ' For the last row there is no next depth, so the depth of the last "@" block read
                 ' is used. When that block held the label itself, the base stays 0 and the box runs
                 ' to the scale bottom when drawn.
-                If Val(ColorData(i + 1)) = 0 And Val(LineReadIn) > Val(ColorData(i)) Then dgvLabelGrid.Rows.Item(i).Cells(1).Value = Val(LineReadIn)
+                If Val(DepthData(i + 1)) = 0 And Val(BlockDepth) > Val(DepthData(i)) Then dgvLabelGrid.Rows.Item(i).Cells(1).Value = Val(BlockDepth)
             Else
                 dgvLabelGrid.Rows.Item(i).Cells(1).Value = ""
             End If
@@ -537,7 +536,7 @@ AnErrorHasOccured:
     End Sub
     Sub ReadLabelColumnAttributes()
 
-        Dim CurrentColDepth, value As String
+        Dim DefinitionLine, value As String
         Dim LoadStringArray() As String
         Dim jj As Short
 
@@ -572,71 +571,71 @@ AnErrorHasOccured:
         Dim MyStreamReader4 As StreamReader = File.OpenText(DefinitionFile)
 
         While MyStreamReader4.Peek() <> -1
-            CurrentColDepth = MyStreamReader4.ReadLine()
+            DefinitionLine = MyStreamReader4.ReadLine()
 
-            Select Case CurrentColDepth
+            Select Case DefinitionLine
                 Case "[X coordinate]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
+                    DefinitionLine = MyStreamReader4.ReadLine()
                     ' A zero or blank X keeps the current XOffset.
-                    If Val(CurrentColDepth) <> 0 Then
-                        txtXCoord.Text = CurrentColDepth
-                        XOffset = Val(CurrentColDepth)
+                    If Val(DefinitionLine) <> 0 Then
+                        txtXCoord.Text = DefinitionLine
+                        XOffset = Val(DefinitionLine)
                     End If
                 Case "[Column Width]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
-                    LabelColumnWidth = Val(CurrentColDepth)
+                    DefinitionLine = MyStreamReader4.ReadLine()
+                    LabelColumnWidth = Val(DefinitionLine)
                     If LabelColumnWidth = 0 Then LabelColumnWidth = 0.5
                     txtLabelColumnWidth.Text = LabelColumnWidth
 
                 Case "[txtBW_AgeZoneSource]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
-                    txtBW_AgeZoneSource.Text = CurrentColDepth
+                    DefinitionLine = MyStreamReader4.ReadLine()
+                    txtBW_AgeZoneSource.Text = DefinitionLine
 
                 Case "[optPeriod]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
-                    optPeriod.Checked = CurrentColDepth
+                    DefinitionLine = MyStreamReader4.ReadLine()
+                    optPeriod.Checked = DefinitionLine
                 Case "[optStage]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
-                    optStage.Checked = CurrentColDepth
+                    DefinitionLine = MyStreamReader4.ReadLine()
+                    optStage.Checked = DefinitionLine
                 Case "[optMa]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
-                    optMa.Checked = CurrentColDepth
+                    DefinitionLine = MyStreamReader4.ReadLine()
+                    optMa.Checked = DefinitionLine
                 Case "[optSubzone]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
-                    optSubzone.Checked = CurrentColDepth
+                    DefinitionLine = MyStreamReader4.ReadLine()
+                    optSubzone.Checked = DefinitionLine
 
                 Case "[optLoadZone]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
-                    optLoadZone.Checked = CurrentColDepth
+                    DefinitionLine = MyStreamReader4.ReadLine()
+                    optLoadZone.Checked = DefinitionLine
                 Case "[optLoadAge]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
-                    optLoadAge.Checked = CurrentColDepth
+                    DefinitionLine = MyStreamReader4.ReadLine()
+                    optLoadAge.Checked = DefinitionLine
                 Case "[optFormation]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
-                    optFormation.Checked = CurrentColDepth
+                    DefinitionLine = MyStreamReader4.ReadLine()
+                    optFormation.Checked = DefinitionLine
 
                 Case "[chkAutoLoad]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
+                    DefinitionLine = MyStreamReader4.ReadLine()
                     ' Loading runs as soon as this section is read. The source path and option
                     ' sections must come earlier in the file, and both writers put them there.
                     ' LoadBWfile also resets the grid, which is why the [Column attributes] case
                     ' skips its rows while this box is checked.
-                    chkAutoLoad.Checked = CurrentColDepth
+                    chkAutoLoad.Checked = DefinitionLine
                     If chkAutoLoad.Checked = True Then
                         LoadBWfile()
                         AutoColor()
                     End If
                 Case "[chkBoxes]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
-                    chkBoxes.Checked = CurrentColDepth
+                    DefinitionLine = MyStreamReader4.ReadLine()
+                    chkBoxes.Checked = DefinitionLine
                 Case "[chkRotateHeader]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
-                    chkRotateHeader.Checked = CurrentColDepth
-                    RotateHeader = CurrentColDepth
+                    DefinitionLine = MyStreamReader4.ReadLine()
+                    chkRotateHeader.Checked = DefinitionLine
+                    RotateHeader = DefinitionLine
 
                 Case "[chkSaveAsDefaultLabelBox]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
-                    chkSaveAsDefaultLabelBox.Checked = CurrentColDepth
+                    DefinitionLine = MyStreamReader4.ReadLine()
+                    chkSaveAsDefaultLabelBox.Checked = DefinitionLine
 
                 ' The first line after the marker is a title row and is never loaded. A comma in
                 ' it selects the comma format. Otherwise rows are read as fixed-width fields at
@@ -645,45 +644,45 @@ AnErrorHasOccured:
                 Case "[Column attributes]"
                     If chkAutoLoad.Checked = False Then
 
-                        CurrentColDepth = MyStreamReader4.ReadLine()
-                        IInstr = InStr(CurrentColDepth, ",")
+                        DefinitionLine = MyStreamReader4.ReadLine()
+                        IInstr = InStr(DefinitionLine, ",")
                         If IInstr > 0 Then
                             GoTo comma_format
                         End If
                         For jj = 0 To dgvLabelGrid.RowCount - 1
-                            CurrentColDepth = MyStreamReader4.ReadLine()
-                            If CurrentColDepth.Substring(0, 1) = "[" Then GoTo exitnow
+                            DefinitionLine = MyStreamReader4.ReadLine()
+                            If DefinitionLine.Substring(0, 1) = "[" Then GoTo exitnow
 
-                            value = CurrentColDepth.Substring(0, 8)
+                            value = DefinitionLine.Substring(0, 8)
                             dgvLabelGrid.Rows.Item(jj).Cells(0).Value = Trim(value)
 
-                            value = Mid(CurrentColDepth, 9, 8)
+                            value = Mid(DefinitionLine, 9, 8)
                             dgvLabelGrid.Rows.Item(jj).Cells(1).Value = Trim(value)
 
-                            value = Mid(CurrentColDepth, 17, 50)
+                            value = Mid(DefinitionLine, 17, 50)
                             dgvLabelGrid.Rows.Item(jj).Cells(2).Value = Trim(value)
 
-                            value = Mid(CurrentColDepth, 67, 15)
+                            value = Mid(DefinitionLine, 67, 15)
                             dgvLabelGrid.Rows.Item(jj).Cells(3).Value = Trim(value)
 
-                            value = Mid(CurrentColDepth, 82, 15)
+                            value = Mid(DefinitionLine, 82, 15)
                             dgvLabelGrid.Rows.Item(jj).Cells(4).Value = Trim(value)
 
-                            value = Mid(CurrentColDepth, 97, 5)
+                            value = Mid(DefinitionLine, 97, 5)
                             dgvLabelGrid.Rows.Item(jj).Cells(5).Value = Trim(value)
 
-                            value = Mid(CurrentColDepth, 102, 5)
+                            value = Mid(DefinitionLine, 102, 5)
                             ' A text size of zero or blank reloads as 0.1.
                             If Val(value) = 0 Then value = ".1"
                             dgvLabelGrid.Rows.Item(jj).Cells(6).Value = Trim(value)
 
-                            value = Mid(CurrentColDepth, 107, 15)
+                            value = Mid(DefinitionLine, 107, 15)
                             dgvLabelGrid.Rows.Item(jj).Cells(7).Value = Trim(value)
 
-                            value = Mid(CurrentColDepth, 122, 15)
+                            value = Mid(DefinitionLine, 122, 15)
                             dgvLabelGrid.Rows.Item(jj).Cells(8).Value = Trim(value)
 
-                            value = Mid(CurrentColDepth, 137, 5)
+                            value = Mid(DefinitionLine, 137, 5)
                             ' Only "0", "1", "TRUE" and "FALSE" set rotation; other values leave
                             ' the cell unchanged.
                             If Trim(value) = "0" Then dgvLabelGrid.Rows.Item(jj).Cells(9).Value = 0
@@ -694,15 +693,15 @@ AnErrorHasOccured:
                         Next
 comma_format:
                         For jj = 0 To dgvLabelGrid.RowCount - 1
-                            CurrentColDepth = MyStreamReader4.ReadLine()
+                            DefinitionLine = MyStreamReader4.ReadLine()
                             ' A row needs at least ten comma fields. Fewer raise an index error,
                             ' which goes to the handler and ends the whole read.
-                            LoadStringArray = CurrentColDepth.Split(",")
+                            LoadStringArray = DefinitionLine.Split(",")
 
                             ' The first line starting with "[" ends the rows and is consumed here.
                             ' The section it opens therefore loses its marker, and that section's
                             ' value line then matches no Case and is ignored.
-                            If CurrentColDepth.Substring(0, 1) = "[" Then GoTo exitnow
+                            If DefinitionLine.Substring(0, 1) = "[" Then GoTo exitnow
                             dgvLabelGrid.Rows.Item(jj).Cells(0).Value = Trim(LoadStringArray(0))
                             dgvLabelGrid.Rows.Item(jj).Cells(1).Value = Trim(LoadStringArray(1))
                             dgvLabelGrid.Rows.Item(jj).Cells(2).Value = Trim(LoadStringArray(2))
@@ -723,18 +722,18 @@ comma_format:
                         Next
                     End If
                 Case "[Chart Column Header]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
-                    txtLabelColumnHeader.Text = CurrentColDepth
+                    DefinitionLine = MyStreamReader4.ReadLine()
+                    txtLabelColumnHeader.Text = DefinitionLine
                 Case "[txtHeaderHt]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
+                    DefinitionLine = MyStreamReader4.ReadLine()
                     ' A zero or blank header height reloads as 0.12.
-                    If Val(CurrentColDepth) = 0 Then CurrentColDepth = ".12"
-                    txtHeaderHt.Text = CurrentColDepth
-                    HeaderFontSize = CurrentColDepth
+                    If Val(DefinitionLine) = 0 Then DefinitionLine = ".12"
+                    txtHeaderHt.Text = DefinitionLine
+                    HeaderFontSize = DefinitionLine
                 Case "[User Line Weight]"
-                    CurrentColDepth = MyStreamReader4.ReadLine()
-                    UserLineWeight = Val(CurrentColDepth)
-                    If Trim(CurrentColDepth) = "" Then UserLineWeight = "20"
+                    DefinitionLine = MyStreamReader4.ReadLine()
+                    UserLineWeight = Val(DefinitionLine)
+                    If Trim(DefinitionLine) = "" Then UserLineWeight = "20"
                     cmbLineWeights.Text = UserLineWeight
             End Select
 exitnow:

@@ -8,16 +8,16 @@ Friend Class frmSamples
     ''' BWD are read; any other extension leaves NumSamp at 0 and the list empty.
     ''' </summary>
     Sub LoadSamples()
-        Dim SampFt As Single
+        Dim PreviousSample As Single
         Dim IInstr As Short
-        Dim SampMeters As Single
+        Dim DualDepth As Single
         Dim ISamp As Short
         Dim Zline() As String
         Dim ZLines() As String
         Dim MyReader As System.IO.StreamReader
         On Error GoTo L0
 
-        SampFt = 0
+        PreviousSample = 0
         DataSourceFile = txtSourceFile.Text
         CurrentExtension = Trim(UCase(System.IO.Path.GetExtension(DataSourceFile)))
         cmbSampleList.Items.Clear()
@@ -76,15 +76,15 @@ Friend Class frmSamples
 
                         End If
 
-                        ' SampFt holds the previous depth in source units and starts at 0. An
-                        ' out-of-order sample only raises a warning; it is still stored.
-                        If SourceIsFeetOrMeters = "FEET" And Samples_Feet(NumSamp) < SampFt Then MsgBox("Warning!  Sample just read ( " & Samples_Feet(NumSamp) & " ) is less than the previous sample, or out of order.  This will cause problems drawing chart.  Sort the samples.")
-                        If SourceIsFeetOrMeters = "METERS" And Samples_Meters(NumSamp) < SampFt Then MsgBox("Warning!  Sample just read ( " & Samples_Meters(NumSamp) & " ) is less than the previous sample, or out of order.  This will cause problems drawing chart.  Sort the samples.")
+                        ' PreviousSample holds the previous depth in source units and starts at
+                        ' 0. An out-of-order sample only raises a warning; it is still stored.
+                        If SourceIsFeetOrMeters = "FEET" And Samples_Feet(NumSamp) < PreviousSample Then MsgBox("Warning!  Sample just read ( " & Samples_Feet(NumSamp) & " ) is less than the previous sample, or out of order.  This will cause problems drawing chart.  Sort the samples.")
+                        If SourceIsFeetOrMeters = "METERS" And Samples_Meters(NumSamp) < PreviousSample Then MsgBox("Warning!  Sample just read ( " & Samples_Meters(NumSamp) & " ) is less than the previous sample, or out of order.  This will cause problems drawing chart.  Sort the samples.")
 
                         If SourceIsFeetOrMeters = "FEET" Then
-                            SampFt = Samples_Feet(NumSamp)
+                            PreviousSample = Samples_Feet(NumSamp)
                         Else
-                            SampFt = Samples_Meters(NumSamp)
+                            PreviousSample = Samples_Meters(NumSamp)
                         End If
 
                         If chkPlotDualDepths.Checked Then
@@ -93,13 +93,13 @@ Friend Class frmSamples
                             ' 381, and 100 m × 3.28084 = 328.084 → 328. Math.Round rounds halves
                             ' to even by default, so 2.5 becomes 2.
                             If SourceIsFeetOrMeters = "FEET" Then 'CONVERT THE SAMPLES BEING READ INTO ROUNDED DUAL DEPTHS
-                                SampMeters = SampFt * 0.3048
-                                SampMeters = CSng(Math.Round(SampMeters))
-                                Samples_Meters(NumSamp) = SampMeters
+                                DualDepth = PreviousSample * 0.3048
+                                DualDepth = CSng(Math.Round(DualDepth))
+                                Samples_Meters(NumSamp) = DualDepth
                             Else
-                                SampMeters = SampFt * 3.28084
-                                SampMeters = CSng(Math.Round(SampMeters))
-                                Samples_Feet(NumSamp) = SampMeters
+                                DualDepth = PreviousSample * 3.28084
+                                DualDepth = CSng(Math.Round(DualDepth))
+                                Samples_Feet(NumSamp) = DualDepth
                             End If
                             If SourceIsFeetOrMeters = "FEET" Then
                                 cmbSampleList.Items.Add(Samples_Feet(NumSamp) & " / " & Samples_Meters(NumSamp))
@@ -326,7 +326,7 @@ L0:
     Public Sub DrawSamplesNow()
         Dim ISamp As Short
         Dim J As Short
-        Dim D As Double
+        Dim PreviousLabelY As Double
         Dim NowSample As Single
         On Error GoTo L0
         Dim WellXOffset As Double
@@ -401,16 +401,17 @@ L0:
 
                     Dim SampleY As Double
                     SampleY = (NowSample * MultSamp - MinDepth) * -0.01 * MultVert - ShiftWellValue
-                    Dim D2 As Double
+                    Dim LabelGap As Double
 
-                    ' D holds the previous label's Y and starts at 0. A label closer than 0.08 to
-                    ' the one before is moved to exactly 0.08 below it. For example, a previous
-                    ' label at -2.50 and a new one at -2.53 give D2 = -0.03, so the new label goes
-                    ' to -2.58. The first label (D = 0) is never moved.
-                    D2 = SampleY - D
-                    If D = 0 Then D2 = 0.08
-                    If Math.Abs(D2) < 0.08 Then SampleY = SampleY - 0.08 - D2
-                    D = SampleY
+                    ' PreviousLabelY holds the previous label's Y and starts at 0. A label closer
+                    ' than 0.08 to the one before is moved to exactly 0.08 below it. For example,
+                    ' a previous label at -2.50 and a new one at -2.53 give LabelGap = -0.03, so
+                    ' the new label goes to -2.58. The first label (PreviousLabelY = 0) is never
+                    ' moved.
+                    LabelGap = SampleY - PreviousLabelY
+                    If PreviousLabelY = 0 Then LabelGap = 0.08
+                    If Math.Abs(LabelGap) < 0.08 Then SampleY = SampleY - 0.08 - LabelGap
+                    PreviousLabelY = SampleY
                     LineStartX = XOffset + ColumnWidth
                     ' The tick mark uses the true depth, without MultSamp or the overlap shift, so
                     ' it can sit apart from its label.

@@ -4,7 +4,7 @@ Partial Friend Class frmStandardCurve
 	Inherits System.Windows.Forms.Form
     Public Sub GetBWCurveData()
         Dim IntCursor As Short
-        Dim NumberSearchString As Short
+        Dim BracketPos As Short
         Dim PointValue As Integer
         Dim TotalValue As Integer
         Dim AdjNumValue As Integer
@@ -73,7 +73,7 @@ Partial Friend Class frmStandardCurve
         Dim SR As New System.IO.StreamReader(DataSourceFile)
 
         Dim Line As String
-        Dim ImportCursor As String
+        Dim DepthText As String
         Do While SR.Peek <> -1
             Line = SR.ReadLine()
 
@@ -81,7 +81,7 @@ Partial Friend Class frmStandardCurve
                 ' Safe because the trimmed line is not empty. A depth marker must be in the first
                 ' column.
                 If Line.Substring(0, 1) = "@" Then
-                    ImportCursor = Trim(Mid(Line, 2))
+                    DepthText = Trim(Mid(Line, 2))
 
                     ' All sums restart for each depth record.
                     PointValue = 0
@@ -104,14 +104,14 @@ Partial Friend Class frmStandardCurve
                         ' NumTVD + 2. Only the first interval that holds the depth is used. A
                         ' depth outside every interval is skipped like a depth above the view.
                         For IntCursor = 1 To NumTVD + 1
-                            If Val(ImportCursor) >= MDSrv(IntCursor) And Val(ImportCursor) <= MDSrv(IntCursor + 1) Then
+                            If Val(DepthText) >= MDSrv(IntCursor) And Val(DepthText) <= MDSrv(IntCursor + 1) Then
                                 NumSamp = NumSamp + 1
 
                                 ' Linear interpolation of TVD from MD. For example, MD 1050
                                 ' between 1000 and 1100 gives a fraction of 0.5. With TVD 950 and
                                 ' 1040, the result is 950 + 90 * 0.5 = 995.
                                 MDDiff = MDSrv(IntCursor + 1) - MDSrv(IntCursor)
-                                NumDivide = Val(ImportCursor) - MDSrv(IntCursor)
+                                NumDivide = Val(DepthText) - MDSrv(IntCursor)
                                 MDiffPercent = NumDivide / MDDiff
 
                                 TVDiff = TVDSrv(IntCursor + 1) - TVDSrv(IntCursor)
@@ -132,16 +132,16 @@ Partial Friend Class frmStandardCurve
                     Else
                         ' Exits the whole file, so depths must be in ascending order. Any record
                         ' after the first depth beyond MaxDepth is ignored.
-                        If Val(ImportCursor) > MaxDepth Then
+                        If Val(DepthText) > MaxDepth Then
                             Exit Do
-                        ElseIf Val(ImportCursor) < MinDepth Then
+                        ElseIf Val(DepthText) < MinDepth Then
                             ' The skipped record's species lines do not start with "@", so the
                             ' outer loop passes over them.
                             GoTo nextdepth5 'Get next line until actual depth values found
                         Else
                             NumSamp = NumSamp + 1
-                            PreviewY(NumSamp) = Val(ImportCursor)
-                            YPt(NumSamp) = (((Val(ImportCursor) * MultSamp) - MinDepth) * -1 * 0.01) * MultVert
+                            PreviewY(NumSamp) = Val(DepthText)
+                            YPt(NumSamp) = (((Val(DepthText) * MultSamp) - MinDepth) * -1 * 0.01) * MultVert
                         End If
 
                     End If
@@ -167,8 +167,8 @@ Partial Friend Class frmStandardCurve
                                     ' The count is read from the text after the first "[". Val
                                     ' stops at the first non-numeric character, so "[12]" gives
                                     ' 12.
-                                    NumberSearchString = InStr(Line, "[")
-                                    ReworkedCretNumValue = Val(Mid(Line, NumberSearchString + 1))
+                                    BracketPos = InStr(Line, "[")
+                                    ReworkedCretNumValue = Val(Mid(Line, BracketPos + 1))
                                 End If
 
                             End If
@@ -176,8 +176,8 @@ Partial Friend Class frmStandardCurve
                             ' Lines starting with "=" add to the total and the species count.
                             ' Lines starting with "-" feed only the subtype sums below.
                             If Line.Substring(0, 1) = "=" Or Line.Substring(0, 1) = "-" Then
-                                NumberSearchString = InStr(Line, "[")
-                                AdjNumValue = Val(Mid(Line, NumberSearchString + 1))
+                                BracketPos = InStr(Line, "[")
+                                AdjNumValue = Val(Mid(Line, BracketPos + 1))
                                 If Line.Substring(0, 1) = "=" Then
                                     NumSpeciesCurveValue = NumSpeciesCurveValue + 1
                                     TotalValue = TotalValue + AdjNumValue
@@ -284,8 +284,8 @@ Partial Friend Class frmStandardCurve
 
                     ' The preview uses the unscaled value; only XPt is converted to chart units.
                     PreviewX(NumSamp) = PointValue
-                    cmbViewData.Items.Add(ImportCursor & "  " & PointValue)
-                    If NumSamp = 1 Then cmbViewData.Text = ImportCursor & "  " & PointValue 'Initial entry in dropdown box
+                    cmbViewData.Items.Add(DepthText & "  " & PointValue)
+                    If NumSamp = 1 Then cmbViewData.Text = DepthText & "  " & PointValue 'Initial entry in dropdown box
 
 
                     'AT CALC POINT FOR MULT, ADDING ODDITY NUM

@@ -155,7 +155,7 @@ ErrorHandler:
 	End Sub
 
   Private Sub DrawBox()
-    Dim blackPen As New Pen(Color.Blue)
+    Dim bluePen As New Pen(Color.Blue)
     Dim redPen As New Pen(Color.Red)
     Dim aPen As New Pen(Brushes.Coral, 3)
     Dim rectangle1 As Rectangle
@@ -175,7 +175,7 @@ ErrorHandler:
     formGraphics.FillRectangle(myBrush, rectangle1)
     formGraphics.Dispose()
     myBrush.Dispose()
-    blackPen.Dispose()
+    bluePen.Dispose()
     redPen.Dispose()
     aPen.Dispose()
 

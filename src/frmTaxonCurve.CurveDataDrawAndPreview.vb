@@ -19,7 +19,7 @@ Partial Friend Class frmTaxonCurve
     Sub GetBWCurveData()
         Dim TextLine As String
         Dim SpDataLine As String
-        Dim MDval As String
+        Dim TaxonName As String
         Dim Ival As Integer
         Dim NumberOfTaxon As Short
         Dim TotalTaxon As Integer
@@ -27,7 +27,7 @@ Partial Friend Class frmTaxonCurve
         Dim TaxonToFind As String
         Dim TaxonFound As String
         Dim SampleValue As Integer
-        Dim CommaPos As Short
+        Dim FoundPos As Short
 
         On Error GoTo L0
 
@@ -126,9 +126,9 @@ Partial Friend Class frmTaxonCurve
                     If TextLine Is Nothing Then Exit Do 'End of file closes the last sample
                     TextLine = TextLine & "       "
                     If TextLine.Substring(0, 1) = "=" Or TextLine.Substring(0, 1) = "-" Then
-                        MDval = Mid(TextLine, 2, 32)
-                        CommaPos = InStr(TextLine, "[")
-                        Ival = Val(Mid(TextLine, CommaPos + 1))
+                        TaxonName = Mid(TextLine, 2, 32)
+                        FoundPos = InStr(TextLine, "[")
+                        Ival = Val(Mid(TextLine, FoundPos + 1))
                         If TextLine.Substring(0, 1) = "=" Then
                             ' Only "=" lines add to TotalTaxon, so a percentage is taken against
                             ' the "=" entries alone. "-" entries can still match the group.
@@ -148,13 +148,13 @@ Partial Friend Class frmTaxonCurve
                                 'value to be added if variable is matched
                                 TaxonToFind = Mid(CType(lstTaxaInGroup.Items(i), String), 2)
                                 '***************Comparing names ****************
-                                CommaPos = InStr(UCase(MDval), UCase(TaxonToFind))
-                                If CommaPos <> 0 Then
+                                FoundPos = InStr(UCase(TaxonName), UCase(TaxonToFind))
+                                If FoundPos <> 0 Then
                                     SampleValue = SampleValue + Ival
                                 End If
                             End If
                             '***************Comparing ONLY NAMES (no asterisk) ****************
-                            TaxonFound = UCase(Trim(MDval))
+                            TaxonFound = UCase(Trim(TaxonName))
                             TaxonToFind = UCase(Trim(lstTaxaInGroup.Items(i)))
                             If TaxonFound = TaxonToFind Then
                                 SampleValue = SampleValue + Ival
@@ -443,7 +443,7 @@ DrawTCurve:
 
     Sub GetSpecs()
         '****Loads taxa list with the taxa names in the data file
-        Dim MDval As String
+        Dim TaxonName As String
         Dim CurrentData As String
         Dim x As Short
         Dim i As Short
@@ -465,13 +465,13 @@ DrawTCurve:
             CurrentData = GPSFile.ReadLine()
             If Trim(CurrentData) <> "" Then
                 If CurrentData.Substring(0, 1) = "=" Or CurrentData.Substring(0, 1) = "-" Then
-                    MDval = Mid(CurrentData, 2, 32)
+                    TaxonName = Mid(CurrentData, 2, 32)
                     ' The scan appends a name only when j reaches x without a match, so each name
                     ' appears once. TaxonList holds at most 1001 names.
                     For j = 0 To x
-                        If MDval = TaxonList(j) Then Exit For
+                        If TaxonName = TaxonList(j) Then Exit For
                         If j = x Then
-                            TaxonList(x) = MDval
+                            TaxonList(x) = TaxonName
                             x = x + 1
                         End If
                     Next j
@@ -513,9 +513,9 @@ GetSpecAdvise:
 
     Public Sub DrawBox()
         On Error GoTo L0
-        Dim pred As Pen = New Pen(Color.Blue)
+        Dim penBlue As Pen = New Pen(Color.Blue)
         Dim penred As Pen = New Pen(Color.Red)
-        Dim penBlack As New Pen(Brushes.Coral, 3)
+        Dim penCoral As New Pen(Brushes.Coral, 3)
         Dim Sol As SolidBrush = New SolidBrush(Color.Blue)
         ' Preview box fixed at 932,165 on the form, 170 by 450 pixels. DrawPreviewCurve uses
         ' BoxWidth and BoxHeight set here, so DrawBox must run first.
@@ -526,9 +526,9 @@ GetSpecAdvise:
         g.FillRectangle(Sol, bounds)
         g.Dispose()
         Sol.Dispose()
-        pred.Dispose()
+        penBlue.Dispose()
         penred.Dispose()
-        penBlack.Dispose()
+        penCoral.Dispose()
         Exit Sub
 L0:
         MsgBox("Error in DrawBox.  " & Err.Number & " - " & ErrorToString(Err.Number))
