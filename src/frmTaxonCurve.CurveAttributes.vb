@@ -34,7 +34,7 @@ Partial Friend Class frmTaxonCurve
         ' name exits here.
         If Trim(CurveHeader) = "" Then Exit Sub
         ' Only a warning. The name has already gone into the path and reading continues.
-        If InStr(Module1.CurveHeader, Chr(34)) <> 0 Or InStr(Module1.CurveHeader, "/") <> 0 Or InStr(Module1.CurveHeader, Chr(92)) <> 0 Then
+        If InStr(Module1.CurveHeader, ControlChars.Quote) <> 0 Or InStr(Module1.CurveHeader, "/") <> 0 Or InStr(Module1.CurveHeader, Chr(92)) <> 0 Then
             VB.MsgBox("Illegal character encountered in column header, probably quotes or slashes, please edit headers and remove these symbols.")
         End If
 
